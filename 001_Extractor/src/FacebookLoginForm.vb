@@ -1,0 +1,6 @@
+''' <summary>
+''' All controls are declared in the designer partial; none are handled here.
+''' </summary>
+Public Class FacebookLoginForm
+
+End Class

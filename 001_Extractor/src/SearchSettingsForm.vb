@@ -1,0 +1,3 @@
+Partial Class SearchSettingsForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class CodeEntryForm
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

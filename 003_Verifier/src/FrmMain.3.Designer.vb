@@ -1,0 +1,50 @@
+Partial Class FrmMain
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents menuRemoveWithDomain As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuRemoveWithAlias As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuSetNotSure As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuFile As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuHelp As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuSaveProject As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuOpenProject As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents btnSave As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents tmrRefreshProgress As System.Windows.Forms.Timer
+    Friend WithEvents mAbout As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuNewProject As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuQuit As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuSeparatorItem2 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Friend WithEvents RadMenuSeparatorItem3 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Friend WithEvents menuImport As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuExport As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuSeparatorItem4 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Friend WithEvents menuGetHelp As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuSettings As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuProgramSettings As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuSeparatorItem5 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Friend WithEvents menuEdit As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuFind As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuSeparatorItem6 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Friend WithEvents menuStatus As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuRemove As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents m_NotChecked As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents m_Valid As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents m_Invalid As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents m_Unknown As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents m_Temporary As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents m_RemoveSelected As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuSeparatorItem7 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Friend WithEvents m_RemoveWithStatutes As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents m_RemoveWithDomain As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents m_RemoveWithAlias As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents m_Validation As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents m_Stop As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents TabFilter As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents txtFilterText As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents cmbFilterStatus As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents tmrUpdateTextFilter As System.Windows.Forms.Timer
+    Friend WithEvents menuLW1 As Telerik.WinControls.UI.RadContextMenu
+    Friend WithEvents m_context_ChangeStatus As Telerik.WinControls.UI.RadMenuItem
+End Class

@@ -1,0 +1,2 @@
+Partial Class InputDialog
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class ProxySettingsForm
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

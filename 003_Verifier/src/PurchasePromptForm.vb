@@ -1,0 +1,4 @@
+Partial Public Class PurchasePromptForm
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class SplashForm
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

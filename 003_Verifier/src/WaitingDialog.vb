@@ -1,0 +1,2 @@
+Partial Class WaitingDialog
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmImport
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents cmbName As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbSurname As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbCompany As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbPhone As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbFax As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbWebsite As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbAddress As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbZip As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbCity As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbState As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbCountry As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbJob As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbDescription As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbAge As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbUserField1 As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbUserField2 As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbUserField3 As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbUserField4 As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbUserField5 As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents StatusStep As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents RadLabel22 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents TableLayoutPanel18 As TableLayoutPanel
+    Friend WithEvents TableLayoutPanel16 As TableLayoutPanel
+    Friend WithEvents TableLayoutPanel17 As TableLayoutPanel
+    Friend WithEvents lblRemoved As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents lblSubscribed As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents lblSkipped As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents lblAdded As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents lblStatus As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel31 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel28 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel30 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel29 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents ProgressBar1 As Telerik.WinControls.UI.RadProgressBar
+    Friend WithEvents radioFromTXT As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents ImportFromTXTFileStep As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents TableLayoutPanel15 As TableLayoutPanel
+    Friend WithEvents TableLayoutPanel19 As TableLayoutPanel
+    Friend WithEvents RadLabel6 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtTXTfile As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents btnTXTfileBrowse As Telerik.WinControls.UI.RadButton
+    Friend WithEvents chkTXTFileSubscribeExists As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents radioFromXLS As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents ImportFromExcelStep As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents TableLayoutPanel20 As TableLayoutPanel
+    Friend WithEvents chkXLSFirstLineFields As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents TableLayoutPanel21 As TableLayoutPanel
+    Friend WithEvents RadLabel7 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtXLSfile As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents btnXLSFile As Telerik.WinControls.UI.RadButton
+    Friend WithEvents chkXLSSubscribeExists As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents radioFrom_LEP_LVP As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents ImportFromZalveNoProjectStep As Telerik.WinControls.UI.RadPageViewPage
+End Class

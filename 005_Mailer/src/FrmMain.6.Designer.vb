@@ -1,0 +1,54 @@
+Partial Class FrmMain
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents btnListRemove2 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnListStats2 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents Toolbar3 As Telerik.WinControls.UI.RadCommandBar
+    Friend WithEvents CommandBarLabel2 As Telerik.WinControls.UI.CommandBarLabel
+    Friend WithEvents CommandBarRowElement4 As Telerik.WinControls.UI.CommandBarRowElement
+    Friend WithEvents CommandBarStripElement4 As Telerik.WinControls.UI.CommandBarStripElement
+    Friend WithEvents btnListItemAdd3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnListItemRemove3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator10 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents btnEmailListImport3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnEmailListExport3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator11 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents btnEmailListHistory3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator12 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents btnSearch3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarRowElement5 As Telerik.WinControls.UI.CommandBarRowElement
+    Friend WithEvents CommandBarStripElement5 As Telerik.WinControls.UI.CommandBarStripElement
+    Friend WithEvents btnListItemSelectAll3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnCopyContacts3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnMoveContacts23 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnMoveContacts33 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator13 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents btnSubscribeSelected3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnUNSubscribeSelected3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnCheckSelected3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnUnCheckSelected3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnBlackList3 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents Toolbar4 As Telerik.WinControls.UI.RadCommandBar
+    Friend WithEvents CommandBarRowElement3 As Telerik.WinControls.UI.CommandBarRowElement
+    Friend WithEvents CommandBarStripElement3 As Telerik.WinControls.UI.CommandBarStripElement
+    Friend WithEvents CommandBarLabel3 As Telerik.WinControls.UI.CommandBarLabel
+    Friend WithEvents CommandBarSeparator4 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents btnNewSMTPServer2 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnSMTPSave2 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnRenameSMTPServer2 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnSMTPRemove2 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnSMTPStats As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents RadPanel1 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents RadPanel2 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents RadPanel3 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents grpSMTP As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents TableLayoutPanel9 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel26 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel10 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents grpSendMode As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents TableLayoutPanel17 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel27 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel16 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel14 As System.Windows.Forms.TableLayoutPanel
+End Class

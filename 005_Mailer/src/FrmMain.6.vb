@@ -1,0 +1,386 @@
+Imports Telerik.WinControls
+Imports System.Threading
+Imports common
+Imports common.Module1
+Imports common.Translations
+Imports Telerik.WinControls.UI
+Imports Zoople
+Imports System.IO
+
+Partial Public Class FrmMain
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Private Sub LWScheduler_CellFormatting(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.CellFormattingEventArgs) Handles LWScheduler.CellFormatting
+        ' Only cells currently shown are formatted. Text is set on every formatting pass, so
+        ' reused cell elements never keep another row's text.
+        If e.CellElement.IsElementVisible Then
+            If e.CellElement.ColumnIndex = 2 Then
+                Dim sch As SettingsClass.SchedulerClass = e.Row.DataBoundItem
+                If sch IsNot Nothing Then
+                    Select Case sch.Type
+                        Case SettingsClass.SchedulerClass.TypeEnum.OnlyOnce
+                            e.CellElement.Text = GetText("SendOnlyOnce", -1) & " " & sch.DateTime1
+                        Case SettingsClass.SchedulerClass.TypeEnum.EveryDayAt
+                            e.CellElement.Text = GetText("EveryDayAt", -1) & " " & sch.EveryDayAt_Time
+                        Case SettingsClass.SchedulerClass.TypeEnum.Weekly
+                            e.CellElement.Text = GetText("WeeklyDayOfWeek", -1) & " " & System.Threading.Thread.CurrentThread.CurrentUICulture.DateTimeFormat.GetDayName(sch.DayOfWeek) & ", " & GetText("Time", -1) & ": " & sch.DayOfWeek_Time
+                        Case SettingsClass.SchedulerClass.TypeEnum.Monthly
+                            e.CellElement.Text = GetText("MonthlyDayOfMonth", -1) & " " & sch.DayOfMonth & ", " & GetText("Time", -1) & ": " & sch.DayOfMonth_Time
+                        Case SettingsClass.SchedulerClass.TypeEnum.EveryXMinutes
+                            e.CellElement.Text = GetText("Every", -1) & " " & sch.EveryMinutes & " " & GetText("Minutes", -1)
+                        Case SettingsClass.SchedulerClass.TypeEnum.EveryXHours
+                            e.CellElement.Text = GetText("Every", -1) & " " & sch.EveryHours & " " & GetText("Hours", -1)
+                        Case SettingsClass.SchedulerClass.TypeEnum.EveryXDays
+                            e.CellElement.Text = GetText("Every", -1) & " " & sch.EveryDays & " " & GetText("Days", -1)
+                    End Select
+                End If
+            End If
+            If e.CellElement.ColumnIndex = 3 Then
+                Dim sch As SettingsClass.SchedulerClass = e.Row.DataBoundItem
+                If sch IsNot Nothing Then
+                    ' Selected or current rows use white text to stay readable on the selection
+                    ' highlight. Other rows use gray labels with black values.
+                    If e.Row.IsSelected OrElse e.Row.IsCurrent Then
+                        ' The "<html>" prefix makes the grid render the color tags and line breaks
+                        ' as markup.
+                        e.CellElement.Text = "<html><color='white'>" & GetText("Message", -1) & ": " & sch.MessageName & vbNewLine & GetText("Recipients", -1) & ": " & sch.EmailListName & vbNewLine & GetText("Settings", -1) & ": " & sch.SettingsNames
+                    Else
+                        e.CellElement.Text = "<html><color='gray'>" & GetText("Message", -1) & ": <color='black'>" & sch.MessageName & vbNewLine & "<color='gray'>" & GetText("Recipients", -1) & ": <color='black'>" & sch.EmailListName & vbNewLine & "<color='gray'>" & GetText("Settings", -1) & ":<color='black'> " & sch.SettingsNames
+                    End If
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub btnEditSchedule_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEditSchedule.Click
+        EditSchedule(True)
+    End Sub
+
+    ''' <summary>
+    ''' FromMenu is True from the edit button and False from a double-click. Only the double-click
+    ''' jumps to the report of a completed schedule.
+    ''' </summary>
+    Private Sub EditSchedule(Optional ByVal FromMenu As Boolean = False)
+        If LWScheduler.SelectedRows.Count <> 0 Then
+            Dim sch As SettingsClass.SchedulerClass = LWScheduler.SelectedRows(0).DataBoundItem
+            Select Case sch.Status
+                Case SettingsClass.SchedulerClass.StatusEnum.Completed
+                    If Not FromMenu Then
+                        MainTab.SelectedPage = Me.pageReports
+                        For Each row As GridViewRowInfo In LWReports.Rows
+                            Dim rep As SettingsClass.ReportClass = row.DataBoundItem
+                            ' The ID check keeps an empty ReportIDs list, whose LastOrDefault is
+                            ' Nothing, from matching a report that has no ID.
+                            If rep.ID = sch.ReportIDs.LastOrDefault AndAlso rep.ID IsNot Nothing Then
+                                LWReports.ClearSelection()
+                                row.IsSelected = True
+                                row.IsCurrent = True
+                                Exit For
+                            End If
+                        Next
+                    Else
+                        MsgBox(GetText("TaskAlreadyCompleted", -1), MsgBoxStyle.Information)
+                    End If
+                Case SettingsClass.SchedulerClass.StatusEnum.Processing
+                    MsgBox(GetText("TaskInprogress", -1), MsgBoxStyle.Information)
+                Case SettingsClass.SchedulerClass.StatusEnum.Scheduled
+                    Try
+                        Using f As New FrmEditScheduler
+                            f.lblMessage.Text = sch.MessageName
+                            f.lblRecipients.Text = sch.EmailListName
+                            f.lblProfile.Text = sch.SettingsNames
+                            If sch.OnlyToNewRecipients Then
+                                f.RadLabel5.Text = GetText("Yes", -1)
+                            Else
+                                f.RadLabel5.Text = GetText("No", -1)
+                            End If
+                            ' Every type's fields are filled below, not just the active one, so
+                            ' switching type in the dialog shows the stored values.
+                            Select Case sch.Type
+                                Case SettingsClass.SchedulerClass.TypeEnum.EveryDayAt
+                                    f.radioEveryDay.IsChecked = True
+                                Case SettingsClass.SchedulerClass.TypeEnum.EveryXDays
+                                    f.radioEveryXDays.IsChecked = True
+                                Case SettingsClass.SchedulerClass.TypeEnum.EveryXHours
+                                    f.radioEveryXHours.IsChecked = True
+                                Case SettingsClass.SchedulerClass.TypeEnum.EveryXMinutes
+                                    f.radioEveryXMinutes.IsChecked = True
+                                Case SettingsClass.SchedulerClass.TypeEnum.Monthly
+                                    f.radioEveryMonth.IsChecked = True
+                                Case SettingsClass.SchedulerClass.TypeEnum.OnlyOnce
+                                    f.radioOnceOnly.IsChecked = True
+                                Case SettingsClass.SchedulerClass.TypeEnum.Weekly
+                                    f.radioEveryWeek.IsChecked = True
+                            End Select
+                            f.dtTime2.Value = sch.EveryDayAt_Time
+                            For Each item As RadListDataItem In f.cmbDayOfWeek.Items
+                                If item.Tag = sch.DayOfWeek Then
+                                    f.cmbDayOfWeek.SelectedItem = item
+                                    Exit For
+                                End If
+                            Next
+                            f.dtTime3.Value = sch.DayOfWeek_Time
+                            For Each item As RadListDataItem In f.cmbDayOfMonth.Items
+                                If item.Tag = sch.DayOfMonth Then
+                                    f.cmbDayOfMonth.SelectedItem = item
+                                End If
+                            Next
+                            f.dtTime4.Value = sch.DayOfMonth_Time
+                            f.txtXDays.Text = sch.EveryDays
+                            f.txtXHours.Text = sch.EveryHours
+                            f.txtXMinutes.Text = sch.EveryMinutes
+                            ' The date picker gets only the date part and the time picker the full
+                            ' value. They are recombined when the dialog is confirmed.
+                            f.dtDate.Value = New Date(sch.DateTime1.Year, sch.DateTime1.Month, sch.DateTime1.Day)
+                            f.dtTime.Value = New Date(sch.DateTime1.Year, sch.DateTime1.Month, sch.DateTime1.Day, sch.DateTime1.Hour, sch.DateTime1.Minute, sch.DateTime1.Second)
+                            If sch.ReportIDs IsNot Nothing Then
+                                Dim txt As String = ""
+                                For Each item As String In sch.ReportIDs
+                                    Dim Rp As SettingsClass.ReportClass = _Settings.Settings1.Reports.Find(Function(m) m.ID = item)
+                                    If Rp IsNot Nothing Then
+                                        txt &= "Start time: " & Rp.StartDateTime & ". End time: " & Rp.EndDateTime & ". Sent: " & Rp.SentNumString
+                                    End If
+                                Next
+                                f.txtReports.Text = txt
+                            End If
+                            If f.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                                ' Date comes from dtDate and time of day from dtTime, because each
+                                ' picker edits only one half.
+                                sch.DateTime1 = New Date(f.dtDate.Value.Year, f.dtDate.Value.Month, f.dtDate.Value.Day, f.dtTime.Value.Hour, f.dtTime.Value.Minute, f.dtTime.Value.Second)
+                                f.ApplySchedulerToItem(sch)
+                                ' The grid is refreshed so the changed schedule text is shown.
+                                Me.RefreshScheduler()
+                            End If
+                        End Using
+                    Catch ex As Exception
+
+                    End Try
+            End Select
+        End If
+    End Sub
+
+
+    Private Sub LWScheduler_CellDoubleClick(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles LWScheduler.CellDoubleClick
+        EditSchedule()
+    End Sub
+
+    Private Sub btnRemoveSchedule_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRemoveSchedule.Click
+        If LWScheduler.SelectedRows.Count > 0 Then
+            ' The loop walks the grid's selected rows, not the settings list, so removing from the
+            ' list does not disturb the iteration.
+            For Each row In LWScheduler.SelectedRows
+                Dim sch As SettingsClass.SchedulerClass = row.DataBoundItem
+                If sch IsNot Nothing Then
+                    _Settings.Settings1.Scheduler.Remove(sch)
+                End If
+            Next
+            ' Refresh once after all removals, so the grid stops showing removed schedules.
+            RefreshScheduler()
+        End If
+    End Sub
+
+    Private Sub tmrScheduler_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrScheduler.Tick
+        For Each item As SettingsClass.SchedulerClass In _Settings.Settings1.Scheduler.Where(Function(m) m.Status = SettingsClass.SchedulerClass.StatusEnum.Scheduled)
+            Select Case item.Type
+                Case SettingsClass.SchedulerClass.TypeEnum.OnlyOnce
+                    If Now < item.DateTime1 Then Continue For
+
+                Case SettingsClass.SchedulerClass.TypeEnum.EveryDayAt
+                    ' The daily slot is open only from just after HH:MM:00 until one hour later,
+                    ' e.g. 09:30 fires between 09:30:00 and 10:30:00. A slot missed for the whole
+                    ' hour is skipped until the next day.
+                    Dim t As TimeSpan = TimeSpan.Parse(item.EveryDayAt_Time)
+                    If Now <= New Date(Now.Year, Now.Month, Now.Day, t.Hours, t.Minutes, 0) Then Continue For
+                    If Now >= New Date(Now.Year, Now.Month, Now.Day, t.Hours, t.Minutes, 0).AddHours(1) Then Continue For
+                    ' A run already recorded at or after today's slot time blocks a second start
+                    ' within the same one-hour window.
+                    If item.LastExecDateTime >= New Date(Now.Year, Now.Month, Now.Day, t.Hours, t.Minutes, 0) Then Continue For
+
+                Case SettingsClass.SchedulerClass.TypeEnum.Weekly
+                    Dim t As TimeSpan = TimeSpan.Parse(item.DayOfWeek_Time)
+                    ' The weekly check compares weekday, then uses the same one-hour window and
+                    ' already-ran rule as the daily type.
+                    If Now.DayOfWeek <> CType(item.DayOfWeek, DayOfWeek) Then Continue For
+                    If Now <= New Date(Now.Year, Now.Month, Now.Day, t.Hours, t.Minutes, 0) Then Continue For
+                    If Now >= New Date(Now.Year, Now.Month, Now.Day, t.Hours, t.Minutes, 0).AddHours(1) Then Continue For
+                    If item.LastExecDateTime >= New Date(Now.Year, Now.Month, Now.Day, t.Hours, t.Minutes, 0) Then Continue For
+
+                Case SettingsClass.SchedulerClass.TypeEnum.Monthly
+                    Dim t As TimeSpan = TimeSpan.Parse(item.DayOfMonth_Time)
+                    ' A DayOfMonth the current month lacks, such as 31 in April, never matches, so
+                    ' that month has no run.
+                    If Now.Day <> item.DayOfMonth Then Continue For
+                    If Now <= New Date(Now.Year, Now.Month, Now.Day, t.Hours, t.Minutes, 0) Then Continue For
+                    If Now >= New Date(Now.Year, Now.Month, Now.Day, t.Hours, t.Minutes, 0).AddHours(1) Then Continue For
+                    If item.LastExecDateTime >= New Date(Now.Year, Now.Month, Now.Day, t.Hours, t.Minutes, 0) Then Continue For
+
+                Case SettingsClass.SchedulerClass.TypeEnum.EveryXMinutes
+                    ' More than EveryMinutes must have passed since the last start, since equal is
+                    ' skipped. For example, with 10, a start at 12:00 fires again on the first
+                    ' tick after 12:10.
+                    If Now.Subtract(item.LastExecDateTime).TotalMinutes <= item.EveryMinutes Then Continue For
+                Case SettingsClass.SchedulerClass.TypeEnum.EveryXHours
+                    If Now.Subtract(item.LastExecDateTime).TotalHours <= item.EveryHours Then Continue For
+                Case SettingsClass.SchedulerClass.TypeEnum.EveryXDays
+                    If Now.Subtract(item.LastExecDateTime).TotalDays <= item.EveryDays Then Continue For
+                ' Unknown types never start.
+                Case Else
+                    Continue For
+            End Select
+            Console.WriteLine("Start task... " & item.ID)
+            ' Status and LastExecDateTime are set before the thread starts, so later ticks skip
+            ' this item while it is sending.
+            item.Status = SettingsClass.SchedulerClass.StatusEnum.Processing
+            item.LastExecDateTime = Now
+            RefreshScheduler()
+            Dim thrd As New Thread(AddressOf DoSend)
+            thrd.IsBackground = True
+            ' DoSend takes these five values as one Object array, so their order is positional.
+            thrd.Start(New Object() {item.MessageID, item.EmailListID, item.SettingsIDs, item.ID, item.OnlyToNewRecipients})
+        Next
+
+        'periodical sync unsubscribe
+        If _Settings.Settings1.SyncUnsubscribeDelay > 0 Then
+            ' An unset Date hashes to 0. Backdating it by the delay makes the interval count as
+            ' already elapsed, so the first sync is not held back a full delay.
+            If LastUnsubscribeSync.GetHashCode = 0 Then LastUnsubscribeSync = Now.AddMinutes(-_Settings.Settings1.SyncUnsubscribeDelay)
+            If Now.Subtract(LastUnsubscribeSync).TotalMinutes > _Settings.Settings1.SyncUnsubscribeDelay Then
+                _MainModule.Log.Write("SyncUnsubscibed by timer")
+                SyncUnsubscribed(False, False)
+            End If
+        End If
+
+        If _Settings.Settings1.SyncBouncesDelay > 0 Then
+            ' Same unset-date backdating as the unsubscribe sync.
+            If LastBounceSync.GetHashCode = 0 Then LastBounceSync = Now.AddMinutes(-_Settings.Settings1.SyncBouncesDelay)
+            If Now.Subtract(LastBounceSync).TotalMinutes > _Settings.Settings1.SyncBouncesDelay Then
+                _MainModule.Log.Write("SyncBounces by timer")
+                SyncBounces()
+            End If
+        End If
+
+    End Sub
+
+    Private Sub btnScheduleRefresh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnScheduleRefresh.Click
+        RefreshScheduler()
+    End Sub
+
+    ' #### Begin Tray ####
+
+    Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick, NotifyIcon1.MouseClick
+        ' The window is shown first and then given the state saved before it was hidden to the
+        ' tray.
+        Me.Visible = True
+        Me.WindowState = LastWindowState
+        NotifyIcon1.Visible = False
+        Me.Activate()
+    End Sub
+    ' #### End Tray ####
+
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+
+    Private Sub chkSMTPWithoutAuth_ToggleStateChanged(ByVal sender As Object, ByVal args As StateChangedEventArgs)
+    End Sub
+
+
+    Private Sub chkBounceManual_ToggleStateChanged(ByVal sender As Object, ByVal args As StateChangedEventArgs) Handles chkBounceManual.ToggleStateChanged, chkBounceAutomatic.ToggleStateChanged
+        ' Both radio buttons are handled here so either toggle updates the field. CheckState 1 is
+        ' Checked, so the address box is editable only in manual mode.
+        If chkBounceManual.CheckState = 1 Then
+            txtBounceEmail.Enabled = True
+        Else
+            txtBounceEmail.Enabled = False
+        End If
+    End Sub
+
+    Private Sub PreviewInOutlook_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PreviewInOutlook.Click, PreviewInOutlook2.Click
+        ' A fresh GUID in the file name keeps each preview separate from earlier ones that may
+        ' still be open in the mail client.
+        Dim path = GetAppDataPath() & "\tmp-preview_" & GetGUID() & ".eml"
+        SaveCurrentEml(path)
+        ' Process.Start opens the file with whatever program Windows associates with .eml.
+        Process.Start(path)
+    End Sub
+
+    Private Sub PreviewInBrowser_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PreviewInBrowser.Click, PreviewInBrowser2.Click
+        Dim html As String = Me.HTMLEdit.DocumentHTML
+        ' A missing document is treated as empty HTML before images are embedded.
+        If html Is Nothing Then html = ""
+        html = GetHTMLEmbededImages(html)
+        Dim plainText = txtPlainText.Text
+        Dim path = GeneratePreviewFile(chkPlainTextOnly.Checked, plainText, html, chkDisablePlainText.Checked)
+        Process.Start(path)
+    End Sub
+
+
+    Private Sub FrmMain_Closed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Closed
+    End Sub
+
+
+    ' #### Begin check message modifications & preview ####
+
+    Private Sub FrmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        ' Unsaved message edits are checked before the form closes.
+        CheckAndSaveCurrentMessage()
+    End Sub
+
+
+    Private Sub txtSubject_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+        ' Any edit to the message marks it unsaved for the check on closing.
+        _MainModule.currentmessageDontSaved = True
+    End Sub
+
+    Private Sub chkImportant_ToggleStateChanged(ByVal sender As Object, ByVal args As StateChangedEventArgs)
+        _MainModule.currentmessageDontSaved = True
+    End Sub
+
+    Private Sub chkReturnReceipt_ToggleStateChanged(ByVal sender As Object, ByVal args As StateChangedEventArgs)
+        _MainModule.currentmessageDontSaved = True
+    End Sub
+    ' #### End check message modifications ####
+
+
+    Private Sub HTMLEdit_Load(ByVal sender As Object, ByVal e As EventArgs) Handles HTMLEdit.Load
+
+    End Sub
+
+    Private Sub HTMLEdit_HTMLChanged(ByVal sender As Object, ByVal e As EventArgs) Handles HTMLEdit.HTMLChanged
+        _MainModule.currentmessageDontSaved = True
+    End Sub
+
+    Private Sub txtPlainText_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+        _MainModule.currentmessageDontSaved = True
+    End Sub
+
+    Private Sub btnEmailListSync_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEmailListSync.Click, btnSyncUnsubscribes.Click
+        SyncUnsubscribed(True, True)
+    End Sub
+
+    Private Sub SyncBounces()
+        ' Stamped before the run as well as after, so the timestamp is current even if the loop
+        ' throws.
+        LastBounceSync = Now
+        Try
+            If _Settings.Settings1.BounceProfiles IsNot Nothing Then
+                For Each item In _Settings.Settings1.BounceProfiles
+                    If item.AutoMode Then
+                        ' A failing profile is logged and the remaining profiles are still
+                        ' processed.
+                        Try
+                            _MainModule.Log.Write("Processing bounces, profile: " & item.Name)
+                            _Other.DoProcessBounces(item, True)
+                        Catch ex As Exception
+                            _MainModule.Log.Write(ex)
+                        End Try
+                    End If
+                Next
+            End If
+        Catch ex As Exception
+            _MainModule.Log.Write(ex)
+        End Try
+        ' Stamped again after the run, so the delay counts from when processing ended and a long
+        ' run does not trigger an immediate repeat.
+        LastBounceSync = Now
+    End Sub
+End Class

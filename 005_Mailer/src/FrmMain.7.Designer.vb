@@ -1,0 +1,53 @@
+Partial Class FrmMain
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents grpOtherSettings As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents grpEmails As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents TableLayoutPanel15 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents pageReports As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents TableLayoutPanel18 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents LWReports As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents Toolbar5 As Telerik.WinControls.UI.RadCommandBar
+    Friend WithEvents CommandBarRowElement6 As Telerik.WinControls.UI.CommandBarRowElement
+    Friend WithEvents CommandBarStripElement6 As Telerik.WinControls.UI.CommandBarStripElement
+    Friend WithEvents btnRemoveReport As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnSaveReport As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents btnReportsRefresh As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents cmbSendingSettingsChecked As Telerik.WinControls.UI.RadCheckedDropDownList
+    Friend WithEvents chkBatchMode As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents RadLabel4 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents CommandBarSeparator5 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents btnSpamCheck3 As Telerik.WinControls.UI.CommandBarDropDownButton
+    Friend WithEvents btnSpamAssassinCheck As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents btnMailTesterCheck As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents SplitPanel3 As Telerik.WinControls.UI.SplitPanel
+    Friend WithEvents CommandBarHostItem1 As Telerik.WinControls.UI.CommandBarHostItem
+    Friend WithEvents cmbMessageList As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cmbList2 As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents CommandBarHostItem2 As Telerik.WinControls.UI.CommandBarHostItem
+    Friend WithEvents cmbSMTPServers2 As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents CommandBarHostItem3 As Telerik.WinControls.UI.CommandBarHostItem
+    Friend WithEvents RadSplitContainer2 As Telerik.WinControls.UI.RadSplitContainer
+    Friend WithEvents SplitPanel4 As Telerik.WinControls.UI.SplitPanel
+    Friend WithEvents SplitPanel5 As Telerik.WinControls.UI.SplitPanel
+    Friend WithEvents pageScheduler As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents TableLayoutPanel22 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents LWScheduler As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents Toolbar6 As Telerik.WinControls.UI.RadCommandBar
+    Friend WithEvents CommandBarRowElement7 As Telerik.WinControls.UI.CommandBarRowElement
+    Friend WithEvents CommandBarStripElement7 As Telerik.WinControls.UI.CommandBarStripElement
+    Friend WithEvents btnEditSchedule As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnRemoveSchedule As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnSchedule As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadGroupBox2 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents TableLayoutPanel31 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tmrScheduler As System.Windows.Forms.Timer
+    Friend WithEvents btnScheduleRefresh As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents HTMLEdit As Zoople.HTMLEditControl
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents btnSubjectVariables As Telerik.WinControls.UI.RadDropDownButton
+    Friend WithEvents btnChooseSMTP As Telerik.WinControls.UI.RadDropDownButton
+End Class

@@ -1,0 +1,56 @@
+Partial Class FrmMain
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents TableLayoutPanel28 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents RadGroupBox3 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents TableLayoutPanel32 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel33 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents chkBounceManual As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents chkBounceAutomatic As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents pageProgramSettings As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents TableLayoutPanel34 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents RadGroupBox4 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents TableLayoutPanel35 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel36 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents RadLabel22 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents lblLic As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents lblAccount As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents TableLayoutPanel37 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents RadLabel28 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel30 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents btnMessagePreview4 As Telerik.WinControls.UI.CommandBarDropDownButton
+    Friend WithEvents PreviewInBrowser As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents PreviewInOutlook As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents CommandBarRowElement8 As Telerik.WinControls.UI.CommandBarRowElement
+    Friend WithEvents CommandBarStripElement8 As Telerik.WinControls.UI.CommandBarStripElement
+    Friend WithEvents CommandBarDropDownButton2 As Telerik.WinControls.UI.CommandBarDropDownButton
+    Friend WithEvents CommandBarDropDownButton1 As Telerik.WinControls.UI.CommandBarDropDownButton
+    Friend WithEvents CommandBarDropDownButton3 As Telerik.WinControls.UI.CommandBarDropDownButton
+    Friend WithEvents CommandBarSeparator6 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents CommandBarButton1 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarButton2 As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents PreviewInBrowser2 As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents PreviewInOutlook2 As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents btnEmailListUnsubscribed As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents btnEmailListSync As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator7 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents menuLWList As Telerik.WinControls.UI.RadContextMenu
+    Friend WithEvents menuListAdd As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuSeparatorItem2 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Friend WithEvents menuListCopy As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuSeparatorItem1 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Friend WithEvents menuListSubscribe As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuListUNsubscribe As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuListActivate As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents menuListDeactivate As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuSeparatorItem3 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Friend WithEvents menuListRemove As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents chkListHeaders As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkPrecedenceBulk As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents btnProcessBounces As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator8 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents TableLayoutPanel38 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents btnProcessBounces2 As Telerik.WinControls.UI.RadButton
+End Class

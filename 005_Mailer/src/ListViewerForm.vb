@@ -1,0 +1,5 @@
+Imports common
+
+Partial Public Class ListViewerForm
+
+End Class

@@ -1,0 +1,6 @@
+Imports common
+Imports Telerik.WinControls
+
+Partial Public Class MoveMessagesForm
+
+End Class

@@ -1,0 +1,26 @@
+Imports Telerik.WinControls.UI
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class PasswordGeneratorForm
+    Inherits Telerik.WinControls.UI.RadForm
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents btnOK As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnCancel As Telerik.WinControls.UI.RadButton
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents ToValue As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents FromValue As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents chkNumbers As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkBig As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkSmall As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents RadLabel3 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents chkOthers As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents txtOthers As Telerik.WinControls.UI.RadTextBox
+End Class

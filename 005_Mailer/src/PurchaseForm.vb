@@ -1,0 +1,5 @@
+Imports common
+
+Partial Public Class PurchaseForm
+
+End Class

@@ -1,0 +1,6 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class ScheduleForm
+    Inherits Telerik.WinControls.UI.RadForm
+
+    'Required by the Windows Form Designer
+End Class

@@ -1,0 +1,10 @@
+Imports Telerik.WinControls
+
+Public Class ScheduleForm
+
+    ''' <summary>
+    ''' Shared, so every open ScheduleForm uses this one field.
+    ''' </summary>
+    Private Shared radioGroup As RadioButtonGroup
+
+End Class

@@ -1,0 +1,7 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class SpamCheckForm
+    Inherits Telerik.WinControls.UI.RadForm
+
+    'Required by the Windows Form Designer
+
+End Class
