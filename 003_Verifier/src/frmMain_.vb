@@ -420,7 +420,7 @@ Partial Public Class FrmMain
 
 
         'chekiraj licencu
-        Dim BasicOrBetter As Boolean = _Settings.Settings1.LicensesThisPC.Where(Function(m As AccountReplyClass.LicenseClass) m.Type = AccountReplyClass.LicenseTypeEnum.Basic OrElse m.Type = AccountReplyClass.LicenseTypeEnum.Premium).Count <> 0
+        Dim BasicOrBetter As Boolean = _Settings.Settings1.LicensesThisPC.Where(Function(m As AccountReplyClass.LicenseClass) m.Type = AccountReplyClass.LicenseTypeEnum.EmailVerifierSingleComputer OrElse m.Type = AccountReplyClass.LicenseTypeEnum.EmailVerifierSingleServer).Count <> 0
         If Not BasicOrBetter Then
             Using k As New FrmPurchase
 
@@ -603,7 +603,7 @@ Partial Public Class FrmMain
                         ' Stats are sent for every export mode, even while a CSV or Excel task may
                         ' still be running. The count sent is all items, not only the exported
                         ' ones, and any failure is ignored.
-                        SendStats(_Settings.Settings1.Login, _Settings.Settings1.Password, Log, StatsTypeEnum.Export, ValidatorData.Items.Count, "")
+                        SendStats(_Settings.Settings1.Login, _Settings.Settings1.Password, Log, StatsTypeEnum.EmailsVerifiedAndExported, ValidatorData.Items.Count, "")
                     Catch ex As Exception
                     End Try
 

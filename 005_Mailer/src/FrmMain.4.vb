@@ -376,7 +376,7 @@ Partial Public Class FrmMain
         Try
             ' The first Lifetime or Basic license found is shown; other license types fall through
             ' to the demo text.
-            Dim l = Settings1.LicensesThisPC.Find(Function(m) m.Type = AccountReplyClass.LicenseTypeEnum.Lifetime Or m.Type = AccountReplyClass.LicenseTypeEnum.Basic)
+            Dim l = Settings1.LicensesThisPC.Find(Function(m) m.Type = AccountReplyClass.LicenseTypeEnum.EmailSenderSingleServer Or m.Type = AccountReplyClass.LicenseTypeEnum.EmailSenderSingleComputer)
             If l IsNot Nothing Then
                 LicText = _Lic_.GetLicenseName(l.Type) + " " + GetText("Until", -1) + " " + l.ExpireDate
             Else

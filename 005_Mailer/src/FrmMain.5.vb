@@ -179,7 +179,7 @@ Partial Public Class FrmMain
             Report.EndDateTime = Now
 
             Try
-                common.Module1.SendStats(Settings1.Login, Settings1.Password, Log, common.StatsTypeEnum.Mailing, Report.TotalNum, "")
+                common.Module1.SendStats(Settings1.Login, Settings1.Password, Log, common.StatsTypeEnum.EmailsSent, Report.TotalNum, "")
             Catch ex As Exception
                 Log.Write(ex)
             End Try
@@ -242,7 +242,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Friend Function IsDemo() As Boolean
         Dim licenses = From m In Settings1.LicensesThisPC
-                       Where m.Type = common.AccountReplyClass.LicenseTypeEnum.Standard OrElse m.Type = common.AccountReplyClass.LicenseTypeEnum.StandardV7
+                       Where m.Type = common.AccountReplyClass.LicenseTypeEnum.EmailSenderSingleComputer OrElse m.Type = common.AccountReplyClass.LicenseTypeEnum.EmailSenderSingleServer
 
         If licenses.Count = 0 Then
             Return True

@@ -544,7 +544,7 @@ Public Class frmProcessBounces
     End Sub
 
     Private Sub btnHelp_Click(sender As Object, e As EventArgs) Handles btnHelp.Click
-        GoManual(Module1.ManualPageEnum.ManageBounceBacks)
+        GoManual(Module1.ManualPageEnum.obrabotka_bounces__oshibok_otpravki_)
     End Sub
 
     Private Sub frmProcessBounces_Closed(sender As Object, e As EventArgs) Handles Me.Closed
