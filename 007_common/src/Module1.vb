@@ -414,7 +414,8 @@ Public Module Module1
     End Enum
 
 
-    Public SERVER_URL As String = "http://203.0.113.24/v7/api"
+    ' The environment variable ZALVENO_SERVER_URL, where set, points the requests at another server.
+    Public SERVER_URL As String = If(Environment.GetEnvironmentVariable("ZALVENO_SERVER_URL"), "http://203.0.113.24/v7/api")
 
     Public Function UniversalServerRequest(Log As MainLog, Controller As String, Headers As Dictionary(Of String, String), OutputType As String, Optional Input As Object = Nothing) As Object
         Dim fRes_str As String = ""

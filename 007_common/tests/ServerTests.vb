@@ -1,0 +1,75 @@
+Imports System.Net
+Imports System.Threading
+Imports Xunit
+Imports common
+
+''' <summary>
+''' Starts the vendor-server stand-in on a free loopback port and points common.SERVER_URL at it.
+''' </summary>
+Public Class VendorServerFixture
+    Implements IDisposable
+
+    Public ReadOnly Server As VendorServer.VendorServer
+
+    Public Sub New()
+        Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        Server = New VendorServer.VendorServer(port)
+        Server.Start()
+        SERVER_URL = Server.BaseUrl & "v7/api"
+    End Sub
+
+    Public Function Recorded() As String
+        Using c As New WebClient
+            Return c.DownloadString(Server.BaseUrl & "recorded")
+        End Using
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Server.Stop()
+    End Sub
+End Class
+
+Public Class ServerTests
+    Implements IClassFixture(Of VendorServerFixture)
+
+    Private ReadOnly F As VendorServerFixture
+    Private ReadOnly Log As New MainLog("server-tests.txt")
+
+    Public Sub New(f As VendorServerFixture)
+        Me.F = f
+    End Sub
+
+    <Fact>
+    Public Sub SendStatsReachesServer()
+        SendStats("bob", "pw", Log, StatsTypeEnum.EmailsVerifiedAndExported, 5)
+        Dim deadline = Now.AddSeconds(20)
+        While Not F.Recorded().Contains("/v7/api/Account/SendStats UserName=bob StatsType=4 Value1=5") AndAlso Now < deadline
+            Thread.Sleep(100)
+        End While
+        Assert.Contains("/v7/api/Account/SendStats UserName=bob StatsType=4 Value1=5", F.Recorded())
+    End Sub
+
+    <Fact>
+    Public Sub MailerSettingsAndUnsubscribeSyncAreRead()
+        Dim h As New Dictionary(Of String, String) From {{"UserName", "ann"}, {"Password", "pw"}}
+        Dim s As MailerSettingsClass = UniversalServerRequest(Log, "Account/GetMailerSettings", h, "MailerSettingsClass")
+        Assert.Equal(F.Server.BaseUrl & "unsubscribe/" & s.APIKey, s.UnsubscribeURL)
+
+        Using c As New WebClient
+            c.DownloadString(s.UnsubscribeURL & "?email=x@example.test&list=7&report=r1")
+        End Using
+        Dim items As List(Of UnsubscribeRequestClass) = UniversalServerRequest(Log, "Account/GetUnsubscribeRequests",
+            New Dictionary(Of String, String) From {{"APIKey", s.APIKey}}, "List (Of UnsubscribeRequestClass)")
+        Assert.Equal("x@example.test 7 r1 ByListID", String.Join(" ", items.Select(Function(i) i.Email & " " & i.ListID & " " & i.ReportID & " " & i.Type.ToString())))
+    End Sub
+
+    <Fact>
+    Public Sub LicenceRequestIsRefused()
+        Dim h As New Dictionary(Of String, String) From {{"UserName", "bob"}, {"Password", "pw"}}
+        Assert.Null(UniversalServerRequest(Log, "Account/GetLicenses", h, "List (Of LicenseClass)"))
+        Assert.Contains("/v7/api/Account/GetLicenses UserName=bob", F.Recorded())
+    End Sub
+End Class
