@@ -161,6 +161,7 @@ Public Module Module1
                 End If
             Else
                 prefix = "Gb"
+                TheSize = TheSize / 1000000000
             End If
         End If
         Return TheSize & " " & prefix
