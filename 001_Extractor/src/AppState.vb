@@ -33,7 +33,7 @@ Module AppState
     Friend _retryCount As Integer
     Friend _statusColor As Color
     Public _mainLog As common.MainLog
-    Public _settings As AppSettings
+    Public _settings As ExtractorSettingsClass
     Public _project As ProjectClass
     Public _isStopRequested As Boolean
     Public _threads As ThreadsV2Class

@@ -32,3 +32,6 @@ Friend Class DDG_Item
     Private _s_ As Integer
     Private _dc_ As Integer
 End Class
+
+Public Class KeywordSuggestionResultClass
+End Class
