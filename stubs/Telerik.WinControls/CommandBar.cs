@@ -1,0 +1,150 @@
+// Stand-in for Telerik UI for WinForms: RadCommandBar, a tool strip showing the items of its rows and strips.
+using System;
+using System.Collections.Generic;
+using System.Collections.ObjectModel;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Telerik.WinControls.UI
+{
+    /// <summary>A list that tells its owner when it changes.</summary>
+    public partial class NotifyingCollection<T> : Collection<T>
+    {
+        private readonly Action changed;
+
+        internal NotifyingCollection(Action changed) { this.changed = changed; }
+
+        public void AddRange(IEnumerable<T> items)
+        {
+            foreach (var item in items) Items.Add(item);
+            changed();
+        }
+
+        protected override void InsertItem(int index, T item) { base.InsertItem(index, item); changed(); }
+        protected override void RemoveItem(int index) { base.RemoveItem(index); changed(); }
+        protected override void SetItem(int index, T item) { base.SetItem(index, item); changed(); }
+        protected override void ClearItems() { base.ClearItems(); changed(); }
+    }
+
+    public partial class RadCommandBar : ToolStrip, ISupportInitialize
+    {
+        public RadCommandBar()
+        {
+            Rows = new NotifyingCollection<CommandBarRowElement>(Rebuild);
+            GripStyle = ToolStripGripStyle.Hidden;
+        }
+
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public NotifyingCollection<CommandBarRowElement> Rows { get; private set; }
+        public void BeginInit() { }
+        public void EndInit() { }
+
+        /// <summary>Shows every item of every strip, in order, with a separator between strips.</summary>
+        internal void Rebuild()
+        {
+            SuspendLayout();
+            Items.Clear();
+            foreach (var row in Rows)
+            {
+                row.Bar = this;
+                foreach (var strip in row.Strips)
+                {
+                    strip.Bar = this;
+                    if (Items.Count > 0) Items.Add(new ToolStripSeparator());
+                    foreach (var item in strip.Items) Items.Add(item.StripItem);
+                }
+            }
+            ResumeLayout();
+        }
+    }
+
+    public partial class CommandBarRowElement : RadElement
+    {
+        public CommandBarRowElement()
+        {
+            Strips = new NotifyingCollection<CommandBarStripElement>(() => Bar?.Rebuild());
+        }
+
+        internal RadCommandBar Bar { get; set; }
+        public NotifyingCollection<CommandBarStripElement> Strips { get; private set; }
+    }
+
+    public partial class CommandBarStripElement : RadElement
+    {
+        public CommandBarStripElement()
+        {
+            Items = new NotifyingCollection<RadCommandBarBaseItem>(() => Bar?.Rebuild());
+        }
+
+        internal RadCommandBar Bar { get; set; }
+        public string DisplayName { get; set; }
+        public NotifyingCollection<RadCommandBarBaseItem> Items { get; private set; }
+        public RadElement Grip { get; } = new RadElement();
+        public RadElement OverflowButton { get; } = new RadElement();
+    }
+
+    public partial class RadCommandBarBaseItem : RadItem
+    {
+        public string DisplayName { get; set; }
+    }
+
+    public partial class CommandBarButton : RadCommandBarBaseItem
+    {
+    }
+
+    public partial class CommandBarToggleButton : RadCommandBarBaseItem
+    {
+    }
+
+    public partial class CommandBarDropDownButton : RadCommandBarBaseItem
+    {
+    }
+
+    public partial class CommandBarLabel : RadCommandBarBaseItem
+    {
+    }
+
+    public partial class CommandBarSeparator : RadCommandBarBaseItem
+    {
+        private readonly ToolStripSeparator separator = new ToolStripSeparator();
+
+        internal override ToolStripItem StripItem { get { return separator; } }
+    }
+
+    /// <summary>Hosts a control in the bar.</summary>
+    public partial class CommandBarHostItem : RadCommandBarBaseItem
+    {
+        private ToolStripControlHost host;
+        private Control hostedControl;
+
+        public Control HostedControl
+        {
+            get { return hostedControl; }
+            set { hostedControl = value; host = null; }
+        }
+
+        internal override ToolStripItem StripItem
+        {
+            get
+            {
+                if (hostedControl == null) return this;
+                return host ?? (host = new ToolStripControlHost(hostedControl));
+            }
+        }
+    }
+
+    public partial class CommandBarTextBox : RadCommandBarBaseItem
+    {
+        private readonly ToolStripTextBox box = new ToolStripTextBox();
+
+        public override string Text
+        {
+            get { return box.Text; }
+            set { box.Text = value; }
+        }
+
+        internal override ToolStripItem StripItem { get { return box; } }
+    }
+}

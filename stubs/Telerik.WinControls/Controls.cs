@@ -1,0 +1,276 @@
+// Stand-in for Telerik UI for WinForms: the Rad controls, each a plain WinForms control.
+using System;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+using Telerik.WinControls.Enumerations;
+
+namespace Telerik.WinControls.UI
+{
+    public partial class RadForm : Form, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public RadFormBehavior FormBehavior { get; set; }
+
+        /// <summary>Raised when the designer code ends its set-up of the form.</summary>
+        public event EventHandler Initialized;
+
+        public void BeginInit() { }
+
+        public void EndInit()
+        {
+            Initialized?.Invoke(this, EventArgs.Empty);
+        }
+    }
+
+    public partial class RadButton : Button, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class RadTextBox : TextBox, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public string NullText { get; set; }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class RadLabel : Label, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class StateChangedEventArgs : EventArgs
+    {
+        public StateChangedEventArgs(ToggleState toggleState) { ToggleState = toggleState; }
+        public ToggleState ToggleState { get; private set; }
+    }
+
+    public delegate void StateChangedEventHandler(object sender, StateChangedEventArgs args);
+
+    /// <summary>A check box whose check state is also its ToggleState.</summary>
+    public partial class RadCheckBox : CheckBox, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+
+        public event StateChangedEventHandler ToggleStateChanged;
+
+        public ToggleState ToggleState
+        {
+            get
+            {
+                switch (CheckState)
+                {
+                    case CheckState.Checked: return ToggleState.On;
+                    case CheckState.Indeterminate: return ToggleState.Indeterminate;
+                    default: return ToggleState.Off;
+                }
+            }
+            set
+            {
+                CheckState = value == ToggleState.On ? CheckState.Checked
+                    : value == ToggleState.Indeterminate ? CheckState.Indeterminate : CheckState.Unchecked;
+            }
+        }
+
+        protected override void OnCheckStateChanged(EventArgs e)
+        {
+            base.OnCheckStateChanged(e);
+            ToggleStateChanged?.Invoke(this, new StateChangedEventArgs(ToggleState));
+        }
+    }
+
+    public partial class RadRadioButton : RadioButton, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+
+        public event StateChangedEventHandler ToggleStateChanged;
+
+        public ToggleState ToggleState
+        {
+            get { return Checked ? ToggleState.On : ToggleState.Off; }
+            set { Checked = value == ToggleState.On; }
+        }
+
+        protected override void OnCheckedChanged(EventArgs e)
+        {
+            base.OnCheckedChanged(e);
+            ToggleStateChanged?.Invoke(this, new StateChangedEventArgs(ToggleState));
+        }
+    }
+
+    public partial class RadGroupBox : GroupBox, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public string HeaderText { get { return Text; } set { Text = value; } }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class RadPanel : Panel, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class RadSpinEditor : NumericUpDown
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+    }
+
+    public partial class RadDateTimePicker : DateTimePicker, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class RadPictureBox : PictureBox
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+    }
+
+    public partial class RadProgressBar : ProgressBar, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public int Value1 { get { return Value; } set { Value = value; } }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class RadPageView : TabControl, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class RadPageViewPage : TabPage
+    {
+        public SizeF ItemSize { get; set; }
+    }
+
+    public partial class RadSplitContainer : Panel, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class SplitPanel : Panel, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class RadMenu : MenuStrip, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class RadMenuItem : RadItem
+    {
+        public RadMenuItem() { }
+        public RadMenuItem(string text) { Text = text; }
+    }
+
+    public partial class RadMenuSeparatorItem : RadItem
+    {
+    }
+
+    public partial class RadContextMenu : ContextMenuStrip
+    {
+        public RadContextMenu() { }
+        public RadContextMenu(IContainer container) : base(container) { }
+        public string ThemeName { get; set; }
+    }
+
+    public partial class RadStatusStrip : StatusStrip, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+        public void SetSpring(ToolStripItem item, bool spring) { }
+    }
+
+    public partial class RadLabelElement : RadItem
+    {
+    }
+
+    public partial class RadButtonElement : RadItem
+    {
+    }
+
+    public partial class RadDropDownButton : Button, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class RadWaitingBar : ProgressBar, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class RadWaitingBarElement : RadElement { }
+    public partial class WaitingBarContentElement : RadElement { }
+    public partial class WaitingBarSeparatorElement : RadElement { }
+    public partial class WaitingBarIndicatorElement : RadElement { }
+    public partial class RotatingRingsWaitingBarIndicatorElement : WaitingBarIndicatorElement { }
+    public partial class FadingRingWaitingBarIndicatorElement : WaitingBarIndicatorElement { }
+    public partial class RadPageViewStripElement : RadElement { }
+
+    [Flags]
+    public enum StripViewButtons { None = 0, All = -1 }
+    public enum PageViewMode { Strip, Stack, Outlook, ExplorerBar, Backstage }
+
+    public partial class RadTreeView : TreeView, ISupportInitialize
+    {
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public partial class RadReminder : Component
+    {
+        public RadReminder() { }
+        public RadReminder(IContainer container) { container?.Add(this); }
+    }
+
+}

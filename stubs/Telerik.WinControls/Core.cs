@@ -1,0 +1,118 @@
+// Stand-in for Telerik UI for WinForms: base element/item classes, enums and the message box.
+using System;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Telerik.WinControls
+{
+    public enum ElementVisibility { Visible, Hidden, Collapsed }
+    public enum RadDropDownStyle { DropDown, DropDownList }
+    public enum RadAutoSizeMode { Auto, FitToAvailableSize, WrapAroundChildren }
+    public enum RadFormBehavior { Default, ChromeApplication }
+
+    /// <summary>A visual part of a control: holds the settings the designers make, and its child parts.</summary>
+    public partial class RadElement
+    {
+        private readonly List<RadElement> children = new List<RadElement>();
+
+        public string Name { get; set; }
+        public virtual string Text { get; set; }
+        public ElementVisibility Visibility { get; set; }
+        public Size MinSize { get; set; }
+        public Size MaxSize { get; set; }
+        public Padding Padding { get; set; }
+        public Padding Margin { get; set; }
+        public Color BackColor { get; set; }
+        public Color ForeColor { get; set; }
+        public Font Font { get; set; }
+        public bool Enabled { get; set; } = true;
+        public bool AutoSize { get; set; }
+        public bool DrawFill { get; set; }
+        public bool DrawBorder { get; set; }
+        public object Tag { get; set; }
+
+        public IList<RadElement> Children { get { return children; } }
+
+        public RadElement GetChildAt(int index)
+        {
+            return children[index];
+        }
+    }
+
+    /// <summary>An item of a menu, status strip or command bar: a tool strip menu item.</summary>
+    public partial class RadItem : ToolStripMenuItem
+    {
+        public ToolStripItemCollection Items { get { return DropDownItems; } }
+
+        public ElementVisibility Visibility
+        {
+            get { return Available ? ElementVisibility.Visible : ElementVisibility.Collapsed; }
+            set { Available = value == ElementVisibility.Visible; }
+        }
+
+        public Size MinSize { get; set; }
+        public bool DrawText { get; set; } = true;
+        public bool DrawFill { get; set; }
+        public bool DrawBorder { get; set; }
+        public bool TextWrap { get; set; }
+
+        /// <summary>What a strip shows for this item; itself unless a subclass hosts a control.</summary>
+        internal virtual ToolStripItem StripItem { get { return this; } }
+    }
+
+    /// <summary>The settings of a control's root part.</summary>
+    public partial class RootRadElement : RadElement
+    {
+    }
+
+    public static partial class RadMessageBox
+    {
+        public static DialogResult Show(string text)
+        {
+            return MessageBox.Show(text);
+        }
+
+        public static DialogResult Show(string text, string caption)
+        {
+            return MessageBox.Show(text, caption);
+        }
+
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons)
+        {
+            return MessageBox.Show(text, caption, buttons);
+        }
+
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, RadMessageIcon icon)
+        {
+            return MessageBox.Show(text, caption, buttons, ToIcon(icon));
+        }
+
+        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, RadMessageIcon icon)
+        {
+            return MessageBox.Show(owner, text, caption, buttons, ToIcon(icon));
+        }
+
+        private static MessageBoxIcon ToIcon(RadMessageIcon icon)
+        {
+            switch (icon)
+            {
+                case RadMessageIcon.Info: return MessageBoxIcon.Information;
+                case RadMessageIcon.Question: return MessageBoxIcon.Question;
+                case RadMessageIcon.Exclamation: return MessageBoxIcon.Exclamation;
+                case RadMessageIcon.Error: return MessageBoxIcon.Error;
+                default: return MessageBoxIcon.None;
+            }
+        }
+    }
+
+    public enum RadMessageIcon { None, Info, Question, Exclamation, Error }
+}
+
+namespace Telerik.WinControls.Enumerations
+{
+    public enum ToggleState { Off, On, Indeterminate }
+    public enum WaitingBarStyles { Indeterminate, Throbber, Dash, LineRing, SegmentedRing, RotatingRings, FadingRing }
+    public enum ImageScaling { None, SizeToFit }
+}

@@ -1,0 +1,192 @@
+// Stand-in for Telerik UI for WinForms: RadDropDownList, a combo box of RadListDataItem.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Windows.Forms;
+using Telerik.WinControls.UI.Data;
+
+namespace Telerik.WinControls.UI.Data
+{
+    public partial class PositionChangedEventArgs : EventArgs
+    {
+        public PositionChangedEventArgs(int position) { Position = position; }
+        public int Position { get; private set; }
+    }
+
+    public delegate void PositionChangedEventHandler(object sender, PositionChangedEventArgs e);
+}
+
+namespace Telerik.WinControls.UI
+{
+    /// <summary>One entry of a drop-down list: its text, value and, when bound, the data object.</summary>
+    public partial class RadListDataItem
+    {
+        private object value;
+
+        public RadListDataItem() { }
+        public RadListDataItem(string text) { Text = text; }
+        public RadListDataItem(string text, object value) { Text = text; this.value = value; }
+
+        public string Text { get; set; }
+        public object Value { get { return value ?? Text; } set { this.value = value; } }
+        public object DataBoundItem { get; internal set; }
+        public object Tag { get; set; }
+
+        public override string ToString() { return Text; }
+    }
+
+    /// <summary>The items of a RadDropDownList, kept in the combo box's own list.</summary>
+    public partial class RadListDataItemCollection : IEnumerable<RadListDataItem>
+    {
+        private readonly RadDropDownList owner;
+
+        internal RadListDataItemCollection(RadDropDownList owner) { this.owner = owner; }
+
+        private ComboBox.ObjectCollection Inner { get { return owner.BaseItems; } }
+
+        public int Count { get { return Inner.Count; } }
+
+        public RadListDataItem this[int index] { get { return owner.Wrap(Inner[index]); } }
+
+        public RadListDataItem Add(string text)
+        {
+            var item = new RadListDataItem(text);
+            Inner.Add(item);
+            return item;
+        }
+
+        public void Add(RadListDataItem item) { Inner.Add(item); }
+
+        public void AddRange(IEnumerable<RadListDataItem> items)
+        {
+            foreach (var item in items) Inner.Add(item);
+        }
+
+        public void Clear() { Inner.Clear(); }
+        public void Remove(RadListDataItem item) { Inner.Remove(item); }
+        public void RemoveAt(int index) { Inner.RemoveAt(index); }
+        public void Insert(int index, RadListDataItem item) { Inner.Insert(index, item); }
+
+        public int IndexOf(RadListDataItem item)
+        {
+            for (int i = 0; i < Count; i++)
+                if (ReferenceEquals(this[i], item)) return i;
+            return -1;
+        }
+
+        public IEnumerator<RadListDataItem> GetEnumerator()
+        {
+            for (int i = 0; i < Count; i++) yield return this[i];
+        }
+
+        IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
+    }
+
+    /// <summary>A combo box whose entries are RadListDataItems (bound data objects are wrapped on reading).</summary>
+    public partial class RadDropDownList : ComboBox, ISupportInitialize
+    {
+        private readonly Dictionary<object, RadListDataItem> wrappers = new Dictionary<object, RadListDataItem>();
+        private readonly RadDropDownListElement element = new RadDropDownListElement();
+
+        public RadDropDownList()
+        {
+            base.DropDownStyle = ComboBoxStyle.DropDown;
+            Items = new RadListDataItemCollection(this);
+            element.Owner = this;
+        }
+
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public bool DropDownAnimationEnabled { get; set; }
+        public void BeginInit() { }
+        public void EndInit() { }
+
+        internal ComboBox.ObjectCollection BaseItems { get { return base.Items; } }
+
+        public new RadListDataItemCollection Items { get; private set; }
+
+        public RadDropDownListElement DropDownListElement { get { return element; } }
+
+        public RadElement GetChildAt(int index)
+        {
+            if (index != 0) throw new ArgumentOutOfRangeException(nameof(index));
+            return element;
+        }
+
+        public new RadDropDownStyle DropDownStyle
+        {
+            get { return base.DropDownStyle == ComboBoxStyle.DropDownList ? RadDropDownStyle.DropDownList : RadDropDownStyle.DropDown; }
+            set { base.DropDownStyle = value == RadDropDownStyle.DropDownList ? ComboBoxStyle.DropDownList : ComboBoxStyle.DropDown; }
+        }
+
+        public new RadListDataItem SelectedItem
+        {
+            get { return SelectedIndex < 0 ? null : Items[SelectedIndex]; }
+            set { SelectedIndex = value == null ? -1 : Items.IndexOf(value); }
+        }
+
+        public new object SelectedValue
+        {
+            get
+            {
+                if (DataSource != null) return base.SelectedValue;
+                return SelectedItem?.Value;
+            }
+            set
+            {
+                if (DataSource != null) { base.SelectedValue = value; return; }
+                for (int i = 0; i < Items.Count; i++)
+                {
+                    if (Equals(Items[i].Value, value)) { SelectedIndex = i; return; }
+                }
+                SelectedIndex = -1;
+            }
+        }
+
+        public new event PositionChangedEventHandler SelectedIndexChanged;
+        public event CancelEventHandler PopupOpening;
+
+        protected override void OnDropDown(EventArgs e)
+        {
+            base.OnDropDown(e);
+            PopupOpening?.Invoke(this, new CancelEventArgs());
+        }
+
+        protected override void OnSelectedIndexChanged(EventArgs e)
+        {
+            base.OnSelectedIndexChanged(e);
+            SelectedIndexChanged?.Invoke(this, new PositionChangedEventArgs(SelectedIndex));
+        }
+
+        /// <summary>The item for an entry of the combo box's list: itself, or a wrapper for a bound object.</summary>
+        internal RadListDataItem Wrap(object entry)
+        {
+            var item = entry as RadListDataItem;
+            if (item != null) return item;
+            if (!wrappers.TryGetValue(entry, out item))
+            {
+                item = new RadListDataItem(GetItemText(entry), FilterItemOnProperty(entry, ValueMember)) { DataBoundItem = entry };
+                wrappers[entry] = item;
+            }
+            return item;
+        }
+
+        protected override void OnDataSourceChanged(EventArgs e)
+        {
+            wrappers.Clear();
+            base.OnDataSourceChanged(e);
+        }
+    }
+
+    public partial class RadDropDownListElement : RadElement
+    {
+        internal RadDropDownList Owner { get; set; }
+
+        public RadDropDownStyle DropDownStyle
+        {
+            get { return Owner == null ? RadDropDownStyle.DropDown : Owner.DropDownStyle; }
+            set { if (Owner != null) Owner.DropDownStyle = value; }
+        }
+    }
+}

@@ -1,0 +1,141 @@
+// Stand-in for Telerik UI for WinForms: RadListView and RadCheckedListBox (a WinForms ListView of
+// ListViewDataItem), and RadCheckedDropDownList.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Windows.Forms;
+using Telerik.WinControls.Enumerations;
+
+namespace Telerik.WinControls.UI
+{
+    /// <summary>One entry of a list view: text, check state and data, shown by a WinForms ListViewItem.</summary>
+    public partial class ListViewDataItem
+    {
+        internal readonly ListViewItem Host = new ListViewItem();
+        private object value;
+
+        public ListViewDataItem() { Host.Tag = this; }
+        public ListViewDataItem(string text) : this() { Text = text; }
+        public ListViewDataItem(object value) : this() { this.value = value; Text = Convert.ToString(value); }
+
+        public string Text { get { return Host.Text; } set { Host.Text = value; } }
+        public object Value { get { return value ?? Text; } set { this.value = value; } }
+        public object Tag { get; set; }
+        public object DataBoundItem { get; internal set; }
+
+        public ToggleState CheckState
+        {
+            get { return Host.Checked ? ToggleState.On : ToggleState.Off; }
+            set { Host.Checked = value == ToggleState.On; }
+        }
+
+        public bool Checked { get { return Host.Checked; } set { Host.Checked = value; } }
+        public bool Selected { get { return Host.Selected; } set { Host.Selected = value; } }
+    }
+
+    public partial class ListViewDataItemCollection : IEnumerable<ListViewDataItem>
+    {
+        private readonly ListView owner;
+
+        internal ListViewDataItemCollection(ListView owner) { this.owner = owner; }
+
+        public int Count { get { return owner.Items.Count; } }
+        public ListViewDataItem this[int index] { get { return (ListViewDataItem)owner.Items[index].Tag; } }
+
+        public ListViewDataItem Add(string text)
+        {
+            var item = new ListViewDataItem(text);
+            Add(item);
+            return item;
+        }
+
+        public void Add(ListViewDataItem item) { owner.Items.Add(item.Host); }
+
+        public void AddRange(params ListViewDataItem[] items)
+        {
+            foreach (var item in items) Add(item);
+        }
+
+        public void Remove(ListViewDataItem item) { owner.Items.Remove(item.Host); }
+        public void RemoveAt(int index) { owner.Items.RemoveAt(index); }
+        public void Clear() { owner.Items.Clear(); }
+        public int IndexOf(ListViewDataItem item) { return owner.Items.IndexOf(item.Host); }
+
+        public IEnumerator<ListViewDataItem> GetEnumerator()
+        {
+            for (int i = 0; i < Count; i++) yield return this[i];
+        }
+
+        IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
+    }
+
+    public partial class ListViewItemEventArgs : EventArgs
+    {
+        public ListViewItemEventArgs(ListViewDataItem item) { Item = item; }
+        public ListViewDataItem Item { get; private set; }
+    }
+
+    public delegate void ListViewItemEventHandler(object sender, ListViewItemEventArgs e);
+
+    public partial class RadListView : ListView, ISupportInitialize
+    {
+        public RadListView()
+        {
+            View = View.List;
+            FullRowSelect = true;
+            HideSelection = false;
+            Items = new ListViewDataItemCollection(this);
+        }
+
+        public string ThemeName { get; set; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public new ListViewDataItemCollection Items { get; private set; }
+        public void BeginInit() { }
+        public void EndInit() { }
+
+        public event ListViewItemEventHandler ItemMouseDoubleClick;
+
+        protected override void OnMouseDoubleClick(MouseEventArgs e)
+        {
+            base.OnMouseDoubleClick(e);
+            var hit = GetItemAt(e.X, e.Y);
+            if (hit != null) ItemMouseDoubleClick?.Invoke(this, new ListViewItemEventArgs((ListViewDataItem)hit.Tag));
+        }
+    }
+
+    public partial class RadCheckedListBox : RadListView
+    {
+        public RadCheckedListBox()
+        {
+            CheckBoxes = true;
+        }
+    }
+
+    public partial class RadCheckedListDataItem : RadListDataItem
+    {
+        public RadCheckedListDataItem() { }
+        public RadCheckedListDataItem(string text) : base(text) { }
+        public RadCheckedListDataItem(string text, bool isChecked) : base(text) { Checked = isChecked; }
+
+        public bool Checked { get; set; }
+    }
+
+    public partial class RadCheckedListDataItemEventArgs : EventArgs
+    {
+        public RadCheckedListDataItemEventArgs(RadCheckedListDataItem item) { Item = item; }
+        public RadCheckedListDataItem Item { get; private set; }
+    }
+
+    public delegate void RadCheckedListDataItemEventHandler(object sender, RadCheckedListDataItemEventArgs e);
+
+    public partial class RadCheckedDropDownList : RadDropDownList
+    {
+        public event RadCheckedListDataItemEventHandler ItemCheckedChanged;
+
+        internal void OnItemCheckedChanged(RadCheckedListDataItem item)
+        {
+            ItemCheckedChanged?.Invoke(this, new RadCheckedListDataItemEventArgs(item));
+        }
+    }
+}
