@@ -82,6 +82,7 @@ Public Class ExtractorTests
     <Fact>
     Public Sub InputDialogMalformedShowsErrorAndSelectsText()
         Dim dlg = OpenInputDialog("someone@example")
+        dlg.txt1.Select(0, 0)
         Try
             Assert.Equal("Error", ClickClosingMessage(dlg, dlg.btnOK))
             Assert.False(dlg.IsDisposed)
