@@ -81,6 +81,8 @@ namespace Telerik.WinControls.UI
         internal RadCommandBar Bar { get; set; }
         public string DisplayName { get; set; }
         public NotifyingCollection<RadCommandBarBaseItem> Items { get; private set; }
+        public bool EnableDragging { get; set; }
+        public bool AutoToolTip { get; set; }
         public RadElement Grip { get; } = new RadElement();
         public RadElement OverflowButton { get; } = new RadElement();
     }
@@ -88,6 +90,8 @@ namespace Telerik.WinControls.UI
     public partial class RadCommandBarBaseItem : RadItem
     {
         public string DisplayName { get; set; }
+        public bool VisibleInOverflowMenu { get; set; }
+        public bool UseDefaultDisabledPaint { get; set; }
     }
 
     public partial class CommandBarButton : RadCommandBarBaseItem

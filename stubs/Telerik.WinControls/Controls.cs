@@ -27,6 +27,7 @@ namespace Telerik.WinControls.UI
     public partial class RadButton : Button, ISupportInitialize
     {
         public string ThemeName { get; set; }
+        public bool TextWrap { get; set; }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public void BeginInit() { }
         public void EndInit() { }
@@ -44,6 +45,7 @@ namespace Telerik.WinControls.UI
     public partial class RadLabel : Label, ISupportInitialize
     {
         public string ThemeName { get; set; }
+        public ContentAlignment TextAlignment { get { return TextAlign; } set { TextAlign = value; } }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public void BeginInit() { }
         public void EndInit() { }
@@ -107,6 +109,14 @@ namespace Telerik.WinControls.UI
             set { Checked = value == ToggleState.On; }
         }
 
+        public CheckState CheckState
+        {
+            get { return Checked ? CheckState.Checked : CheckState.Unchecked; }
+            set { Checked = value == CheckState.Checked; }
+        }
+
+        public bool IsChecked { get { return Checked; } set { Checked = value; } }
+
         protected override void OnCheckedChanged(EventArgs e)
         {
             base.OnCheckedChanged(e);
@@ -134,6 +144,7 @@ namespace Telerik.WinControls.UI
     public partial class RadSpinEditor : NumericUpDown
     {
         public string ThemeName { get; set; }
+        public decimal? NullableValue { get { return Value; } set { if (value.HasValue) Value = value.Value; } }
         public RootRadElement RootElement { get; } = new RootRadElement();
     }
 
@@ -160,34 +171,7 @@ namespace Telerik.WinControls.UI
         public void EndInit() { }
     }
 
-    public partial class RadPageView : TabControl, ISupportInitialize
-    {
-        public string ThemeName { get; set; }
-        public RootRadElement RootElement { get; } = new RootRadElement();
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
 
-    public partial class RadPageViewPage : TabPage
-    {
-        public SizeF ItemSize { get; set; }
-    }
-
-    public partial class RadSplitContainer : Panel, ISupportInitialize
-    {
-        public string ThemeName { get; set; }
-        public RootRadElement RootElement { get; } = new RootRadElement();
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
-
-    public partial class SplitPanel : Panel, ISupportInitialize
-    {
-        public string ThemeName { get; set; }
-        public RootRadElement RootElement { get; } = new RootRadElement();
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
 
     public partial class RadMenu : MenuStrip, ISupportInitialize
     {
@@ -203,8 +187,23 @@ namespace Telerik.WinControls.UI
         public RadMenuItem(string text) { Text = text; }
     }
 
+    /// <summary>A line between menu items.</summary>
     public partial class RadMenuSeparatorItem : RadItem
     {
+        public RadMenuSeparatorItem() { Enabled = false; }
+
+        public ContentAlignment TextAlignment { get { return TextAlign; } set { TextAlign = value; } }
+
+        public override Size GetPreferredSize(Size constrainingSize)
+        {
+            return new Size(base.GetPreferredSize(constrainingSize).Width, 7);
+        }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            int y = Height / 2;
+            e.Graphics.DrawLine(SystemPens.ControlDark, 28, y, Width - 2, y);
+        }
     }
 
     public partial class RadContextMenu : ContextMenuStrip
@@ -231,36 +230,11 @@ namespace Telerik.WinControls.UI
     {
     }
 
-    public partial class RadDropDownButton : Button, ISupportInitialize
-    {
-        public string ThemeName { get; set; }
-        public RootRadElement RootElement { get; } = new RootRadElement();
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
 
-    public partial class RadWaitingBar : ProgressBar, ISupportInitialize
-    {
-        public string ThemeName { get; set; }
-        public RootRadElement RootElement { get; } = new RootRadElement();
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
-
-    public partial class RadWaitingBarElement : RadElement { }
-    public partial class WaitingBarContentElement : RadElement { }
-    public partial class WaitingBarSeparatorElement : RadElement { }
-    public partial class WaitingBarIndicatorElement : RadElement { }
-    public partial class RotatingRingsWaitingBarIndicatorElement : WaitingBarIndicatorElement { }
-    public partial class FadingRingWaitingBarIndicatorElement : WaitingBarIndicatorElement { }
-    public partial class RadPageViewStripElement : RadElement { }
-
-    [Flags]
-    public enum StripViewButtons { None = 0, All = -1 }
-    public enum PageViewMode { Strip, Stack, Outlook, ExplorerBar, Backstage }
 
     public partial class RadTreeView : TreeView, ISupportInitialize
     {
+        public int SpacingBetweenNodes { get; set; }
         public string ThemeName { get; set; }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public void BeginInit() { }

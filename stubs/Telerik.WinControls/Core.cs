@@ -13,13 +13,15 @@ namespace Telerik.WinControls
     public enum RadFormBehavior { Default, ChromeApplication }
 
     /// <summary>A visual part of a control: holds the settings the designers make, and its child parts.</summary>
+    public partial class RadElementCollection : System.Collections.ObjectModel.Collection<RadElement> { }
+
     public partial class RadElement
     {
-        private readonly List<RadElement> children = new List<RadElement>();
+        private readonly RadElementCollection children = new RadElementCollection();
 
         public string Name { get; set; }
         public virtual string Text { get; set; }
-        public ElementVisibility Visibility { get; set; }
+        public virtual ElementVisibility Visibility { get; set; }
         public Size MinSize { get; set; }
         public Size MaxSize { get; set; }
         public Padding Padding { get; set; }
@@ -32,8 +34,20 @@ namespace Telerik.WinControls
         public bool DrawFill { get; set; }
         public bool DrawBorder { get; set; }
         public object Tag { get; set; }
+        public Color BackColor2 { get; set; }
+        public Color BackColor3 { get; set; }
+        public Color BackColor4 { get; set; }
+        public bool StretchHorizontally { get; set; }
+        public bool StretchVertically { get; set; }
+        public RadAutoSizeMode AutoSizeMode { get; set; }
+        public bool RightToLeft { get; set; }
+        public ContentAlignment Alignment { get; set; }
+        public bool CanFocus { get; set; }
+        public bool UseCompatibleTextRendering { get; set; }
+        public System.Drawing.Text.TextRenderingHint TextRenderingHint { get; set; }
+        public System.Drawing.Text.TextRenderingHint DisabledTextRenderingHint { get; set; }
 
-        public IList<RadElement> Children { get { return children; } }
+        public RadElementCollection Children { get { return children; } }
 
         public RadElement GetChildAt(int index)
         {
@@ -57,6 +71,15 @@ namespace Telerik.WinControls
         public bool DrawFill { get; set; }
         public bool DrawBorder { get; set; }
         public bool TextWrap { get; set; }
+        public bool StretchHorizontally { get; set; }
+        public Color BackColor2 { get; set; }
+        public Color BackColor3 { get; set; }
+        public Color BackColor4 { get; set; }
+        public bool UseCompatibleTextRendering { get; set; }
+        public System.Drawing.Text.TextRenderingHint TextRenderingHint { get; set; }
+        public System.Drawing.Text.TextRenderingHint DisabledTextRenderingHint { get; set; }
+        public bool EnableRippleAnimation { get; set; }
+        public bool DrawBackgroundImage { get; set; }
 
         /// <summary>What a strip shows for this item; itself unless a subclass hosts a control.</summary>
         internal virtual ToolStripItem StripItem { get { return this; } }
@@ -65,6 +88,7 @@ namespace Telerik.WinControls
     /// <summary>The settings of a control's root part.</summary>
     public partial class RootRadElement : RadElement
     {
+        public bool ApplyShapeToControl { get; set; }
     }
 
     public static partial class RadMessageBox

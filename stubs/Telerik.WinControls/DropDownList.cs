@@ -3,6 +3,7 @@ using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
+using System.Drawing;
 using System.Windows.Forms;
 using Telerik.WinControls.UI.Data;
 
@@ -28,10 +29,16 @@ namespace Telerik.WinControls.UI
         public RadListDataItem(string text) { Text = text; }
         public RadListDataItem(string text, object value) { Text = text; this.value = value; }
 
-        public string Text { get; set; }
+        public virtual string Text { get; set; }
         public object Value { get { return value ?? Text; } set { this.value = value; } }
+        public virtual bool Checked { get; set; }
         public object DataBoundItem { get; internal set; }
         public object Tag { get; set; }
+        public System.Drawing.Image Image { get; set; }
+        internal RadDropDownList Owner { get; set; }
+
+        /// <summary>The position of the item in its list, or -1.</summary>
+        public virtual int Index { get { return Owner == null ? -1 : Owner.Items.IndexOf(this); } }
 
         public override string ToString() { return Text; }
     }
@@ -51,22 +58,31 @@ namespace Telerik.WinControls.UI
 
         public RadListDataItem Add(string text)
         {
-            var item = new RadListDataItem(text);
-            Inner.Add(item);
+            var item = owner.CreateItem(text);
+            Add(item);
             return item;
         }
 
-        public void Add(RadListDataItem item) { Inner.Add(item); }
+        public void Add(RadListDataItem item)
+        {
+            item.Owner = owner;
+            Inner.Add(item);
+        }
 
         public void AddRange(IEnumerable<RadListDataItem> items)
         {
-            foreach (var item in items) Inner.Add(item);
+            foreach (var item in items) Add(item);
         }
 
         public void Clear() { Inner.Clear(); }
         public void Remove(RadListDataItem item) { Inner.Remove(item); }
         public void RemoveAt(int index) { Inner.RemoveAt(index); }
-        public void Insert(int index, RadListDataItem item) { Inner.Insert(index, item); }
+
+        public void Insert(int index, RadListDataItem item)
+        {
+            item.Owner = owner;
+            Inner.Insert(index, item);
+        }
 
         public int IndexOf(RadListDataItem item)
         {
@@ -87,13 +103,13 @@ namespace Telerik.WinControls.UI
     public partial class RadDropDownList : ComboBox, ISupportInitialize
     {
         private readonly Dictionary<object, RadListDataItem> wrappers = new Dictionary<object, RadListDataItem>();
-        private readonly RadDropDownListElement element = new RadDropDownListElement();
+        private readonly RadDropDownListElement element;
 
         public RadDropDownList()
         {
             base.DropDownStyle = ComboBoxStyle.DropDown;
             Items = new RadListDataItemCollection(this);
-            element.Owner = this;
+            element = new RadDropDownListElement(this);
         }
 
         public string ThemeName { get; set; }
@@ -150,7 +166,7 @@ namespace Telerik.WinControls.UI
         protected override void OnDropDown(EventArgs e)
         {
             base.OnDropDown(e);
-            PopupOpening?.Invoke(this, new CancelEventArgs());
+            PopupOpening?.Invoke(element, new CancelEventArgs());
         }
 
         protected override void OnSelectedIndexChanged(EventArgs e)
@@ -159,6 +175,8 @@ namespace Telerik.WinControls.UI
             SelectedIndexChanged?.Invoke(this, new PositionChangedEventArgs(SelectedIndex));
         }
 
+        internal virtual RadListDataItem CreateItem(string text) { return new RadListDataItem(text); }
+
         /// <summary>The item for an entry of the combo box's list: itself, or a wrapper for a bound object.</summary>
         internal RadListDataItem Wrap(object entry)
         {
@@ -166,7 +184,7 @@ namespace Telerik.WinControls.UI
             if (item != null) return item;
             if (!wrappers.TryGetValue(entry, out item))
             {
-                item = new RadListDataItem(GetItemText(entry), FilterItemOnProperty(entry, ValueMember)) { DataBoundItem = entry };
+                item = new RadListDataItem(GetItemText(entry), FilterItemOnProperty(entry, ValueMember)) { DataBoundItem = entry, Owner = this };
                 wrappers[entry] = item;
             }
             return item;
@@ -179,14 +197,44 @@ namespace Telerik.WinControls.UI
         }
     }
 
+    /// <summary>The inner part of a RadDropDownList; it raises PopupOpening and reaches the list's settings.</summary>
     public partial class RadDropDownListElement : RadElement
     {
-        internal RadDropDownList Owner { get; set; }
+        private readonly RadDropDownList owner;
+
+        internal RadDropDownListElement(RadDropDownList owner)
+        {
+            this.owner = owner;
+            Popup = new DropDownPopup(owner);
+        }
 
         public RadDropDownStyle DropDownStyle
         {
-            get { return Owner == null ? RadDropDownStyle.DropDown : Owner.DropDownStyle; }
-            set { if (Owner != null) Owner.DropDownStyle = value; }
+            get { return owner.DropDownStyle; }
+            set { owner.DropDownStyle = value; }
         }
+
+        public RadListDataItemCollection Items { get { return owner.Items; } }
+        public new Font Font { get { return owner.Font; } set { owner.Font = value; } }
+        public int ItemHeight { get { return owner.ItemHeight; } }
+        public int DropDownHeight { get { return owner.DropDownHeight; } set { owner.DropDownHeight = value; } }
+        public RadListElement ListElement { get; } = new RadListElement();
+        public DropDownPopup Popup { get; private set; }
+    }
+
+    /// <summary>The size of a drop-down list's open list.</summary>
+    public partial class DropDownPopup
+    {
+        private readonly RadDropDownList owner;
+
+        internal DropDownPopup(RadDropDownList owner) { this.owner = owner; }
+
+        public int Width { get { return owner.DropDownWidth; } set { owner.DropDownWidth = Math.Max(1, value); } }
+        public int Height { get { return owner.DropDownHeight; } set { owner.DropDownHeight = Math.Max(1, value); } }
+    }
+
+    public partial class RadListElement : RadElement
+    {
+        public VScrollBar VScrollBar { get; } = new VScrollBar();
     }
 }

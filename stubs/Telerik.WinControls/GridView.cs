@@ -64,6 +64,21 @@ namespace Telerik.WinControls.UI
         public bool ReadOnly { get { return Host.ReadOnly; } set { Host.ReadOnly = value; } }
         public int Index { get { return Host.Index; } }
         public object Tag { get; set; }
+        public bool DisableHTMLRendering { get; set; }
+        public TextImageRelation TextImageRelation { get; set; }
+        public int MaxWidth { get; set; }
+
+        public bool WrapText
+        {
+            get { return Host.DefaultCellStyle.WrapMode == DataGridViewTriState.True; }
+            set { Host.DefaultCellStyle.WrapMode = value ? DataGridViewTriState.True : DataGridViewTriState.False; }
+        }
+
+        public ContentAlignment TextAlignment
+        {
+            get { return (ContentAlignment)(int)Host.DefaultCellStyle.Alignment; }
+            set { Host.DefaultCellStyle.Alignment = (DataGridViewContentAlignment)(int)value; }
+        }
     }
 
     public partial class GridViewTextBoxColumn : GridViewDataColumn
@@ -356,6 +371,65 @@ namespace Telerik.WinControls.UI
         public new GridViewRowCollection Rows { get; private set; }
         public new bool AutoGenerateColumns { get; set; }
 
+        // Settings that only shape the look or switch off features this grid does not have.
+        public bool ShowNoDataText { get; set; }
+        public bool ShowGroupPanel { get; set; }
+        public bool ShowFilteringRow { get; set; }
+        public bool Focusable { get; set; } = true;
+        public bool EnableHotTracking { get; set; }
+        public bool EnableGrouping { get; set; }
+        public bool EnableFiltering { get; set; }
+        public bool EnableCustomFiltering { get; set; }
+        public bool EnableCustomDrawing { get; set; }
+        public bool EnableAnalytics { get; set; }
+        public bool AllowRowHeaderContextMenu { get; set; }
+        public bool AllowDragToGroup { get; set; }
+        public bool AllowDeleteRow { get; set; }
+        public bool EnableAlternatingRowColor { get; set; }
+
+        public bool ShowColumnHeaders { get { return ColumnHeadersVisible; } set { ColumnHeadersVisible = value; } }
+        public bool ShowRowHeaderColumn { get { return RowHeadersVisible; } set { RowHeadersVisible = value; } }
+        public bool AllowRowResize { get { return AllowUserToResizeRows; } set { AllowUserToResizeRows = value; } }
+        public bool AllowColumnReorder { get { return AllowUserToOrderColumns; } set { AllowUserToOrderColumns = value; } }
+        public bool AllowEditRow { get { return !ReadOnly; } set { ReadOnly = !value; } }
+
+        public bool AutoSizeRows
+        {
+            get { return AutoSizeRowsMode != DataGridViewAutoSizeRowsMode.None; }
+            set { AutoSizeRowsMode = value ? DataGridViewAutoSizeRowsMode.AllCells : DataGridViewAutoSizeRowsMode.None; }
+        }
+
+        public new GridViewAutoSizeColumnsMode AutoSizeColumnsMode
+        {
+            get { return base.AutoSizeColumnsMode == DataGridViewAutoSizeColumnsMode.Fill ? GridViewAutoSizeColumnsMode.Fill : GridViewAutoSizeColumnsMode.None; }
+            set { base.AutoSizeColumnsMode = value == GridViewAutoSizeColumnsMode.Fill ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None; }
+        }
+
+        public new GridViewSelectionMode SelectionMode
+        {
+            get { return base.SelectionMode == DataGridViewSelectionMode.FullRowSelect ? GridViewSelectionMode.FullRowSelect : GridViewSelectionMode.CellSelect; }
+            set { base.SelectionMode = value == GridViewSelectionMode.FullRowSelect ? DataGridViewSelectionMode.FullRowSelect : DataGridViewSelectionMode.CellSelect; }
+        }
+
+        public new GridViewClipboardCopyMode ClipboardCopyMode
+        {
+            get
+            {
+                switch (base.ClipboardCopyMode)
+                {
+                    case DataGridViewClipboardCopyMode.Disable: return GridViewClipboardCopyMode.Disable;
+                    case DataGridViewClipboardCopyMode.EnableWithoutHeaderText: return GridViewClipboardCopyMode.EnableWithoutHeaderText;
+                    default: return GridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText;
+                }
+            }
+            set
+            {
+                base.ClipboardCopyMode = value == GridViewClipboardCopyMode.Disable ? DataGridViewClipboardCopyMode.Disable
+                    : value == GridViewClipboardCopyMode.EnableWithoutHeaderText ? DataGridViewClipboardCopyMode.EnableWithoutHeaderText
+                    : DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText;
+            }
+        }
+
         internal DataGridViewColumnCollection BaseColumns { get { return base.Columns; } }
         internal DataGridViewRowCollection BaseRows { get { return base.Rows; } }
         internal IList BoundList { get; private set; }
@@ -486,6 +560,8 @@ namespace Telerik.WinControls.UI
             e.FormattingApplied = true;
             if (!element.ForeColor.IsEmpty) e.CellStyle.ForeColor = element.ForeColor;
             if (!element.BackColor.IsEmpty) e.CellStyle.BackColor = element.BackColor;
+            else if (EnableAlternatingRowColor && e.RowIndex % 2 == 1 && !TableElement.AlternatingRowColor.IsEmpty)
+                e.CellStyle.BackColor = TableElement.AlternatingRowColor;
             if (element.Font != null) e.CellStyle.Font = element.Font;
             long key = ((long)e.RowIndex << 16) | (uint)e.ColumnIndex;
             if (element.Image != null) cellImages[key] = element.Image;

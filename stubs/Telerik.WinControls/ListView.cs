@@ -10,19 +10,16 @@ using Telerik.WinControls.Enumerations;
 namespace Telerik.WinControls.UI
 {
     /// <summary>One entry of a list view: text, check state and data, shown by a WinForms ListViewItem.</summary>
-    public partial class ListViewDataItem
+    public partial class ListViewDataItem : RadListDataItem
     {
         internal readonly ListViewItem Host = new ListViewItem();
-        private object value;
 
         public ListViewDataItem() { Host.Tag = this; }
         public ListViewDataItem(string text) : this() { Text = text; }
-        public ListViewDataItem(object value) : this() { this.value = value; Text = Convert.ToString(value); }
+        public ListViewDataItem(string text, object value) : this() { Text = text; Value = value; }
 
-        public string Text { get { return Host.Text; } set { Host.Text = value; } }
-        public object Value { get { return value ?? Text; } set { this.value = value; } }
-        public object Tag { get; set; }
-        public object DataBoundItem { get; internal set; }
+        public override string Text { get { return Host.Text; } set { Host.Text = value; } }
+        public override bool Checked { get { return Host.Checked; } set { Host.Checked = value; } }
 
         public ToggleState CheckState
         {
@@ -30,8 +27,8 @@ namespace Telerik.WinControls.UI
             set { Host.Checked = value == ToggleState.On; }
         }
 
-        public bool Checked { get { return Host.Checked; } set { Host.Checked = value; } }
         public bool Selected { get { return Host.Selected; } set { Host.Selected = value; } }
+        public override int Index { get { return Host.Index; } }
     }
 
     public partial class ListViewDataItemCollection : IEnumerable<ListViewDataItem>
@@ -46,6 +43,13 @@ namespace Telerik.WinControls.UI
         public ListViewDataItem Add(string text)
         {
             var item = new ListViewDataItem(text);
+            Add(item);
+            return item;
+        }
+
+        public ListViewDataItem Add(string text, object value)
+        {
+            var item = new ListViewDataItem(text, value);
             Add(item);
             return item;
         }
@@ -91,6 +95,38 @@ namespace Telerik.WinControls.UI
         public string ThemeName { get; set; }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public new ListViewDataItemCollection Items { get; private set; }
+
+        private object dataSource;
+
+        /// <summary>Shows one item for each entry of the list.</summary>
+        public object DataSource
+        {
+            get { return dataSource; }
+            set
+            {
+                dataSource = value;
+                Items.Clear();
+                var list = value as System.Collections.IEnumerable;
+                if (list == null || value is string) return;
+                foreach (var entry in list)
+                {
+                    var item = new ListViewDataItem(Convert.ToString(entry), entry);
+                    item.DataBoundItem = entry;
+                    Items.Add(item);
+                }
+            }
+        }
+
+        public ListViewDataItem CurrentItem
+        {
+            get { return FocusedItem == null ? null : (ListViewDataItem)FocusedItem.Tag; }
+            set
+            {
+                if (value == null) return;
+                value.Host.Focused = true;
+                value.Host.Selected = true;
+            }
+        }
         public void BeginInit() { }
         public void EndInit() { }
 
@@ -110,6 +146,12 @@ namespace Telerik.WinControls.UI
         {
             CheckBoxes = true;
         }
+
+        /// <summary>Checks or unchecks the items from first to last, both included.</summary>
+        public void SetItemCheckedRange(int first, int last, bool isChecked)
+        {
+            for (int i = Math.Max(0, first); i <= last && i < Items.Count; i++) Items[i].Checked = isChecked;
+        }
     }
 
     public partial class RadCheckedListDataItem : RadListDataItem
@@ -117,8 +159,6 @@ namespace Telerik.WinControls.UI
         public RadCheckedListDataItem() { }
         public RadCheckedListDataItem(string text) : base(text) { }
         public RadCheckedListDataItem(string text, bool isChecked) : base(text) { Checked = isChecked; }
-
-        public bool Checked { get; set; }
     }
 
     public partial class RadCheckedListDataItemEventArgs : EventArgs
@@ -131,10 +171,29 @@ namespace Telerik.WinControls.UI
 
     public partial class RadCheckedDropDownList : RadDropDownList
     {
+        public IEnumerable<RadCheckedListDataItem> CheckedItems
+        {
+            get
+            {
+                foreach (var item in Items)
+                {
+                    var checkedItem = item as RadCheckedListDataItem;
+                    if (checkedItem != null && checkedItem.Checked) yield return checkedItem;
+                }
+            }
+        }
+
         public event RadCheckedListDataItemEventHandler ItemCheckedChanged;
 
-        internal void OnItemCheckedChanged(RadCheckedListDataItem item)
+        internal override RadListDataItem CreateItem(string text) { return new RadCheckedListDataItem(text); }
+
+        /// <summary>Picking an item from the list checks or unchecks it.</summary>
+        protected override void OnSelectionChangeCommitted(EventArgs e)
         {
+            base.OnSelectionChangeCommitted(e);
+            var item = SelectedItem as RadCheckedListDataItem;
+            if (item == null) return;
+            item.Checked = !item.Checked;
             ItemCheckedChanged?.Invoke(this, new RadCheckedListDataItemEventArgs(item));
         }
     }
