@@ -102,8 +102,10 @@ namespace Telerik.WinControls.UI
     {
     }
 
-    public partial class CommandBarDropDownButton : RadCommandBarBaseItem
+    public partial class CommandBarDropDownButton : RadCommandBarBaseItem, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
     }
 
     public partial class CommandBarLabel : RadCommandBarBaseItem

@@ -44,6 +44,8 @@ namespace Telerik.WinControls.UI
 
     public partial class RadLabel : Label, ISupportInitialize
     {
+        public RadLabel() { AutoSize = true; }
+
         public string ThemeName { get; set; }
         public ContentAlignment TextAlignment { get { return TextAlign; } set { TextAlign = value; } }
         public RootRadElement RootElement { get; } = new RootRadElement();
@@ -62,6 +64,8 @@ namespace Telerik.WinControls.UI
     /// <summary>A check box whose check state is also its ToggleState.</summary>
     public partial class RadCheckBox : CheckBox, ISupportInitialize
     {
+        public RadCheckBox() { AutoSize = true; }
+
         public string ThemeName { get; set; }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public void BeginInit() { }

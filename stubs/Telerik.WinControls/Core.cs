@@ -8,7 +8,7 @@ using System.Windows.Forms;
 namespace Telerik.WinControls
 {
     public enum ElementVisibility { Visible, Hidden, Collapsed }
-    public enum RadDropDownStyle { DropDown, DropDownList }
+    public enum RadDropDownStyle { DropDown = 0, DropDownList = 2 }
     public enum RadAutoSizeMode { Auto, FitToAvailableSize, WrapAroundChildren }
     public enum RadFormBehavior { Default, ChromeApplication }
 

@@ -575,12 +575,16 @@ namespace Telerik.WinControls.UI
             if (e.Handled || e.RowIndex < 0 || e.ColumnIndex < 0) return;
             Image image;
             if (!cellImages.TryGetValue(((long)e.RowIndex << 16) | (uint)e.ColumnIndex, out image)) return;
-            e.PaintBackground(e.ClipBounds, (e.State & DataGridViewElementStates.Selected) != 0);
+            bool selected = (e.State & DataGridViewElementStates.Selected) != 0;
             var bounds = e.CellBounds;
+            using (var brush = new SolidBrush(selected ? e.CellStyle.SelectionBackColor : e.CellStyle.BackColor))
+            {
+                e.Graphics.FillRectangle(brush, bounds);
+            }
+            e.Paint(bounds, DataGridViewPaintParts.Border);
             int size = Math.Min(image.Height, bounds.Height - 2);
             e.Graphics.DrawImage(image, bounds.X + 2, bounds.Y + (bounds.Height - size) / 2, size, size);
             var textBounds = new Rectangle(bounds.X + size + 4, bounds.Y, Math.Max(0, bounds.Width - size - 4), bounds.Height);
-            bool selected = (e.State & DataGridViewElementStates.Selected) != 0;
             TextRenderer.DrawText(e.Graphics, Convert.ToString(e.FormattedValue), e.CellStyle.Font, textBounds,
                 selected ? e.CellStyle.SelectionForeColor : e.CellStyle.ForeColor,
                 TextFormatFlags.VerticalCenter | TextFormatFlags.Left | TextFormatFlags.EndEllipsis);
