@@ -12,6 +12,14 @@ namespace Telerik.WinControls.UI
         public string ThemeName { get; set; }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public RadFormBehavior FormBehavior { get; set; }
+        public ImageScaling IconScaling { get; set; }
+
+        private FormCaptionButtons captionButtons;
+
+        public FormCaptionButtons CustomCaptionButtons
+        {
+            get { return captionButtons ?? (captionButtons = new FormCaptionButtons(this)); }
+        }
 
         /// <summary>Raised when the designer code ends its set-up of the form.</summary>
         public event EventHandler Initialized;
@@ -21,6 +29,36 @@ namespace Telerik.WinControls.UI
         public void EndInit()
         {
             Initialized?.Invoke(this, EventArgs.Empty);
+        }
+    }
+
+    /// <summary>The buttons of a form's title bar, shown or hidden through the form's own settings.</summary>
+    public partial class FormCaptionButtons
+    {
+        internal FormCaptionButtons(Form form)
+        {
+            HelpButton = new CaptionButton(v => form.HelpButton = v) { visible = form.HelpButton };
+            MinimizeButton = new CaptionButton(v => form.MinimizeBox = v) { visible = form.MinimizeBox };
+            SmallCloseButton = new CaptionButton(v => { });
+        }
+
+        public int ButtonsDistance { get; set; }
+        public CaptionButton HelpButton { get; private set; }
+        public CaptionButton MinimizeButton { get; private set; }
+        public CaptionButton SmallCloseButton { get; private set; }
+    }
+
+    public partial class CaptionButton
+    {
+        private readonly Action<bool> apply;
+        internal bool visible = true;
+
+        internal CaptionButton(Action<bool> apply) { this.apply = apply; }
+
+        public bool Visible
+        {
+            get { return visible; }
+            set { visible = value; apply(value); }
         }
     }
 

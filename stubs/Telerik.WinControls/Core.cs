@@ -134,6 +134,11 @@ namespace Telerik.WinControls
     public enum RadMessageIcon { None, Info, Question, Exclamation, Error }
 }
 
+namespace Telerik.WinControls.Primitives
+{
+    public partial class LineShape : RadElement { }
+}
+
 namespace Telerik.WinControls.Enumerations
 {
     public enum ToggleState { Off, On, Indeterminate }
