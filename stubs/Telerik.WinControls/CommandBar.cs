@@ -53,7 +53,12 @@ namespace Telerik.WinControls.UI
                 {
                     strip.Bar = this;
                     if (Items.Count > 0) Items.Add(new ToolStripSeparator());
-                    foreach (var item in strip.Items) Items.Add(item.StripItem);
+                    foreach (var item in strip.Items)
+                    {
+                        var hostItem = item as CommandBarHostItem;
+                        if (hostItem != null) hostItem.Bar = this;
+                        Items.Add(item.StripItem);
+                    }
                 }
             }
             ResumeLayout();
@@ -125,10 +130,17 @@ namespace Telerik.WinControls.UI
         private ToolStripControlHost host;
         private Control hostedControl;
 
+        internal RadCommandBar Bar { get; set; }
+
         public Control HostedControl
         {
             get { return hostedControl; }
-            set { hostedControl = value; host = null; }
+            set
+            {
+                hostedControl = value;
+                host = null;
+                Bar?.Rebuild();
+            }
         }
 
         internal override ToolStripItem StripItem

@@ -84,6 +84,19 @@ namespace Telerik.WinControls.UI
     {
         public RadLabel() { AutoSize = true; }
 
+        private string text;
+
+        /// <summary>The text as set; markup text is shown without its tags.</summary>
+        public override string Text
+        {
+            get { return text ?? base.Text; }
+            set
+            {
+                text = value;
+                base.Text = HtmlLikeText.ToPlain(value);
+            }
+        }
+
         public string ThemeName { get; set; }
         public ContentAlignment TextAlignment { get { return TextAlign; } set { TextAlign = value; } }
         public RootRadElement RootElement { get; } = new RootRadElement();

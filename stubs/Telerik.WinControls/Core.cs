@@ -91,6 +91,18 @@ namespace Telerik.WinControls
         public bool ApplyShapeToControl { get; set; }
     }
 
+    /// <summary>Text that starts with &lt;html&gt; carries markup: shown as plain text, one line per &lt;br&gt; or line break.</summary>
+    internal static class HtmlLikeText
+    {
+        public static string ToPlain(string text)
+        {
+            if (text == null || !text.StartsWith("<html>", StringComparison.OrdinalIgnoreCase)) return text;
+            text = System.Text.RegularExpressions.Regex.Replace(text, @"<br\s*/?>", "\n", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+            text = System.Text.RegularExpressions.Regex.Replace(text, "<[^>]*>", "");
+            return System.Net.WebUtility.HtmlDecode(text);
+        }
+    }
+
     public static partial class RadMessageBox
     {
         public static DialogResult Show(string text)

@@ -556,8 +556,9 @@ namespace Telerik.WinControls.UI
                 Text = Convert.ToString(e.Value),
             };
             CellFormatting?.Invoke(this, new CellFormattingEventArgs(element));
-            e.Value = element.Text;
+            e.Value = element.ColumnInfo != null && element.ColumnInfo.DisableHTMLRendering ? element.Text : HtmlLikeText.ToPlain(element.Text);
             e.FormattingApplied = true;
+            if (((string)e.Value ?? "").IndexOf('\n') >= 0) e.CellStyle.WrapMode = DataGridViewTriState.True;
             if (!element.ForeColor.IsEmpty) e.CellStyle.ForeColor = element.ForeColor;
             if (!element.BackColor.IsEmpty) e.CellStyle.BackColor = element.BackColor;
             else if (EnableAlternatingRowColor && e.RowIndex % 2 == 1 && !TableElement.AlternatingRowColor.IsEmpty)
