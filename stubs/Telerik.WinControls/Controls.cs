@@ -279,6 +279,11 @@ namespace Telerik.WinControls.UI
 
     public partial class RadLabelElement : RadItem
     {
+        public new Rectangle Bounds
+        {
+            get { return base.Bounds; }
+            set { Size = value.Size; }
+        }
     }
 
     public partial class RadButtonElement : RadItem

@@ -200,6 +200,13 @@ namespace Telerik.WinControls.UI
         public bool IsCurrent
         {
             get { return Grid.CurrentCell != null && Grid.CurrentCell.RowIndex == Index; }
+            set
+            {
+                int i = Index;
+                if (!value || i < 0 || i >= Grid.BaseRows.Count) return;
+                var column = Grid.BaseColumns.GetFirstColumn(DataGridViewElementStates.Visible);
+                if (column != null) Grid.CurrentCell = Grid.BaseRows[i].Cells[column.Index];
+            }
         }
 
         public void InvalidateRow()
