@@ -72,21 +72,21 @@ Public Class SettingsClass
     <DataMember()> _
     Public Property Unsubscribed As List(Of common.UnsubscribeRequestClass)
     ''' <summary>
-    ''' None of the list properties has an initializer. A fresh instance, or a file written without
-    ''' the member, leaves the list as Nothing, so callers must check before adding or iterating.
+    ''' A fresh instance starts with empty lists, which the first run fills. A file written without
+    ''' the member leaves the list as Nothing, so callers must check before adding or iterating.
     ''' </summary>
     <DataMember()> _
-    Public Property Messages As List(Of MessageListClass)
+    Public Property Messages As New List(Of MessageListClass)
     <DataMember()> _
-    Public Property Scheduler As List(Of SchedulerClass)
+    Public Property Scheduler As New List(Of SchedulerClass)
     <DataMember()> _
     Public Property Categories As List(Of CategoryClass)
     <DataMember()> _
-    Public Property SMTPSettings As List(Of SMTPSettingsClass)
+    Public Property SMTPSettings As New List(Of SMTPSettingsClass)
     <DataMember()> _
-    Public Property Reports As List(Of ReportClass)
+    Public Property Reports As New List(Of ReportClass)
     <DataMember()> _
-    Public Property BounceProfiles As List(Of BounceProfileClass)
+    Public Property BounceProfiles As New List(Of BounceProfileClass)
     <DataMember()> _
     Public Property BounceEmailsCache As List(Of BounceEmailsCacheClass)
     <DataMember()> _
@@ -95,6 +95,21 @@ Public Class SettingsClass
     Public Property TestEmailTo As String
     <DataMember()> _
     Public Property DoNotShowSchedulerTip As Boolean
+
+    ''' <summary>
+    ''' The database file lies beside the settings file; the connection string opens it.
+    ''' </summary>
+    Public ReadOnly Property dbPath As String
+        Get
+            Return (GetAppDataPath() & "\sender.db").Replace("\"c, IO.Path.DirectorySeparatorChar)
+        End Get
+    End Property
+
+    Public ReadOnly Property dbString As String
+        Get
+            Return "Data Source=" & dbPath & ";Version=3;"
+        End Get
+    End Property
 
 
     ''' <summary>
@@ -272,6 +287,19 @@ Public Class SettingsClass
 
         <DataMember()> _
         Public Property Emails As List(Of EmailsClass)
+
+        ''' <summary>The report as the reports page and its window name it.</summary>
+        Public ReadOnly Property Name As String
+            Get
+                Return Subject & " (" & StartDateTime & ")"
+            End Get
+        End Property
+
+        Public ReadOnly Property SentNumString As String
+            Get
+                Return SentNum & " / " & TotalNum
+            End Get
+        End Property
         <DataContract([Namespace]:="Z")> _
         Public Class EmailsClass
             <DataMember()> _
@@ -288,6 +316,28 @@ Public Class SettingsClass
             Public Property ViewingStatus As List(Of ViewingStatusEnum)
             <DataMember()> _
             Public Property ErrorText As String
+
+            ''' <summary>The texts that a report's grid shows for the statuses.</summary>
+            Public ReadOnly Property SendingStatusString As String
+                Get
+                    Return Translations.GetText(SendingStatus.ToString())
+                End Get
+            End Property
+
+            Public ReadOnly Property DeliveryStatusString As String
+                Get
+                    If ViewingStatus IsNot Nothing AndAlso ViewingStatus.Contains(ViewingStatusEnum.BounceFailed) Then Return Translations.GetText("BounceFailed")
+                    If ViewingStatus IsNot Nothing AndAlso ViewingStatus.Contains(ViewingStatusEnum.BounceInfo) Then Return Translations.GetText("BounceInfo")
+                    Return "OK"
+                End Get
+            End Property
+
+            Public ReadOnly Property ViewingStatusString As String
+                Get
+                    If ViewingStatus Is Nothing OrElse ViewingStatus.Count = 0 Then Return Nothing
+                    Return String.Join(", ", ViewingStatus.Select(Function(v) Translations.GetText(v.ToString())))
+                End Get
+            End Property
         End Class
         <DataContract([Namespace]:="Z")> _
         Public Enum SendingStatusEnum As Integer

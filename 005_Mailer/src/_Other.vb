@@ -585,7 +585,7 @@ Module _Other
     ''' Settings1.BounceEmailsCache are skipped, so reading the same mailbox again does not act
     ''' twice on one address.
     ''' </summary>
-    Friend Sub DoProcessBounces(DD As SettingsClass.BounceProfileClass, silentMode As Boolean)
+    Friend Sub DoProcessBounces(DD As SettingsClass.BounceProfileClass, Optional silentMode As Boolean = False)
         Dim BounceAddresses As New List(Of String)
         Dim EmailsToRemove As New List(Of EmailsToRemoveClass)
 
@@ -736,7 +736,7 @@ Module _Other
             ' SelectedListOnly acts on CurrentEmailListID alone. AllLists takes every list except
             ' those with Type -1.
             Select Case DD.ListMode
-                Case SettingsClass.BounceProfileClass.ListModeEnum.SelectedListOnly
+                Case SettingsClass.BounceProfileClass.ListModeEnum.CurrentListOnly
                     ListsToRemove.Add(CurrentEmailListID)
                 Case SettingsClass.BounceProfileClass.ListModeEnum.AllLists
                     Dim l As List(Of SettingsClass.EmailListsClass) = GetEmailLists()

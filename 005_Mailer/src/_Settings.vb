@@ -353,6 +353,26 @@ Module _Settings
         IO.File.WriteAllText(pth, s)
     End Sub
 
+    ''' <summary>
+    ''' Each message is kept in its own file, messages\ID.xml beside the settings.
+    ''' </summary>
+    Friend Function GetMessagePath(ID As String) As String
+        Return GetAppDataPath() & "\messages\" & ID & ".xml"
+    End Function
+
+    Friend Sub SaveMessage(MSG As MessageClass, ID As String)
+        IO.Directory.CreateDirectory(GetAppDataPath() & "\messages")
+        IO.File.WriteAllText(GetMessagePath(ID), UniversalGetXMLFromObject(MSG, Log))
+    End Sub
+
+    Friend Function LoadMessage(ID As String) As MessageClass
+        Dim MSG As New MessageClass
+        If IO.File.Exists(GetMessagePath(ID)) Then
+            UniversalGetObjectFromXML(IO.File.ReadAllText(GetMessagePath(ID)), MSG, Log)
+        End If
+        Return MSG
+    End Function
+
     Friend Sub LoadCloudSettings()
         Try
             Dim SendParams As New Dictionary(Of String, String)

@@ -78,7 +78,7 @@ Public Class frmProcessBounces
         ListChecked1.CurrentItem = ListChecked1.Items.Item(0)
 
         ' The leading spaces indent the list name under its radio button.
-        lblCurrentMailList.Text = "     """ & SQL.GetEmailListName(CurrentEmailListID) & """"
+        lblCurrentMailList.Text = "     """ & _SQL.GetEmailListName(CurrentEmailListID) & """"
 
         Dim SelectedGuid As String = ""
         ' Opens the first profile. An empty GUID makes RefreshProfiles fall back to the last item.
@@ -92,7 +92,7 @@ Public Class frmProcessBounces
     End Sub
 
     Private Function CreateNewListCheckedItem(v As SettingsClass.BounceProfileClass.BounceTypeClass.BounceTypeEnum) As ListViewDataItem
-        Return New ListViewDataItem() With {.CheckState = Enumerations.ToggleState.Off, .Tag = v, .Text = Other.GetBounceName(v)}
+        Return New ListViewDataItem() With {.CheckState = Enumerations.ToggleState.Off, .Tag = v, .Text = _Other.GetBounceName(v)}
     End Function
 
     Private Sub RadButton1_Click(sender As Object, e As EventArgs) Handles btnClearLocalCache.Click
@@ -449,7 +449,7 @@ Public Class frmProcessBounces
         txtLog.Text = ""
 
 
-        Other.AddLog_frmProcessBounces(Translations.GetText("Start") & " " & Now.ToShortDateString & " " & Now.ToShortTimeString)
+        _Other.AddLog_frmProcessBounces(Translations.GetText("Start") & " " & Now.ToShortDateString & " " & Now.ToShortTimeString)
         Dim BounceProfile As SettingsClass.BounceProfileClass = Nothing
         If cmbProfiles.SelectedItem Is Nothing = False Then
             ' The current form values are written and saved before the run, so the background
@@ -463,13 +463,13 @@ Public Class frmProcessBounces
         If BounceProfile Is Nothing = False Then
             Task.Run(
             Sub()
-                Other.DoProcessBounces(BounceProfile)
+                _Other.DoProcessBounces(BounceProfile)
             End Sub
             )
         Else
             ' With no profile selected, nothing is started and EndProcessBounces is called
             ' straight away.
-            Other.EndProcessBounces()
+            _Other.EndProcessBounces()
         End If
 
 
