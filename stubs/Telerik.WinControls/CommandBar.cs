@@ -53,7 +53,12 @@ namespace Telerik.WinControls.UI
                 {
                     strip.Bar = this;
                     if (Items.Count > 0) Items.Add(new ToolStripSeparator());
-                    foreach (var item in strip.Items) Items.Add(item.StripItem);
+                    foreach (var item in strip.Items)
+                    {
+                        var hostItem = item as CommandBarHostItem;
+                        if (hostItem != null) hostItem.Bar = this;
+                        Items.Add(item.StripItem);
+                    }
                 }
             }
             ResumeLayout();
@@ -81,6 +86,8 @@ namespace Telerik.WinControls.UI
         internal RadCommandBar Bar { get; set; }
         public string DisplayName { get; set; }
         public NotifyingCollection<RadCommandBarBaseItem> Items { get; private set; }
+        public bool EnableDragging { get; set; }
+        public bool AutoToolTip { get; set; }
         public RadElement Grip { get; } = new RadElement();
         public RadElement OverflowButton { get; } = new RadElement();
     }
@@ -88,6 +95,8 @@ namespace Telerik.WinControls.UI
     public partial class RadCommandBarBaseItem : RadItem
     {
         public string DisplayName { get; set; }
+        public bool VisibleInOverflowMenu { get; set; }
+        public bool UseDefaultDisabledPaint { get; set; }
     }
 
     public partial class CommandBarButton : RadCommandBarBaseItem
@@ -98,8 +107,10 @@ namespace Telerik.WinControls.UI
     {
     }
 
-    public partial class CommandBarDropDownButton : RadCommandBarBaseItem
+    public partial class CommandBarDropDownButton : RadCommandBarBaseItem, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
     }
 
     public partial class CommandBarLabel : RadCommandBarBaseItem
@@ -119,10 +130,17 @@ namespace Telerik.WinControls.UI
         private ToolStripControlHost host;
         private Control hostedControl;
 
+        internal RadCommandBar Bar { get; set; }
+
         public Control HostedControl
         {
             get { return hostedControl; }
-            set { hostedControl = value; host = null; }
+            set
+            {
+                hostedControl = value;
+                host = null;
+                Bar?.Rebuild();
+            }
         }
 
         internal override ToolStripItem StripItem

@@ -12,6 +12,14 @@ namespace Telerik.WinControls.UI
         public string ThemeName { get; set; }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public RadFormBehavior FormBehavior { get; set; }
+        public ImageScaling IconScaling { get; set; }
+
+        private FormCaptionButtons captionButtons;
+
+        public FormCaptionButtons CustomCaptionButtons
+        {
+            get { return captionButtons ?? (captionButtons = new FormCaptionButtons(this)); }
+        }
 
         /// <summary>Raised when the designer code ends its set-up of the form.</summary>
         public event EventHandler Initialized;
@@ -24,9 +32,40 @@ namespace Telerik.WinControls.UI
         }
     }
 
+    /// <summary>The buttons of a form's title bar, shown or hidden through the form's own settings.</summary>
+    public partial class FormCaptionButtons
+    {
+        internal FormCaptionButtons(Form form)
+        {
+            HelpButton = new CaptionButton(v => form.HelpButton = v) { visible = form.HelpButton };
+            MinimizeButton = new CaptionButton(v => form.MinimizeBox = v) { visible = form.MinimizeBox };
+            SmallCloseButton = new CaptionButton(v => { });
+        }
+
+        public int ButtonsDistance { get; set; }
+        public CaptionButton HelpButton { get; private set; }
+        public CaptionButton MinimizeButton { get; private set; }
+        public CaptionButton SmallCloseButton { get; private set; }
+    }
+
+    public partial class CaptionButton
+    {
+        private readonly Action<bool> apply;
+        internal bool visible = true;
+
+        internal CaptionButton(Action<bool> apply) { this.apply = apply; }
+
+        public bool Visible
+        {
+            get { return visible; }
+            set { visible = value; apply(value); }
+        }
+    }
+
     public partial class RadButton : Button, ISupportInitialize
     {
         public string ThemeName { get; set; }
+        public bool TextWrap { get; set; }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public void BeginInit() { }
         public void EndInit() { }
@@ -43,7 +82,23 @@ namespace Telerik.WinControls.UI
 
     public partial class RadLabel : Label, ISupportInitialize
     {
+        public RadLabel() { AutoSize = true; }
+
+        private string text;
+
+        /// <summary>The text as set; markup text is shown without its tags.</summary>
+        public override string Text
+        {
+            get { return text ?? base.Text; }
+            set
+            {
+                text = value;
+                base.Text = HtmlLikeText.ToPlain(value);
+            }
+        }
+
         public string ThemeName { get; set; }
+        public ContentAlignment TextAlignment { get { return TextAlign; } set { TextAlign = value; } }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public void BeginInit() { }
         public void EndInit() { }
@@ -60,6 +115,8 @@ namespace Telerik.WinControls.UI
     /// <summary>A check box whose check state is also its ToggleState.</summary>
     public partial class RadCheckBox : CheckBox, ISupportInitialize
     {
+        public RadCheckBox() { AutoSize = true; }
+
         public string ThemeName { get; set; }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public void BeginInit() { }
@@ -107,6 +164,14 @@ namespace Telerik.WinControls.UI
             set { Checked = value == ToggleState.On; }
         }
 
+        public CheckState CheckState
+        {
+            get { return Checked ? CheckState.Checked : CheckState.Unchecked; }
+            set { Checked = value == CheckState.Checked; }
+        }
+
+        public bool IsChecked { get { return Checked; } set { Checked = value; } }
+
         protected override void OnCheckedChanged(EventArgs e)
         {
             base.OnCheckedChanged(e);
@@ -134,6 +199,7 @@ namespace Telerik.WinControls.UI
     public partial class RadSpinEditor : NumericUpDown
     {
         public string ThemeName { get; set; }
+        public decimal? NullableValue { get { return Value; } set { if (value.HasValue) Value = value.Value; } }
         public RootRadElement RootElement { get; } = new RootRadElement();
     }
 
@@ -160,34 +226,7 @@ namespace Telerik.WinControls.UI
         public void EndInit() { }
     }
 
-    public partial class RadPageView : TabControl, ISupportInitialize
-    {
-        public string ThemeName { get; set; }
-        public RootRadElement RootElement { get; } = new RootRadElement();
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
 
-    public partial class RadPageViewPage : TabPage
-    {
-        public SizeF ItemSize { get; set; }
-    }
-
-    public partial class RadSplitContainer : Panel, ISupportInitialize
-    {
-        public string ThemeName { get; set; }
-        public RootRadElement RootElement { get; } = new RootRadElement();
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
-
-    public partial class SplitPanel : Panel, ISupportInitialize
-    {
-        public string ThemeName { get; set; }
-        public RootRadElement RootElement { get; } = new RootRadElement();
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
 
     public partial class RadMenu : MenuStrip, ISupportInitialize
     {
@@ -203,8 +242,23 @@ namespace Telerik.WinControls.UI
         public RadMenuItem(string text) { Text = text; }
     }
 
+    /// <summary>A line between menu items.</summary>
     public partial class RadMenuSeparatorItem : RadItem
     {
+        public RadMenuSeparatorItem() { Enabled = false; }
+
+        public ContentAlignment TextAlignment { get { return TextAlign; } set { TextAlign = value; } }
+
+        public override Size GetPreferredSize(Size constrainingSize)
+        {
+            return new Size(base.GetPreferredSize(constrainingSize).Width, 7);
+        }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            int y = Height / 2;
+            e.Graphics.DrawLine(SystemPens.ControlDark, 28, y, Width - 2, y);
+        }
     }
 
     public partial class RadContextMenu : ContextMenuStrip
@@ -225,42 +279,22 @@ namespace Telerik.WinControls.UI
 
     public partial class RadLabelElement : RadItem
     {
+        public new Rectangle Bounds
+        {
+            get { return base.Bounds; }
+            set { Size = value.Size; }
+        }
     }
 
     public partial class RadButtonElement : RadItem
     {
     }
 
-    public partial class RadDropDownButton : Button, ISupportInitialize
-    {
-        public string ThemeName { get; set; }
-        public RootRadElement RootElement { get; } = new RootRadElement();
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
 
-    public partial class RadWaitingBar : ProgressBar, ISupportInitialize
-    {
-        public string ThemeName { get; set; }
-        public RootRadElement RootElement { get; } = new RootRadElement();
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
-
-    public partial class RadWaitingBarElement : RadElement { }
-    public partial class WaitingBarContentElement : RadElement { }
-    public partial class WaitingBarSeparatorElement : RadElement { }
-    public partial class WaitingBarIndicatorElement : RadElement { }
-    public partial class RotatingRingsWaitingBarIndicatorElement : WaitingBarIndicatorElement { }
-    public partial class FadingRingWaitingBarIndicatorElement : WaitingBarIndicatorElement { }
-    public partial class RadPageViewStripElement : RadElement { }
-
-    [Flags]
-    public enum StripViewButtons { None = 0, All = -1 }
-    public enum PageViewMode { Strip, Stack, Outlook, ExplorerBar, Backstage }
 
     public partial class RadTreeView : TreeView, ISupportInitialize
     {
+        public int SpacingBetweenNodes { get; set; }
         public string ThemeName { get; set; }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public void BeginInit() { }
