@@ -84,17 +84,11 @@ namespace Telerik.WinControls.UI
     {
         public RadLabel() { AutoSize = true; }
 
-        private string text;
-
-        /// <summary>The text as set; markup text is shown without its tags.</summary>
+        /// <summary>Markup text is shown without its tags.</summary>
         public override string Text
         {
-            get { return text ?? base.Text; }
-            set
-            {
-                text = value;
-                base.Text = HtmlLikeText.ToPlain(value);
-            }
+            get { return base.Text; }
+            set { base.Text = HtmlLikeText.ToPlain(value); }
         }
 
         public string ThemeName { get; set; }
@@ -217,11 +211,34 @@ namespace Telerik.WinControls.UI
         public RootRadElement RootElement { get; } = new RootRadElement();
     }
 
+    /// <summary>A progress bar that shows its Text over the bar.</summary>
     public partial class RadProgressBar : ProgressBar, ISupportInitialize
     {
+        public RadProgressBar()
+        {
+            SetStyle(ControlStyles.UserPaint | ControlStyles.AllPaintingInWmPaint | ControlStyles.OptimizedDoubleBuffer, true);
+        }
+
         public string ThemeName { get; set; }
         public RootRadElement RootElement { get; } = new RootRadElement();
-        public int Value1 { get { return Value; } set { Value = value; } }
+        public int Value1 { get { return Value; } set { Value = value; Invalidate(); } }
+
+        public override string Text
+        {
+            get { return base.Text; }
+            set { base.Text = value; Invalidate(); }
+        }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            var bounds = ClientRectangle;
+            e.Graphics.FillRectangle(SystemBrushes.Control, bounds);
+            int range = Maximum - Minimum;
+            int filled = range <= 0 ? 0 : (int)((long)(bounds.Width - 2) * (Value - Minimum) / range);
+            e.Graphics.FillRectangle(SystemBrushes.Highlight, bounds.X + 1, bounds.Y + 1, filled, bounds.Height - 2);
+            e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+            TextRenderer.DrawText(e.Graphics, Text, Font, bounds, ForeColor, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
+        }
         public void BeginInit() { }
         public void EndInit() { }
     }
