@@ -48,7 +48,7 @@ namespace Telerik.WinControls.UI
         {
             Host = CreateHost();
             Host.Tag = this;
-            Host.SortMode = DataGridViewColumnSortMode.Automatic;
+            Host.SortMode = DataGridViewColumnSortMode.NotSortable;
             Name = uniqueName;
             HeaderText = uniqueName;
             FieldName = fieldName;
@@ -188,7 +188,7 @@ namespace Telerik.WinControls.UI
             get
             {
                 int i = Index;
-                return i >= 0 && i < Grid.BaseRows.Count && Grid.BaseRows[i].Selected;
+                return i >= 0 && i < Grid.BaseRows.Count && (Grid.BaseRows.GetRowState(i) & DataGridViewElementStates.Selected) != 0;
             }
             set
             {
@@ -261,7 +261,10 @@ namespace Telerik.WinControls.UI
         /// <summary>Removes the row, and its item from the bound list where the list allows it.</summary>
         public void Remove(GridViewRowInfo row)
         {
-            if (!List.Remove(row)) return;
+            int index = List.IndexOf(row);
+            if (index < 0) return;
+            List.RemoveAt(index);
+            if (index < grid.BaseRows.Count) grid.BaseRows.RemoveAt(index);
             var list = grid.BoundList;
             if (row.DataBoundItem != null && list != null && !list.IsReadOnly && !list.IsFixedSize)
             {
@@ -481,6 +484,7 @@ namespace Telerik.WinControls.UI
         internal void RefreshRows()
         {
             Rows.List.Clear();
+            base.Rows.Clear();
             IEnumerable items = BoundList ?? dataSource as IEnumerable;
             if (items != null && !(dataSource is string))
             {
@@ -506,12 +510,10 @@ namespace Telerik.WinControls.UI
         {
             get
             {
-                var list = new List<GridViewRowInfo>();
-                for (int i = 0; i < base.Rows.Count && i < Rows.Count; i++)
-                {
-                    if (base.Rows[i].Selected) list.Add(Rows[i]);
-                }
-                return list;
+                IEnumerable<int> indexes = base.SelectionMode == DataGridViewSelectionMode.FullRowSelect
+                    ? base.SelectedRows.Cast<DataGridViewRow>().Select(r => r.Index)
+                    : SelectedCells.Cast<DataGridViewCell>().Select(c => c.RowIndex).Distinct();
+                return indexes.Where(i => i >= 0 && i < Rows.Count).OrderBy(i => i).Select(i => Rows[i]).ToList();
             }
         }
 
