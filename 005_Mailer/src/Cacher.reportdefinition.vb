@@ -46,7 +46,7 @@ Public Class MailingStatsReport
     Friend WithEvents txtSpam As TextBox
     Friend WithEvents Shape1 As Shape
     Friend WithEvents Shape2 As Shape
-    Friend WithEvents MyWebClient1 As MyWebClient
+    Friend WithEvents MyWebClient1 As ErrorTrackingWebClient
     Friend WithEvents PictureBox1 As PictureBox
     Friend WithEvents PictureBox2 As PictureBox
 End Class

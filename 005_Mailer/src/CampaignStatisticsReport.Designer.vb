@@ -31,7 +31,7 @@ Class CampaignStatisticsReport
     Friend WithEvents txtSpam As Telerik.Reporting.TextBox
     Friend WithEvents Shape1 As Telerik.Reporting.Shape
     Friend WithEvents Shape2 As Telerik.Reporting.Shape
-    Friend WithEvents MyWebClient1 As RetryingWebClient
+    Friend WithEvents MyWebClient1 As ErrorTrackingWebClient
     Friend WithEvents PictureBox1 As Telerik.Reporting.PictureBox
     Friend WithEvents PictureBox2 As Telerik.Reporting.PictureBox
 End Class

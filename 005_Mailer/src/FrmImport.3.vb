@@ -14,7 +14,7 @@ Partial Public Class FrmImport
     ''' Collects the source field names offered for an extractor project (.lep) or validator project
     ''' (.lvp) by looking at the first items of the file.
     ''' </summary>
-    Private Sub GetLEPLVPFields(sFile As String, ByRef SrcFields As Generic.List(Of String))
+    Private Sub GetLEPLVPFields(sFile As String, ByRef SrcFields As List(Of String))
         Dim oMode As Integer = -1
 
         ' The extension test ignores case. Any other extension leaves oMode at -1, no case
@@ -116,7 +116,7 @@ Partial Public Class FrmImport
     ''' Every target dropdown gets the same list, so a source field can be mapped to more than one
     ''' contact field.
     ''' </summary>
-    Private Sub ShowFields(SrcFields As Generic.List(Of String))
+    Private Sub ShowFields(SrcFields As List(Of String))
         ControlAddFields(cmbEmail, SrcFields)
         ControlAddFields(cmbName, SrcFields)
         ControlAddFields(cmbSurname, SrcFields)
@@ -163,7 +163,7 @@ Partial Public Class FrmImport
     End Sub
 
     Private Sub ControlAddFields(ByRef Ctrl As Telerik.WinControls.UI.RadDropDownList, _
-                                 SrcFields As Generic.List(Of String))
+                                 SrcFields As List(Of String))
 
         ' The blank first item means "not imported". GetFieldsToImport relies on every field
         ' sitting at its list index plus one.
@@ -185,8 +185,8 @@ Partial Public Class FrmImport
     ''' Maps each contact field code (key) to the chosen source field index (value). Unselected
     ''' fields are left out, and an exception returns the mapping built so far.
     ''' </summary>
-    Private Function GetFieldsToImport() As Generic.Dictionary(Of Integer, Integer)
-        Dim Result As New Generic.Dictionary(Of Integer, Integer)
+    Private Function GetFieldsToImport() As Dictionary(Of Integer, Integer)
+        Dim Result As New Dictionary(Of Integer, Integer)
 
         Try
             'Key: DB field, Value: Real field
@@ -237,17 +237,17 @@ Partial Public Class FrmImport
         ' Control values are copied to locals on the UI thread through Invoke, so the import
         ' itself works on plain values.
         Me.Invoke(Sub()
-                      sPath = tbPath.Text
-                      Delimiter = tbDelimiter.Text
-                      OperationMode = cmbOperation.SelectedIndex
-                      AlreadyValidated = cbAlreadyValidated.Checked
+                      sPath = ImportPath()
+                      Delimiter = ImportDelimiter()
+                      OperationMode = ImportOperation()
+                      AlreadyValidated = ImportFirstLineFields()
 
-                      URL = tbURL.Text
-                      SubscribeIfExists = cbSubscribeIfExists.Checked
+                      URL = txtURL.Text
+                      SubscribeIfExists = ImportSubscribeIfExists()
                   End Sub)
         iNumLines = 0
 
-        Dim FieldsToImport As Generic.Dictionary(Of Integer, Integer)
+        Dim FieldsToImport As Dictionary(Of Integer, Integer)
 
         ' BeginInvoke does not wait. Navigation and the interface timer are disabled while the
         ' import runs and are re-enabled at the end.
@@ -273,7 +273,7 @@ Partial Public Class FrmImport
                     iNumLines = ContentsURL.Split(vbLf).Length
 
                     Me.Invoke(Sub()
-                                  prgImportList.Maximum = iNumLines
+                                  ProgressBar1.Maximum = iNumLines
                               End Sub)
 
                     Dim p_Parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(New System.IO.StringReader(ContentsURL))
@@ -305,7 +305,7 @@ Partial Public Class FrmImport
 
                     Me.Invoke(Sub()
                                   FieldsToImport = GetFieldsToImport()
-                                  prgImportList.Maximum = iNumLines
+                                  ProgressBar1.Maximum = iNumLines
                               End Sub)
 
                     Dim p_Parser As Microsoft.VisualBasic.FileIO.TextFieldParser
@@ -322,7 +322,7 @@ Partial Public Class FrmImport
                 iNumLines = s0.CountLines(Nothing)
 
                 Me.Invoke(Sub()
-                              prgImportList.Maximum = iNumLines
+                              ProgressBar1.Maximum = iNumLines
                           End Sub)
 
                 Dim p_Parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(sPath)
@@ -373,7 +373,7 @@ Partial Public Class FrmImport
     ''' Imports the contacts of an extractor project by reading the mapped properties of each
     ''' contact by name.
     ''' </summary>
-    Private Sub DoImportLEP(sFile As String, ByVal NumLines As Integer, FieldsToImport As Generic.Dictionary(Of Integer, Integer), OperationMode As Integer, SubscribeIfExists As Boolean)
+    Private Sub DoImportLEP(sFile As String, ByVal NumLines As Integer, FieldsToImport As Dictionary(Of Integer, Integer), OperationMode As Integer, SubscribeIfExists As Boolean)
         Dim itemCount As Integer = 0
 
         Dim nItemsImported As Integer = 0
@@ -383,7 +383,7 @@ Partial Public Class FrmImport
         Dim uiUpdateCount As Integer = 0
 
         Dim sqlConnection1 As New SQLiteConnection
-        sqlConnection1.ConnectionString = Settings.dbString   'SQLiteDbConnection 
+        sqlConnection1.ConnectionString = Settings1.dbString   'SQLiteDbConnection 
         sqlConnection1.Open()
 
         Dim DBTrans As Object = Nothing
@@ -398,7 +398,7 @@ Partial Public Class FrmImport
                     ' caller's iNumLines.
                     NumLines = p_project.Contacts.Count
                     Me.Invoke(Sub()
-                                  prgImportList.Maximum = NumLines
+                                  ProgressBar1.Maximum = NumLines
                               End Sub)
 
                     For Each oContact In p_project.Contacts

@@ -12,7 +12,7 @@ Partial Public Class FrmMain
         ' treated as a placeholder name.
         If sender.Tag = "Random" Then
 
-            Using MyForm = New FrmRandomText
+            Using MyForm = New CharacterOptionsForm
                 If MyForm.ShowDialog(Me) = DialogResult.OK Then
                     ' The result is always appended to the end of the subject, whatever the caret
                     ' position.
@@ -32,7 +32,7 @@ Partial Public Class FrmMain
     Private Sub otags_item_click(sender As Object, e As EventArgs)
         If sender.Tag = "Random" Then
 
-            Using MyForm = New FrmRandomText
+            Using MyForm = New CharacterOptionsForm
                 If MyForm.ShowDialog(Me) = DialogResult.OK Then
                     ' In the body, unlike the subject, text goes in at the editor's cursor.
                     Me.HTMLEdit.InsertAtCursor(MyForm.Perem)

@@ -347,7 +347,7 @@ Partial Public Class FrmMain
 
 #Region "MainTabSelection"
 
-    Private Sub RadPageView1_SelectedPageChanged(sender As Object, e As EventArgs)
+    Private Sub RadPageView1_SelectedPageChanged(sender As Object, e As EventArgs) Handles MainTab.SelectedPageChanged
         frmMain_Resize()
 
         ' Pages are matched by position. Reordering the tabs changes which refresh runs. Pages 0

@@ -196,7 +196,7 @@ Partial Public Class FrmMain
         If StringParam <> "" Then
             For Each sc In Settings1.Scheduler
                 If sc.ID = StringParam Then
-                    If sc.Type = SettingsClass.SchedulerClass.SchedulerTypeEnum.OnceOnly Then
+                    If sc.Type = SettingsClass.SchedulerClass.TypeEnum.OnlyOnce Then
                         sc.Status = SettingsClass.SchedulerClass.StatusEnum.Completed
                     Else
                         sc.Status = SettingsClass.SchedulerClass.StatusEnum.Scheduled
@@ -225,7 +225,7 @@ Partial Public Class FrmMain
     Private Function ShowNag() As Boolean
         If IsDemo() Then
 
-            Using frm As New FrmPurchase
+            Using frm As New PurchaseForm
                 frm.ShowDialog(Me)
             End Using
 
@@ -512,7 +512,7 @@ Partial Public Class FrmMain
             If SettingNames.EndsWith(", ") Then SettingNames = SettingNames.TrimEnd(" "c).TrimEnd(","c)
         End If
 
-        Using frm As New FrmEditScheduler
+        Using frm As New ScheduleForm
             frm.lblMessage.Text = cmbSendingMessage.SelectedItem.Text
 
             frm.lblRecipients.Text = cmbSendingEmailList.SelectedItem.Text

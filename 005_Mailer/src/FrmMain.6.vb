@@ -85,7 +85,7 @@ Partial Public Class FrmMain
                     MsgBox(GetText("TaskInprogress", -1), MsgBoxStyle.Information)
                 Case SettingsClass.SchedulerClass.StatusEnum.Scheduled
                     Try
-                        Using f As New FrmEditScheduler
+                        Using f As New ScheduleForm
                             f.lblMessage.Text = sch.MessageName
                             f.lblRecipients.Text = sch.EmailListName
                             f.lblProfile.Text = sch.SettingsNames

@@ -1,4 +1,3 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class ScheduleForm
     Inherits Telerik.WinControls.UI.RadForm
 

@@ -5,6 +5,6 @@ Public Class ScheduleForm
     ''' <summary>
     ''' Shared, so every open ScheduleForm uses this one field.
     ''' </summary>
-    Private Shared radioGroup As RadioButtonGroup
+    Private Shared radioGroup As RadioGroupHolder
 
 End Class

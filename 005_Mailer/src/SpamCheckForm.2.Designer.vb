@@ -1,4 +1,3 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class SpamCheckForm
     Inherits Telerik.WinControls.UI.RadForm
 

@@ -22,7 +22,7 @@ Partial Class SpamCheckForm
     Friend WithEvents PictureBox1 As PictureBox
     Friend WithEvents lblScore As Label
     Friend WithEvents BWCheck As ComponentModel.BackgroundWorker
-    Friend WithEvents ProgressSpamScore As CF2AE9B2
+    Friend WithEvents ProgressSpamScore As ProgressBarEx
     Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
     Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
     Friend WithEvents TableLayoutPanel3 As TableLayoutPanel

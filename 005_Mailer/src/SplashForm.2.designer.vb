@@ -1,4 +1,3 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class SplashForm
     Inherits Telerik.WinControls.UI.RadForm
 

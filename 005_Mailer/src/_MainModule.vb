@@ -8,6 +8,7 @@ Module _MainModule
 
     Friend Log As New MainLog("log-sender.txt")
 
+    Friend frmMainInstance As FrmMain
     Friend frmProcessBouncesInstance As frmProcessBounces
 
     ''' <summary>The list and message that the main window shows.</summary>
@@ -20,14 +21,33 @@ Module _MainModule
     Friend ZebraColor1 As Color = Color.FromArgb(242, 245, 250)
 
     ''' <summary>
-    ''' The start: log, then the settings (a first run makes them and the database).
+    ''' The start: log, language, the "login:password" argument that another part passes when it
+    ''' hands the user over, the settings (a first run makes them and the database), the account's
+    ''' settings from the vendor's server, then the main window.
     ''' </summary>
     Friend Sub Main(args As String())
         AddHandler Application.ThreadException, AddressOf MyThreadExceptionHandler
         AddHandler AppDomain.CurrentDomain.UnhandledException, AddressOf MyUnhandledExceptionHandler
+        Application.EnableVisualStyles()
+        Application.SetCompatibleTextRenderingDefault(False)
+
         IO.Directory.CreateDirectory(GetAppDataPath())
         Log.Write("Start")
+        Translations.GetLanguages(Log)
+        Translations.LoadLanguage()
+
         LoadSettings()
+        If args.Length > 0 AndAlso args(0).Contains(":") Then
+            Dim i As Integer = args(0).IndexOf(":"c)
+            Settings1.Login = args(0).Substring(0, i)
+            Settings1.Password = args(0).Substring(i + 1)
+            SaveSettings()
+        End If
+        LoadCloudSettings()
+
+        Application.Run(New FrmMain)
+        SaveSettings()
+        Log.Write("End")
     End Sub
 
     ''' <summary>
@@ -37,6 +57,30 @@ Module _MainModule
         If TypeOf frm Is Telerik.WinControls.UI.RadForm Then CType(frm, Telerik.WinControls.UI.RadForm).ThemeName = General.CurrentVisualTheme
     End Sub
 
+    ''' <summary>
+    ''' Saves a report as a CSV file that the user names: its summary, then one line per recipient.
+    ''' </summary>
+    Friend Sub SaveReportButtonClick(Report As SettingsClass.ReportClass)
+        If Report Is Nothing Then Exit Sub
+        Using sfd As New SaveFileDialog With {.Filter = "CSV (*.csv)|*.csv", .FileName = "report.csv"}
+            If sfd.ShowDialog() <> DialogResult.OK Then Exit Sub
+            IO.File.WriteAllText(sfd.FileName, ReportCsv(Report), Text.Encoding.UTF8)
+        End Using
+    End Sub
+
+    Friend Function ReportCsv(Report As SettingsClass.ReportClass) As String
+        Dim sb As New Text.StringBuilder
+        sb.AppendLine(Translations.GetText("Subject") & ";" & Report.Subject)
+        sb.AppendLine(Translations.GetText("Start") & ";" & Report.StartDateTime)
+        sb.AppendLine(Translations.GetText("End") & ";" & Report.EndDateTime)
+        sb.AppendLine(Translations.GetText("Sent") & ";" & Report.SentNumString)
+        sb.AppendLine()
+        sb.AppendLine("Email;SendingStatus;DeliveryStatus;ErrorText")
+        For Each e In LoadReportEmails(Report.ID)
+            sb.AppendLine(e.Email & ";" & e.SendingStatusString & ";" & e.DeliveryStatusString & ";" & If(e.ErrorText, "").Replace(vbCr, " ").Replace(vbLf, " "))
+        Next
+        Return sb.ToString()
+    End Function
 
     ''' <summary>
     ''' Replaces every occurrence of Find in Text, in place.
@@ -52,6 +96,38 @@ Module _MainModule
     Friend Function getChilkatErrorText(XmlText As String) As String
         If XmlText = "" Then Return ""
         Return Regex.Replace(XmlText, "<[^>]+>", " ").Trim()
+    End Function
+
+    Friend Function IsValidEmail(ByVal strIn As String) As Boolean
+        If strIn = "" Then Return False
+        Return Regex.IsMatch(strIn.Trim, "^[A-Z0-9._%+-]+@[A-Z0-9.-]+\.[A-Z]{2,}$", RegexOptions.IgnoreCase)
+    End Function
+
+    ''' <summary>
+    ''' Adds to EmailsList each address found in sText that the list does not hold yet.
+    ''' </summary>
+    Friend Sub GetEmailsFromPlainText(ByVal EmailsList As List(Of String), ByVal sText As String, ByVal StopButtonPressed As Boolean)
+        If sText = "" Then Exit Sub
+        For Each m As Match In Regex.Matches(sText, "[A-Z0-9._%+-]+@[A-Z0-9.-]+\.[A-Z]{2,}", RegexOptions.IgnoreCase)
+            If StopButtonPressed Then Exit For
+            If Not EmailsList.Contains(m.Value) Then EmailsList.Add(m.Value)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The text at URL, or "" when it cannot be had. TimeoutSeconds above 0 bounds the request.
+    ''' </summary>
+    Friend Function DownloadURL(URL As String, TimeoutSeconds As Integer) As String
+        Try
+            Dim request As Net.HttpWebRequest = Net.WebRequest.Create(URL)
+            If TimeoutSeconds > 0 Then request.Timeout = TimeoutSeconds * 1000
+            Using response = request.GetResponse(), reader As New IO.StreamReader(response.GetResponseStream(), Text.Encoding.UTF8)
+                Return reader.ReadToEnd()
+            End Using
+        Catch ex As Exception
+            Log.Write(ex)
+            Return ""
+        End Try
     End Function
 
 End Module

@@ -1,0 +1,11 @@
+// Stand-in for Telerik UI for WinForms: members that the Mailer's designers set and the other programs don't.
+using System.Drawing;
+
+namespace Telerik.WinControls.UI
+{
+    public partial class RadCommandBarBaseItem
+    {
+        /// <summary>Where the item lays out its content in the bar (the ToolStrip's own Alignment is left or right).</summary>
+        public new ContentAlignment Alignment { get; set; }
+    }
+}
