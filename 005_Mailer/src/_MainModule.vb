@@ -26,10 +26,16 @@ Module _MainModule
     ''' settings from the vendor's server, then the main window.
     ''' </summary>
     Friend Sub Main(args As String())
+        Start(args)
+        Application.Run(New FrmMain)
+        SaveSettings()
+        Log.Write("End")
+    End Sub
+
+    Friend Sub Start(args As String())
         AddHandler Application.ThreadException, AddressOf MyThreadExceptionHandler
         AddHandler AppDomain.CurrentDomain.UnhandledException, AddressOf MyUnhandledExceptionHandler
         Application.EnableVisualStyles()
-        Application.SetCompatibleTextRenderingDefault(False)
 
         IO.Directory.CreateDirectory(GetAppDataPath())
         Log.Write("Start")
@@ -44,10 +50,6 @@ Module _MainModule
             SaveSettings()
         End If
         LoadCloudSettings()
-
-        Application.Run(New FrmMain)
-        SaveSettings()
-        Log.Write("End")
     End Sub
 
     ''' <summary>

@@ -11,6 +11,26 @@ Public Class DataLayerTests
 
     ''' <summary>Removes the Mailer's settings, database and messages, then starts as a first run.</summary>
     Friend Shared Sub FreshStart()
+        ClearSettings()
+        _Settings.LoadSettings()
+    End Sub
+
+    Private Shared Server As VendorServer.VendorServer
+
+    ''' <summary>
+    ''' A fresh settings folder, the shipped sample files where the test host looks for them, and the
+    ''' vendor-server stand-in on a loopback port for the program's requests.
+    ''' </summary>
+    Friend Shared Sub ClearSettings()
+        If Server Is Nothing Then
+            Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            probe.Start()
+            Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+            probe.Stop()
+            Server = New VendorServer.VendorServer(port)
+            Server.Start()
+            common.SERVER_URL = Server.BaseUrl & "v7/api"
+        End If
         Dim dir As String = common.GetAppDataPath()
         For Each f In {dir & "\settings-sender.xml", dir & "\sender.db"}
             If File.Exists(f) Then File.Delete(f)
@@ -24,7 +44,6 @@ Public Class DataLayerTests
         For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Templates"))
             File.Copy(f, Path.Combine(templates, Path.GetFileName(f)), True)
         Next
-        _Settings.LoadSettings()
     End Sub
 
     Private Shared Function ListID(name As String) As Integer
