@@ -377,7 +377,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub cmbCharset_SelectedIndexChanged(sender As Object, e As PositionChangedEventArgs)
+    Private Sub cmbCharset_SelectedIndexChanged(sender As Object, e As PositionChangedEventArgs) Handles cmbCharset.SelectedIndexChanged
 
         currentmessageDontSaved = True
 

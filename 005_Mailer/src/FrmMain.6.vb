@@ -299,8 +299,13 @@ Partial Public Class FrmMain
         ' still be open in the mail client.
         Dim path = GetAppDataPath() & "\tmp-preview_" & GetGUID() & ".eml"
         SaveCurrentEml(path)
-        ' Process.Start opens the file with whatever program Windows associates with .eml.
-        Process.Start(path)
+        ' Process.Start opens the file with whatever program the system associates with .eml;
+        ' where none is, the file stays written and the failure is logged.
+        Try
+            Process.Start(path)
+        Catch ex As Exception
+            Log.Write(ex)
+        End Try
     End Sub
 
     Private Sub PreviewInBrowser_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PreviewInBrowser.Click, PreviewInBrowser2.Click
@@ -310,7 +315,11 @@ Partial Public Class FrmMain
         html = GetHTMLEmbededImages(html)
         Dim plainText = txtPlainText.Text
         Dim path = GeneratePreviewFile(chkPlainTextOnly.Checked, plainText, html, chkDisablePlainText.Checked)
-        Process.Start(path)
+        Try
+            Process.Start(path)
+        Catch ex As Exception
+            Log.Write(ex)
+        End Try
     End Sub
 
 
@@ -326,16 +335,16 @@ Partial Public Class FrmMain
     End Sub
 
 
-    Private Sub txtSubject_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtSubject_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtSubject.TextChanged
         ' Any edit to the message marks it unsaved for the check on closing.
         _MainModule.currentmessageDontSaved = True
     End Sub
 
-    Private Sub chkImportant_ToggleStateChanged(ByVal sender As Object, ByVal args As StateChangedEventArgs)
+    Private Sub chkImportant_ToggleStateChanged(ByVal sender As Object, ByVal args As StateChangedEventArgs) Handles chkImportant.ToggleStateChanged, chkDisablePlainText.ToggleStateChanged
         _MainModule.currentmessageDontSaved = True
     End Sub
 
-    Private Sub chkReturnReceipt_ToggleStateChanged(ByVal sender As Object, ByVal args As StateChangedEventArgs)
+    Private Sub chkReturnReceipt_ToggleStateChanged(ByVal sender As Object, ByVal args As StateChangedEventArgs) Handles chkReturnReceipt.ToggleStateChanged
         _MainModule.currentmessageDontSaved = True
     End Sub
     ' #### End check message modifications ####
@@ -349,9 +358,99 @@ Partial Public Class FrmMain
         _MainModule.currentmessageDontSaved = True
     End Sub
 
-    Private Sub txtPlainText_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtPlainText_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtPlainText.TextChanged
         _MainModule.currentmessageDontSaved = True
     End Sub
+
+    ' #### Begin message list ####
+    Private Sub btnNewEmail2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNewEmail2.Click
+        Using f As New FrmNewMessage
+            If f.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            Dim msg As New MessageClass With {.Subject = GetText("NewMessage", -1), .Body_HTML = "", .Body_Plain = ""}
+            ' A template's pictures lie beside its file; PrepareTemplate points the HTML at them.
+            If f.NewMode = 2 AndAlso File.Exists(f.TemplatePath) Then msg.Body_HTML = PrepareTemplate(File.ReadAllText(f.TemplatePath), f.TemplatePath)
+            AddMessage(msg)
+        End Using
+    End Sub
+
+    ''' <summary>Keeps Msg under a new ID at the end of the message list and shows it.</summary>
+    Private Sub AddMessage(Msg As MessageClass)
+        Msg.ID = GetGUID()
+        SaveMessage(Msg, Msg.ID)
+        Settings1.Messages.Add(New SettingsClass.MessageListClass With {.Created = Now, .ID = Msg.ID, .Subject = Msg.Subject})
+        SaveSettings()
+        RefreshMessagesList(Msg.ID)
+    End Sub
+
+    Private Sub btnSaveEmail2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSaveEmail2.Click
+        SaveCurrentMessageSub(CurrentMessageID)
+    End Sub
+
+    ''' <summary>A message is listed by its subject: renaming it changes the saved subject, and an empty name changes nothing.</summary>
+    Private Sub btnEditEmail2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEditEmail2.Click
+        Dim item = Settings1.Messages.Find(Function(m) m.ID = CurrentMessageID)
+        If item Is Nothing Then Exit Sub
+        Using f As New FrmEditEmail
+            f.txtName.Text = item.Subject
+            If f.ShowDialog(Me) <> DialogResult.OK OrElse Trim(f.txtName.Text) = "" Then Exit Sub
+            Dim msg = LoadMessage(item.ID)
+            msg.Subject = f.txtName.Text
+            SaveMessage(msg, item.ID)
+            item.Subject = msg.Subject
+            SaveSettings()
+            cmbMessageList.SelectedItem.Text = msg.Subject
+            ' The other edits keep their state: saved or not.
+            Dim changed = currentmessageDontSaved
+            txtSubject.Text = msg.Subject
+            currentmessageDontSaved = changed
+        End Using
+    End Sub
+
+    Private Sub btnRemoveEmail2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRemoveEmail2.Click
+        Dim item = Settings1.Messages.Find(Function(m) m.ID = CurrentMessageID)
+        If item Is Nothing OrElse MsgBox(GetText("RemoveMessage", -1) & " " & item.Subject, vbYesNo) <> MsgBoxResult.Yes Then Exit Sub
+        Settings1.Messages.Remove(item)
+        File.Delete(GetMessagePath(item.ID))
+        CurrentMessageID = ""
+        currentmessageDontSaved = False
+        SaveSettings()
+        RefreshMessagesList("")
+    End Sub
+
+    Private Sub btnImportEmail2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnImportEmail2.Click
+        Using ofd As New OpenFileDialog With {.Filter = "XML (*.xml)|*.xml|HTML (*.html;*.htm)|*.html;*.htm"}
+            If ofd.ShowDialog(Me) = DialogResult.OK Then ImportMessage(ofd.FileName)
+        End Using
+    End Sub
+
+    Private Sub btnExportEmail2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExportEmail2.Click
+        Using sfd As New SaveFileDialog With {.Filter = "XML (*.xml)|*.xml"}
+            If sfd.ShowDialog(Me) = DialogResult.OK Then ExportMessage(sfd.FileName)
+        End Using
+    End Sub
+
+    ''' <summary>The shown message as it stands, in the file format of the saved messages.</summary>
+    Friend Sub ExportMessage(FileName As String)
+        UniversalGetXMLFromObject_AndSave(CurrentMessage(), Log, FileName)
+    End Sub
+
+    ''' <summary>Adds as a new message a file that ExportMessage wrote, or an HTML file as the body.</summary>
+    Friend Sub ImportMessage(FileName As String)
+        Dim msg As New MessageClass
+        If Path.GetExtension(FileName).ToLower = ".xml" Then
+            UniversalGetObjectFromXML_AndRead(FileName, msg, Log)
+        ElseIf File.Exists(FileName) Then
+            msg.Subject = Path.GetFileNameWithoutExtension(FileName)
+            msg.Body_HTML = PrepareTemplate(File.ReadAllText(FileName), FileName)
+        End If
+        ' A file that could not be read (its error is logged) gives no message.
+        If msg.Subject Is Nothing AndAlso msg.Body_HTML Is Nothing Then
+            MsgBox(GetText("FileNotFound", -1) & ": " & FileName, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        AddMessage(msg)
+    End Sub
+    ' #### End message list ####
 
     Private Sub btnEmailListSync_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEmailListSync.Click, btnSyncUnsubscribes.Click
         SyncUnsubscribed(True, True)
