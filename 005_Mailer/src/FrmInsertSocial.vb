@@ -20,28 +20,28 @@ Public Class FrmInsertSocial
 
         Dim iVk As New Telerik.WinControls.UI.RadListDataItem
         iVk.Text = "Vkontakte"
-        ' Image.FromFile throws if the icon file is missing, which stops the rest of Load.
-        iVk.Image = Image.FromFile(Application.StartupPath & "\Social\Vk16x16.png")
+        ' LoadIcon throws if the icon file is missing, which stops the rest of Load.
+        iVk.Image = LoadIcon(Application.StartupPath & "\Social\Vk16x16.png")
         cmbSocial.Items.Add(iVk)
 
         Dim iTelegram As New Telerik.WinControls.UI.RadListDataItem
         iTelegram.Text = "Telegram"
-        iTelegram.Image = Image.FromFile(Application.StartupPath & "\Social\Telegram16x16.png")
+        iTelegram.Image = LoadIcon(Application.StartupPath & "\Social\Telegram16x16.png")
         cmbSocial.Items.Add(iTelegram)
 
         Dim iInstagram As New Telerik.WinControls.UI.RadListDataItem
         iInstagram.Text = "Instagram"
-        iInstagram.Image = Image.FromFile(Application.StartupPath & "\Social\Instagram16x16.png")
+        iInstagram.Image = LoadIcon(Application.StartupPath & "\Social\Instagram16x16.png")
         cmbSocial.Items.Add(iInstagram)
 
         Dim iTwitter As New Telerik.WinControls.UI.RadListDataItem
         iTwitter.Text = "Twitter"
-        iTwitter.Image = Image.FromFile(Application.StartupPath & "\Social\Twitter16x16.png")
+        iTwitter.Image = LoadIcon(Application.StartupPath & "\Social\Twitter16x16.png")
         cmbSocial.Items.Add(iTwitter)
 
         Dim iFacebook As New Telerik.WinControls.UI.RadListDataItem
         iFacebook.Text = "Facebook"
-        iFacebook.Image = Image.FromFile(Application.StartupPath & "\Social\Facebook16x16.png")
+        iFacebook.Image = LoadIcon(Application.StartupPath & "\Social\Facebook16x16.png")
         cmbSocial.Items.Add(iFacebook)
 
         cmbSocial.SelectedIndex = 0
@@ -56,6 +56,11 @@ Public Class FrmInsertSocial
         ' Index 1 makes "24x24" the default size.
         cmbSize.SelectedIndex = 1
     End Sub
+
+    ''' <summary>The icon read through the file system (Mono's Image.FromFile hands the program's backslash path on unmapped).</summary>
+    Private Shared Function LoadIcon(FileName As String) As Image
+        Return Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(FileName)))
+    End Function
 
     Private Sub FrmInsertSocial_Initialized(sender As Object, e As EventArgs) Handles MyBase.Initialized
         ApplyTheme(Me)

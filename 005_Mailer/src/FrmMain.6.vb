@@ -362,6 +362,17 @@ Partial Public Class FrmMain
         _MainModule.currentmessageDontSaved = True
     End Sub
 
+    ''' <summary>The plain-text part made from the HTML: the body's text, a line per line break and an empty line after each block.</summary>
+    Private Sub btnTextFromHTML_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTextFromHTML.Click
+        Dim rx As Func(Of String, String, String, String) = Function(s, pattern, r) System.Text.RegularExpressions.Regex.Replace(s, pattern, r, System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+        Dim doc As New HtmlAgilityPack.HtmlDocument
+        doc.LoadHtml(HTMLEdit.DocumentHTML)
+        Dim html = rx(If(doc.DocumentNode.SelectSingleNode("//body"), doc.DocumentNode).InnerHtml, "\s+", " ")
+        doc.LoadHtml(rx(rx(html, "<br\s*/?>", vbLf), "</(p|div|h\d|li|tr|table)>", vbLf & vbLf))
+        Dim lines = Net.WebUtility.HtmlDecode(doc.DocumentNode.InnerText).Split(vbLf).Select(Function(l) l.Trim())
+        txtPlainText.Text = rx(String.Join(vbCrLf, lines), "(\r\n){3,}", vbCrLf & vbCrLf).Trim()
+    End Sub
+
     ' #### Begin message list ####
     Private Sub btnNewEmail2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNewEmail2.Click
         Using f As New FrmNewMessage

@@ -79,7 +79,7 @@ Public Class FrmSpamCheck
                 Dim SpamScore As Double = 0
                 Dim Details As String = ""
 
-                Dim ln As String = vbNewLine
+                Dim ln As String = Environment.NewLine ' the line break that RunExternalExe writes
                 Dim taget_line As String = "content analysis details:"
                 Dim Start, Finish As Integer
                 ' CompareMethod.Text makes the match case-insensitive. If the header is missing,

@@ -148,7 +148,7 @@ namespace Telerik.WinControls.UI
             get
             {
                 if (hostedControl == null) return this;
-                return host ?? (host = new ToolStripControlHost(hostedControl));
+                return host ?? (host = new ToolStripControlHost(hostedControl) { Overflow = ToolStripItemOverflow.Never });
             }
         }
     }

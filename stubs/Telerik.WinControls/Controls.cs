@@ -136,9 +136,25 @@ namespace Telerik.WinControls.UI
             }
         }
 
+        // Mono's CheckBox raises only CheckedChanged when Checked is set, and both when CheckState is: each change is told once.
+        private ToggleState toldState;
+
         protected override void OnCheckStateChanged(EventArgs e)
         {
             base.OnCheckStateChanged(e);
+            TellToggleState();
+        }
+
+        protected override void OnCheckedChanged(EventArgs e)
+        {
+            base.OnCheckedChanged(e);
+            TellToggleState();
+        }
+
+        private void TellToggleState()
+        {
+            if (ToggleState == toldState) return;
+            toldState = ToggleState;
             ToggleStateChanged?.Invoke(this, new StateChangedEventArgs(ToggleState));
         }
     }
