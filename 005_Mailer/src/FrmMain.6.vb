@@ -368,7 +368,7 @@ Partial Public Class FrmMain
         Dim doc As New HtmlAgilityPack.HtmlDocument
         doc.LoadHtml(HTMLEdit.DocumentHTML)
         Dim html = rx(If(doc.DocumentNode.SelectSingleNode("//body"), doc.DocumentNode).InnerHtml, "\s+", " ")
-        doc.LoadHtml(rx(rx(html, "<br\s*/?>", vbLf), "</(p|div|h\d|li|tr|table)>", vbLf & vbLf))
+        doc.LoadHtml(rx(rx(html, "<(br|hr)\s*/?>", vbLf), "</(p|div|h\d|li|tr|table)>", vbLf & vbLf))
         Dim lines = Net.WebUtility.HtmlDecode(doc.DocumentNode.InnerText).Split(vbLf).Select(Function(l) l.Trim())
         txtPlainText.Text = rx(String.Join(vbCrLf, lines), "(\r\n){3,}", vbCrLf & vbCrLf).Trim()
     End Sub

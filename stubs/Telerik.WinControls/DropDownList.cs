@@ -29,7 +29,10 @@ namespace Telerik.WinControls.UI
         public RadListDataItem(string text) { Text = text; }
         public RadListDataItem(string text, object value) { Text = text; this.value = value; }
 
-        public virtual string Text { get; set; }
+        private string text;
+
+        /// <summary>A new text shows at once in the list that holds the item.</summary>
+        public virtual string Text { get { return text; } set { text = value; Owner?.RefreshEntry(this); } }
         public object Value { get { return value ?? Text; } set { this.value = value; } }
         public virtual bool Checked { get; set; }
         public object DataBoundItem { get; internal set; }
@@ -176,6 +179,14 @@ namespace Telerik.WinControls.UI
         }
 
         internal virtual RadListDataItem CreateItem(string text) { return new RadListDataItem(text); }
+
+        internal void RefreshEntry(RadListDataItem item)
+        {
+            int i = Items.IndexOf(item);
+            if (i < 0) return;
+            RefreshItem(i);
+            Invalidate();
+        }
 
         /// <summary>The item for an entry of the combo box's list: itself, or a wrapper for a bound object.</summary>
         internal RadListDataItem Wrap(object entry)
