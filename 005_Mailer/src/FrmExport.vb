@@ -89,6 +89,38 @@ Public Class FrmExport
         Me.DialogResult = DialogResult.Cancel
     End Sub
 
+    ''' <summary>
+    ''' Writes the contacts that the chosen filter keeps, one line each with the chosen fields in
+    ''' the order they were picked; a field holding the delimiter or a quote is put in quotes.
+    ''' </summary>
+    Friend Sub SaveFile(Items As List(Of EmailListClass.EmailListItem))
+        Dim Delim As String = {vbTab, ",", ";"}(cmbTab.SelectedIndex)
+        Dim Field = Function(s As String) If(s.Contains(Delim) OrElse s.Contains(""""), """" & s.Replace("""", """""") & """", s)
+        Dim Lines As New List(Of String)
+        If chkSaveFieldsNames.Checked Then Lines.Add(String.Join(Delim, DestFields.Select(Function(f) Field(f.Name))))
+
+        For Each itm In Items
+            Select Case cmbExportType.SelectedIndex
+                Case 1 : If Not itm.IsSubscribed Then Continue For
+                Case 2 : If itm.IsSubscribed Then Continue For
+                Case 3 : If Not itm.IsActive Then Continue For
+                Case 4 : If itm.IsActive Then Continue For
+            End Select
+            Lines.Add(String.Join(Delim, DestFields.Select(Function(f)
+                                                               Dim v As String = "" & CallByName(itm, f.Value, CallType.Get)
+                                                               If f.Value = "Email" AndAlso chkQuoteEmail.Checked Then v = "<" & v & ">"
+                                                               Return Field(v)
+                                                           End Function)))
+        Next
+
+        Try
+            IO.File.WriteAllLines(txtFile.Text, Lines)
+        Catch ex As Exception
+            Log.Write(ex)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+
     Private Sub btnBrowse_Click(sender As Object, e As EventArgs) Handles btnBrowse.Click
         Using dialog As New SaveFileDialog()
             dialog.Filter = "CSV files (*.csv)|*.csv|TXT files (*.txt)|*.txt|All files (*.*)|*.*"

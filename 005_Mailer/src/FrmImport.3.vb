@@ -406,7 +406,7 @@ Partial Public Class FrmImport
                             ' Stats are refreshed on the first contact and then every
                             ' UpdateInterface + 1 contacts. With UpdateInterface = 10 they refresh
                             ' at contacts 0, 11, 22 and so on.
-                            If uiUpdateCount = 0 Then UpdateStats(itemCount, NumLines, nItemsImported, nItemsSubscribed, nItemsUnSubscribed, nItemsDeleted)
+                            If uiUpdateCount = 0 Then UpdateStats(itemCount, NumLines, nItemsImported, nItemsDeleted, nItemsSubscribed, nItemsUnSubscribed)
                             uiUpdateCount = uiUpdateCount + 1
                             If uiUpdateCount > UpdateInterface Then uiUpdateCount = 0
 
@@ -513,8 +513,8 @@ Partial Public Class FrmImport
                                 End Select
                             Next
 
-                            ' OperationMode 0 passes True and every other mode passes False.
-                            GetData2(If(OperationMode = 0, True, False), el, SubscribeIfExists, nItemsSubscribed, nItemsImported, nItemsDeleted, nItemsUnSubscribed, DBTrans, sqlConnection1)
+                            ' OperationMode 0 adds (False) and every other mode removes (True).
+                            GetData2(OperationMode <> 0, el, SubscribeIfExists, nItemsSubscribed, nItemsUnSubscribed, nItemsImported, nItemsDeleted, DBTrans, sqlConnection1)
 
 NextRow:
                         Catch ex As Exception
@@ -535,7 +535,7 @@ NextRow:
 
         ' A final refresh after the loop shows the totals even when the last contacts fell between
         ' throttled updates.
-        UpdateStats(itemCount, NumLines, nItemsImported, nItemsSubscribed, nItemsUnSubscribed, nItemsDeleted)
+        UpdateStats(itemCount, NumLines, nItemsImported, nItemsDeleted, nItemsSubscribed, nItemsUnSubscribed)
     End Sub
 
 #End Region

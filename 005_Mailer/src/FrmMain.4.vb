@@ -278,6 +278,22 @@ Partial Public Class FrmMain
     End Sub
 #End Region
 
+#Region "LIST IMPORT / EXPORT"
+    ''' <summary>The wizard adds to or removes from the current list; the grid shows the result.</summary>
+    Private Sub btnEmailListImport3_Click(sender As Object, e As EventArgs) Handles btnEmailListImport3.Click
+        Using f As New FrmImport()
+            f.ShowDialog(Me)
+        End Using
+        LoadShowList(CurrentEmailListID)
+    End Sub
+
+    Private Sub btnEmailListExport3_Click(sender As Object, e As EventArgs) Handles btnEmailListExport3.Click
+        Using f As New FrmExport()
+            If f.ShowDialog(Me) = DialogResult.OK Then f.SaveFile(_SQL.LoadEmailList(CurrentEmailListID, False).Items)
+        End Using
+    End Sub
+#End Region
+
 #Region "SMTP Settings"
     Private Sub cmbSMTPServers2_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs)
     End Sub
