@@ -1,5 +1,7 @@
 // Stand-in for Telerik UI for WinForms: members that the Mailer's designers set and the other programs don't.
+using System;
 using System.Drawing;
+using System.Windows.Forms;
 
 namespace Telerik.WinControls.UI
 {
@@ -7,5 +9,15 @@ namespace Telerik.WinControls.UI
     {
         /// <summary>Where the item lays out its content in the bar (the ToolStrip's own Alignment is left or right).</summary>
         public new ContentAlignment Alignment { get; set; }
+    }
+
+    public partial class RadCommandBar
+    {
+        /// <summary>A bar sizes itself to its items: a designer height of 0 (the Mailer's) takes the bar's own height.</summary>
+        protected override void SetBoundsCore(int x, int y, int width, int height, BoundsSpecified specified)
+        {
+            if (height < 2) height = Math.Max(GetPreferredSize(new Size(width, 0)).Height, 30);
+            base.SetBoundsCore(x, y, width, height, specified);
+        }
     }
 }
