@@ -290,7 +290,7 @@ Partial Public Class FrmImport
 
                           End Sub)
 
-                DoImportCSV(sPath, iNumLines, Delimiter, FieldsToImport, AlreadyValidated, OperationMode, SubscribeIfExists)
+                If FieldsToImport IsNot Nothing Then DoImportCSV(sPath, iNumLines, Delimiter, FieldsToImport, AlreadyValidated, OperationMode, SubscribeIfExists)
 
             Case ImportStepEnum.ImportFromClipboard
                 Dim Contents As String

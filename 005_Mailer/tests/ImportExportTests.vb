@@ -36,29 +36,32 @@ Public Class ImportExportTests
     End Sub
 
     ''' <summary>
-    ''' Clicks, and hands each dialog that opens (in turn) to the next script; a dialog still open
-    ''' after its script is closed. A failed assertion inside a script fails the test.
+    ''' Clicks, and hands each dialog that opens (in turn, one opened inside another's script
+    ''' included: each script has its own timer) to the next script; a dialog still open after its
+    ''' script is closed. A failed assertion inside a script fails the test.
     ''' </summary>
     Private Shared Sub Drive(click As Action, ParamArray scripts() As Action(Of Form))
         Dim failure As Exception = Nothing, done As New List(Of Form), i = 0
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               Dim d = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso TypeOf x IsNot FrmMain AndAlso Not done.Contains(x))
-                               If d Is Nothing OrElse i >= scripts.Length Then Return
-                               done.Add(d)
-                               i += 1
-                               t.Stop()
-                               Try
-                                   If failure Is Nothing Then scripts(i - 1)(d)
-                               Catch ex As Exception
-                                   failure = ex
-                               End Try
-                               If d.Visible AndAlso d.DialogResult = DialogResult.None Then d.Close()
-                               If i < scripts.Length Then t.Start()
-                           End Sub
-        t.Start()
+        Dim timers = scripts.Select(Function(script, k)
+                                        Dim t As New Timer With {.Interval = 50}
+                                        AddHandler t.Tick, Sub()
+                                                               Dim d = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso TypeOf x IsNot FrmMain AndAlso Not done.Contains(x))
+                                                               If d Is Nothing OrElse i <> k Then Return
+                                                               t.Stop()
+                                                               done.Add(d)
+                                                               i += 1
+                                                               Try
+                                                                   If failure Is Nothing Then script(d)
+                                                               Catch ex As Exception
+                                                                   failure = ex
+                                                               End Try
+                                                               If d.Visible AndAlso d.DialogResult = DialogResult.None Then d.Close()
+                                                           End Sub
+                                        t.Start()
+                                        Return t
+                                    End Function).ToList()
         click()
-        t.Dispose()
+        timers.ForEach(Sub(t) t.Dispose())
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
         Assert.Equal(scripts.Length, i)
     End Sub
@@ -251,12 +254,13 @@ Public Class ImportExportTests
             Assert.Equal("2/0/2/1", Import(f, CsvFile(file)))
             Assert.DoesNotContain(_SQL.LoadEmailList(_MainModule.CurrentEmailListID, False).Items, Function(c) c.Email = "pete@example.org")
 
-            ' An unreachable URL leaves nothing to link, and Next does not start the import; a
-            ' missing file stops the wizard on its page.
+            ' An unreachable URL leaves nothing to link, and Next does not start the import; a file
+            ' that is gone when the import starts: the wizard says so and imports nothing.
             Dim closed As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
             closed.Start()
             Dim url = "http://127.0.0.1:" & CType(closed.LocalEndpoint, Net.IPEndPoint).Port & "/list.csv"
             closed.Stop()
+            Dim told As String = Nothing
             Drive(Sub() f.btnEmailListImport3.PerformClick(),
                   Sub(d)
                       Dim w = DirectCast(d, FrmImport)
@@ -274,10 +278,16 @@ Public Class ImportExportTests
                           WaitFor(Function() w.btnPrev.Enabled)
                           w.btnPrev.PerformClick()
                       Next
-                      CsvFile(TempFile("missing.csv"))(w)
-                      Assert.Throws(Of FileNotFoundException)(Sub() w.btnNext.PerformClick())
-                      Assert.Same(w.ImportFromFileStep, w.TabsImport.SelectedPage)
-                  End Sub)
+                      IO.File.WriteAllText(file, Csv)
+                      CsvFile(file)(w)
+                      w.btnNext.PerformClick()
+                      w.cmbEmail.SelectedIndex = 1
+                      IO.File.Delete(file)
+                      w.btnNext.PerformClick()
+                      WaitFor(Function() w.lblStatus.Text = common.Translations.GetText("Completed", -1))
+                  End Sub,
+                  Sub(m) told = m.GetType().Name)
+            Assert.Equal("MessageBoxForm", told)
             Assert.Equal(7, _SQL.GetCountEmailsFromList(_MainModule.CurrentEmailListID))
             f.Close()
         End Using
