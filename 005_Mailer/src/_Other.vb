@@ -546,6 +546,25 @@ Module _Other
     End Function
 
     ''' <summary>
+    ''' The bounce form while it is open (set by its Load, cleared by its Closed handler); Nothing
+    ''' otherwise, as in the timer's silent runs.
+    ''' </summary>
+    Friend frmProcessBouncesInstance As frmProcessBounces
+
+    ''' <summary>
+    ''' Text of Imap's LastErrorXml: the failing method and its messages. Text that is not XML is
+    ''' returned as it is.
+    ''' </summary>
+    Friend Function getChilkatErrorText(XmlText As String) As String
+        Try
+            Dim x As XElement = XElement.Parse(XmlText)
+            Return x.@method & ": " & String.Join(vbNewLine, x.Elements().Select(Function(m) m.Value))
+        Catch ex As Exception
+            Return XmlText
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Turns Chilkat's LastErrorXml into text. When not silent it is shown in a message box, but
     ''' only if the bounce form exists; in silent mode it goes to the log instead.
     ''' </summary>
@@ -585,7 +604,7 @@ Module _Other
     ''' Settings1.BounceEmailsCache are skipped, so reading the same mailbox again does not act
     ''' twice on one address.
     ''' </summary>
-    Friend Sub DoProcessBounces(DD As SettingsClass.BounceProfileClass, silentMode As Boolean)
+    Friend Sub DoProcessBounces(DD As SettingsClass.BounceProfileClass, Optional silentMode As Boolean = False)
         Dim BounceAddresses As New List(Of String)
         Dim EmailsToRemove As New List(Of EmailsToRemoveClass)
 
@@ -652,6 +671,8 @@ Module _Other
                 Dim bounce As New Chilkat.Bounce
 
                 For I = 0 To bundle.MessageCount - 1
+                    ' The form's Stop button ends the run here; what was gathered is still applied.
+                    If frmProcessBouncesInstance IsNot Nothing AndAlso frmProcessBouncesInstance.Bounces_Stop Then Exit For
                     Dim email As Chilkat.Email = bundle.GetEmail(I)
                     If Not silentMode Then AddLog_frmProcessBounces(Translations.GetText("ProcessingEmail") & " " & (I + 1) & "/" & bundle.MessageCount)
 

@@ -479,7 +479,7 @@ Public Class frmProcessBounces
         ' Only sets the flag; StartProcess clears it again.
         Bounces_Stop = True
     End Sub
-    Private Bounces_Stop = False
+    Friend Bounces_Stop = False
 
     ''' <summary>
     ''' Runs on the UI thread, so the form waits for the connect. It uses the values in the fields,
