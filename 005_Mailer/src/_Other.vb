@@ -546,25 +546,6 @@ Module _Other
     End Function
 
     ''' <summary>
-    ''' The bounce form while it is open (set by its Load, cleared by its Closed handler); Nothing
-    ''' otherwise, as in the timer's silent runs.
-    ''' </summary>
-    Friend frmProcessBouncesInstance As frmProcessBounces
-
-    ''' <summary>
-    ''' Text of Imap's LastErrorXml: the failing method and its messages. Text that is not XML is
-    ''' returned as it is.
-    ''' </summary>
-    Friend Function getChilkatErrorText(XmlText As String) As String
-        Try
-            Dim x As XElement = XElement.Parse(XmlText)
-            Return x.@method & ": " & String.Join(vbNewLine, x.Elements().Select(Function(m) m.Value))
-        Catch ex As Exception
-            Return XmlText
-        End Try
-    End Function
-
-    ''' <summary>
     ''' Turns Chilkat's LastErrorXml into text. When not silent it is shown in a message box, but
     ''' only if the bounce form exists; in silent mode it goes to the log instead.
     ''' </summary>
