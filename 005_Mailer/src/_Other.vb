@@ -738,7 +738,7 @@ Module _Other
             ' SelectedListOnly acts on CurrentEmailListID alone. AllLists takes every list except
             ' those with Type -1.
             Select Case DD.ListMode
-                Case SettingsClass.BounceProfileClass.ListModeEnum.SelectedListOnly
+                Case SettingsClass.BounceProfileClass.ListModeEnum.CurrentListOnly
                     ListsToRemove.Add(CurrentEmailListID)
                 Case SettingsClass.BounceProfileClass.ListModeEnum.AllLists
                     Dim l As List(Of SettingsClass.EmailListsClass) = GetEmailLists()
