@@ -1,0 +1,144 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports Xunit
+Imports _Mailer_
+
+''' <summary>
+''' Bounce processing (frmProcessBounces, _Other.DoProcessBounces) against a private dovecot on
+''' 127.0.0.1 whose INBOX holds imap/mail/*.eml: a hard bounce (test1), a soft bounce (test2), an
+''' out-of-office reply (test3) and an unsubscribe request (test4) to the sample list's contacts.
+''' </summary>
+Public Class BounceTests
+
+    ''' <summary>A dovecot of its own for each test, stopped on Dispose.</summary>
+    Private Class ImapServer
+        Implements IDisposable
+        Public ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "mailer-imap-" & Guid.NewGuid().ToString("N"))
+        Public ReadOnly Port As Integer
+
+        Public Sub New()
+            Dim l As New TcpListener(IPAddress.Loopback, 0)
+            l.Start()
+            Port = CType(l.LocalEndpoint, IPEndPoint).Port
+            l.Stop()
+            Dim script = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "imap", "start-dovecot.sh")
+            Using p = Process.Start(New ProcessStartInfo("bash", """" & script & """ """ & Dir & """ " & Port) With {.UseShellExecute = False, .RedirectStandardError = True})
+                Dim err = p.StandardError.ReadToEnd()
+                Assert.True(p.WaitForExit(20000) AndAlso p.ExitCode = 0, "dovecot did not start: " & err)
+            End Using
+        End Sub
+
+        ''' <summary>The messages' maildir flags (S seen, T deleted), one string per message.</summary>
+        Public Function Flags() As String()
+            Dim box = Path.Combine(Dir, "mail", "bounces")
+            Return Directory.GetFiles(Path.Combine(box, "new")).Concat(Directory.GetFiles(Path.Combine(box, "cur"))).
+                Select(Function(n) If(n.Contains(":2,"), n.Substring(n.IndexOf(":2,") + 3), "")).ToArray()
+        End Function
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Dim pid = Path.Combine(Dir, "run", "master.pid")
+            If File.Exists(pid) Then Process.GetProcessById(CInt(File.ReadAllText(pid).Trim())).Kill()
+        End Sub
+    End Class
+
+    Private Shared Function Subscribed(email As String) As Boolean
+        Return _SQL.LoadEmailList(CurrentEmailListID, False).Items.Single(Function(c) c.Email = email).IsSubscribed
+    End Function
+
+    ''' <summary>Opens frmProcessBounces on the first profile pointed at the server, as its Load shows it.</summary>
+    Private Shared Function OpenForm(server As ImapServer, password As String) As frmProcessBounces
+        DataLayerTests.FreshStart()
+        CurrentEmailListID = CInt(_Settings.Settings1.LastEmailListID)
+        Dim f As New frmProcessBounces
+        f.Show()
+        f.chkSSL.Checked = False
+        f.chkTLS.Checked = False
+        f.txtPOP3.Text = "127.0.0.1"
+        f.txtPort.Text = server.Port.ToString()
+        f.txtLogin.Text = "bounces"
+        f.txtPassword.Text = password
+        Return f
+    End Function
+
+    Private Shared Sub WaitForEnd(f As frmProcessBounces)
+        Dim until = Now.AddSeconds(60)
+        Do
+            Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop Until f.btnStart.Enabled OrElse Now > until
+        Assert.True(f.btnStart.Enabled, "the run did not end: " & f.txtLog.Text)
+    End Sub
+
+    Private Shared Function LogLine(sign As String, email As String, type As SettingsClass.BounceProfileClass.BounceTypeClass.BounceTypeEnum) As String
+        Return sign & email & ", Type: " & _Other.GetBounceName(type) & " (" & CInt(type) & ")"
+    End Function
+
+    <Fact>
+    Public Sub StartClassifiesTheMailboxAndAppliesTheProfile()
+        Using server As New ImapServer()
+            Dim f = OpenForm(server, "secret")
+            Try
+                ' The default profile acts on hard bounces and unsubscribe requests by unsubscribing.
+                f.btnStart.PerformClick()
+                WaitForEnd(f)
+                Dim log = f.txtLog.Text
+                Assert.Contains(LogLine("[+]", "test1@testzalveno.com", SettingsClass.BounceProfileClass.BounceTypeClass.BounceTypeEnum.Hard), log)
+                Assert.Contains(LogLine("[-]", "test2@testzalveno.com", SettingsClass.BounceProfileClass.BounceTypeClass.BounceTypeEnum.Soft), log)
+                Assert.Contains(LogLine("[-]", "test3@testzalveno.com", SettingsClass.BounceProfileClass.BounceTypeClass.BounceTypeEnum.AutoReply_OutOfOffice), log)
+                Assert.Contains(LogLine("[+]", "test4@testzalveno.com", SettingsClass.BounceProfileClass.BounceTypeClass.BounceTypeEnum.Unsubscribe), log)
+
+                Assert.False(Subscribed("test1@testzalveno.com"))
+                Assert.True(Subscribed("test2@testzalveno.com"))
+                Assert.True(Subscribed("test3@testzalveno.com"))
+                Assert.False(Subscribed("test4@testzalveno.com"))
+                Assert.Equal(4, _Settings.Settings1.BounceEmailsCache.Count)
+                ' Each new bounce is read and marked deleted on the server.
+                Assert.Equal({"ST", "ST", "ST", "ST"}, server.Flags())
+            Finally
+                f.Close()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StopEndsTheRunBeforeTheMessagesAreActedOn()
+        Using server As New ImapServer()
+            Dim f = OpenForm(server, "secret")
+            Try
+                f.btnStart.PerformClick()
+                f.btnStop.PerformClick()
+                WaitForEnd(f)
+                Assert.DoesNotContain("[+]", f.txtLog.Text)
+                Assert.True(Subscribed("test1@testzalveno.com"))
+                Assert.Empty(_Settings.Settings1.BounceEmailsCache)
+            Finally
+                f.Close()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TimerRunWithAWrongPasswordLogsTheErrorText()
+        Using server As New ImapServer()
+            DataLayerTests.FreshStart()
+            CurrentEmailListID = CInt(_Settings.Settings1.LastEmailListID)
+            Dim p = _Settings.Settings1.BounceProfiles(0)
+            p.Server = "127.0.0.1"
+            p.Port = server.Port
+            p.SSL = False
+            p.Login = "bounces"
+            p.Password = "wrong"
+            Dim logFile = common.GetAppDataPath() & "\log-sender.txt"
+            Dim before = If(File.Exists(logFile), File.ReadAllText(logFile).Length, 0)
+            _Other.DoProcessBounces(p, True)
+            Dim written = File.ReadAllText(logFile).Substring(before)
+            ' The log gets the error's text, without the XML around it.
+            Assert.Contains(" Authentication failed." & vbCrLf, written)
+            Assert.DoesNotContain("<message>", written)
+            Assert.True(Subscribed("test1@testzalveno.com"))
+            Assert.Equal({"", "", "", ""}, server.Flags())
+        End Using
+    End Sub
+
+End Class
