@@ -4,11 +4,11 @@
 ''' </summary>
 Friend Module AppState
     Friend HighlightColor As Color
-    Public ActiveLog As common.MainLog
-    Public PrimaryValidator As Verifier.ValidatorDataClass
-    Public SecondaryValidator As Verifier.ValidatorDataClass
+    Public Log As common.MainLog
+    Public ValidatorData As common.ValidatorDataClass
+    Public ValidatorData_Previous As common.ValidatorDataClass
     Public IsRunning As Boolean
-    Public CurrentJob As WaitingDialog
+    Public frmWaitInstance As FrmProcessing
     Friend CurrentTracker As ProgressTracker
     Friend VerifierThreads As List(Of Verifier.VerifierThreadsClass)
 End Module

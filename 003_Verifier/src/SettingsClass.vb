@@ -7,60 +7,60 @@ Imports common
 ''' </summary>
 <DataContract(Namespace:="Z")>
 Public Class SettingsClass
-Private _LastProjectFile As String
-Private _HWID As String
-Private _ComputerName As String
-Private _LicensesThisPC As List(Of common.AccountReplyClass.LicenseClass)
-Private _Login As String
-Private _Password As String
-Private _ComputerID As String
-Private _Scripts As List(Of ScriptClass)
-Private _ID As Integer
-Private _Proxies As List(Of ProxyClass)
-Private _ProxyEnabled As Boolean
-Private _BlackList_Str As String
-Private _TemporaryList_Str As String
-Private _NumThreads As Integer
-Private _NumTry As Integer
-Private _Timeout As Integer
-Private _HELO As String
-Private _HELOAutoUpdate As Boolean
-Private _MAILFROM_Str As String
-Private _Email_Syntax As Boolean
-Private _Email_Fake As Boolean
-Private _Email_Free As Boolean
-Private _Email_Temporary As Boolean
-Private _Email_Mat As Boolean
-Private _Email_MX As Boolean
-Private _Email_MailBox As Boolean
-Private _Email_MailBox_SMTP_Port As String
-Private _Email_CatchAll As Boolean
-Private _Email_BlackList As Boolean
-Private _FromEmail_List As List(Of String)
-Private _ValidationStartTime As DateTime
-Private _TemporaryList_List As List(Of String)
-Private _BlackList_List As List(Of String)
-Private _VerifierMode As ProtectionMode
-Private _Email_WebsiteExists As Boolean
-Private _ScriptThreadsNum As Integer
-Private _Email_FilterByDomainZone As Boolean
-Private _EmailDomainFilterExtension As List(Of String)
-Private _DomainZoneFilterMode As Integer
+<DataMember()> Public Property LastProjectFile As String
+<DataMember()> Public Property HWID As String
+<DataMember()> Public Property ComputerName As String
+<DataMember()> Public Property LicensesThisPC As New List(Of common.AccountReplyClass.LicenseClass)
+<DataMember()> Public Property Login As String
+<DataMember()> Public Property Password As String
+<DataMember()> Public Property ComputerID As String
+<DataMember()> Public Property Scripts As List(Of ScriptClass)
+<DataMember()> Public Property ID As Integer
+<DataMember()> Public Property Proxies As List(Of ProxyClass)
+<DataMember()> Public Property ProxyEnabled As Boolean
+<DataMember()> Public Property BlackList_Str As String
+<DataMember()> Public Property TemporaryList_Str As String
+<DataMember()> Public Property NumThreads As Integer
+<DataMember()> Public Property NumTry As Integer
+<DataMember()> Public Property Timeout As Integer
+<DataMember()> Public Property HELO As String
+<DataMember()> Public Property HELOAutoUpdate As Boolean
+<DataMember()> Public Property MAILFROM_Str As String
+<DataMember()> Public Property Email_Syntax As Boolean
+<DataMember()> Public Property Email_Fake As Boolean
+<DataMember()> Public Property Email_Free As Boolean
+<DataMember()> Public Property Email_Temporary As Boolean
+<DataMember()> Public Property Email_Mat As Boolean
+<DataMember()> Public Property Email_MX As Boolean
+<DataMember()> Public Property Email_MailBox As Boolean
+<DataMember()> Public Property Email_MailBox_SMTP_Port As String
+<DataMember()> Public Property Email_CatchAll As Boolean
+<DataMember()> Public Property Email_BlackList As Boolean
+<DataMember()> Public Property FromEmail_List As List(Of String)
+<DataMember()> Public Property ValidationStartTime As DateTime
+<DataMember()> Public Property TemporaryList_List As List(Of String)
+<DataMember()> Public Property BlackList_List As List(Of String)
+<DataMember()> Public Property VerifierMode As VerifierMode
+<DataMember()> Public Property Email_WebsiteExists As Boolean
+<DataMember()> Public Property ScriptThreadsNum As Integer
+<DataMember()> Public Property Email_FilterByDomainZone As Boolean
+<DataMember()> Public Property EmailDomainFilterExtension As List(Of String)
+<DataMember()> Public Property DomainZoneFilterMode As Integer
 
 ''' <summary>
 ''' Nested types share the "Z" contract namespace, so their serialized names depend on it too.
 ''' </summary>
 <DataContract(Namespace:="Z")>
 Public Class ProxyClass
-    Private _Address As String
-    Private _Port As String
-    Private _Login As String
-    Private _Password As String
-    Private _Type As ProxyType
-    Private _Status As ProxyStatus
-    Private _IsActive As Boolean
-    Private _ReplyTime As String
-    Private _Tag As String
+    <DataMember()> Public Property Address As String
+    <DataMember()> Public Property Port As String
+    <DataMember()> Public Property Login As String
+    <DataMember()> Public Property Password As String
+    <DataMember()> Public Property Type As ProxyType
+    <DataMember()> Public Property Status As ProxyStatus
+    <DataMember()> Public Property IsActive As Boolean
+    <DataMember()> Public Property ReplyTime As String
+    <DataMember()> Public Property Tag As String
 
 End Class
 
@@ -102,11 +102,11 @@ End Enum
 
 <DataContract(Namespace:="Z")>
 Public Class ScriptClass
-    Private _ID As String
-    Private _URL As String
-    Private _Status As ScriptStatus
-    Private _Details As String
-    Private _Tag As String
+    <DataMember()> Public Property ID As String
+    <DataMember()> Public Property URL As String
+    <DataMember()> Public Property Status As ScriptStatus
+    <DataMember()> Public Property Details As String
+    <DataMember()> Public Property Tag As String
 End Class
 
 ''' <summary>

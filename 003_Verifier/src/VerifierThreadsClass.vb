@@ -2,6 +2,6 @@
 ''' Friend keeps this type visible only inside its own assembly.
 ''' </summary>
 Friend Class VerifierThreadsClass
-    Private _ID As String
-    Private _Email As String
+    Public Property ID As String
+    Public Property Email As String
 End Class

@@ -6,7 +6,7 @@ Imports System.Text
 Imports System.IO
 Imports System.Web
 
-Imports ValidatorDataClass
+Imports common.ValidatorDataClass
 Imports System.Text.RegularExpressions
 Imports System.Threading.Tasks
 

@@ -22,7 +22,13 @@ Public Class ValidatorDataClass
     Public Class ValidatorDataClassItem
 
         <DataMember()>
+        Public Property ID As String
+
+        <DataMember()>
         Public Property Email As String
+
+        <DataMember()>
+        Public Property Log As String
 
         <DataMember()>
         Public Property Status As String
@@ -31,12 +37,14 @@ Public Class ValidatorDataClass
         Public Property _Data As New Dictionary(Of String, String)
 
         ''' <summary>
-        ''' The list is Email, Status, then the _Data keys in dictionary enumeration order.
+        ''' The list is ID, Email, Log, Status, then the _Data keys in dictionary enumeration order.
         ''' </summary>
         Public ReadOnly Property GetPropertyNames As List(Of String)
             Get
                 Dim res As New List(Of String)
+                res.Add("ID")
                 res.Add("Email")
+                res.Add("Log")
                 res.Add("Status")
                 For Each a In _Data
                     res.Add(a.Key)
@@ -54,8 +62,12 @@ Public Class ValidatorDataClass
             Get
                 Dim res As String = Nothing
                 Select Case FieldName.ToLower
+                    Case "id"
+                        res = _ID
                     Case "email"
                         res = _Email
+                    Case "log"
+                        res = _Log
                     Case "status"
                         ' Val keeps only the leading number, so "2 ok" reads back as "2".
                         res = Val(_Status)
@@ -73,8 +85,12 @@ Public Class ValidatorDataClass
             Set(value As String)
                 Select Case FieldName.ToLower
                     ' The underscore forms are accepted so backing-field names also map here.
+                    Case "id", "_id"
+                        _ID = value
                     Case "email", "_email"
                         _Email = value
+                    Case "log", "_log"
+                        _Log = value
                     Case "status", "_status"
                         ' Non-numeric text is stored as "0".
                         _Status = Val(value)
