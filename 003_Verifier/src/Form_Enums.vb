@@ -1,4 +1,4 @@
-Friend Enum VerifierMode
+Public Enum VerifierMode
     FastMode = 0
     Full_DirectConnection = 1
     Full_WithScripts = 2

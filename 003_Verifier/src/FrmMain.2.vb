@@ -76,7 +76,7 @@ Partial Public Class FrmMain
                             End If
 
                             ' The array is 0-based and ClosedXML cells are 1-based.
-                            Ws.Cell(i + 1, k + 1).Value = T
+                            Ws.Cell(CInt(i + 1), CInt(k + 1)).Value = T
                         Next
                     Next
 

@@ -403,7 +403,7 @@ Partial Public Class FrmMain
             ' items have gets no column.
             Dim properties = data(0).GetPropertyNames()
 
-            For Each name In properties
+            For Each name As String In properties
 
                 Select Case name
 

@@ -110,6 +110,6 @@ Public Class FrmOpenFile
     End Sub
 
     Private Sub btnHelp_Click(sender As Object, e As EventArgs) Handles btnHelp.Click
-        GoManual(ManualPageEnum.FilteringIncoming)
+        GoManual(ManualPageEnum.import_kontaktov)
     End Sub
 End Class

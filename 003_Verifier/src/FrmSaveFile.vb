@@ -374,7 +374,7 @@ Public Class FrmSaveFile
     End Sub
 
     Private Sub btnHelp_Click(sender As System.Object, e As System.EventArgs) Handles btnHelp.Click
-        GoManual(common.Module1.ManualPageEnum.ExportSettings)
+        GoManual(common.Module1.ManualPageEnum.ehksport_kontaktov)
     End Sub
 
     ''' <summary>

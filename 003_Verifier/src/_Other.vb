@@ -147,7 +147,7 @@ Module _Other
                     For Each s As String In Fields2
                         Try
                             Dim vll As String = ""
-                            vll = dv.Item(s)
+                            vll = dv.GetPropertyValue(s)
                             vll = ReplaceVal(vll)
                             If vll <> "" Then
                                 ' Values holding the delimiter or a quote are wrapped in quotes.

@@ -603,7 +603,7 @@ Partial Public Class FrmMain
                         ' Stats are sent for every export mode, even while a CSV or Excel task may
                         ' still be running. The count sent is all items, not only the exported
                         ' ones, and any failure is ignored.
-                        SendStats(_Settings.Settings1.Login, _Settings.Settings1.Password, Log, StatsTypeEnum.Export, ValidatorData.Items.Count, "")
+                        SendStats(_Settings.Settings1.Login, _Settings.Settings1.Password, Log, StatsTypeEnum.EmailsVerifiedAndExported, ValidatorData.Items.Count, "")
                     Catch ex As Exception
                     End Try
 

@@ -24,7 +24,7 @@ Public Class frmPort
     End Sub
 
     Private Sub lblHelp_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lblHelp.LinkClicked
-        common.Module1.GoManual(common.Module1.ManualPageEnum.frmPort_SMTPport)
+        common.Module1.GoManual(common.Module1.ManualPageEnum._25_port)
     End Sub
 
     Private Sub CheckPortSub()

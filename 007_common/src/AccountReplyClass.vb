@@ -59,5 +59,9 @@ Public Class AccountReplyClass
         <EnumMember()> EmailVerifierSingleServer = 12
 
         <EnumMember()> EmailSenderSingleServer = 13
+
+        <EnumMember()> Basic = 21
+
+        <EnumMember()> Premium = 22
     End Enum
 End Class
