@@ -73,4 +73,92 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
+    Private Sub FrmMain_Load(sender As Object, e As EventArgs) Handles Me.Load
+
+        ValidatorData = New ValidatorDataClass()
+        ValidatorData_Previous = Nothing
+        VerifierThreads = New List(Of VerifierThreadsClass)()
+
+        LW1.ContextMenuStrip = menuLW1
+
+        ' The status filter lists the statuses in VerifierEnum's order, after "all".
+        cmbFilterStatus.Items.Clear()
+        cmbFilterStatus.Items.Add(common.Translations.GetText("All"))
+        cmbFilterStatus.Items.Add(common.Translations.GetText("NotVerified2"))
+        cmbFilterStatus.Items.Add(common.Translations.GetText("Valid2"))
+        cmbFilterStatus.Items.Add(common.Translations.GetText("Invalid2"))
+        cmbFilterStatus.Items.Add(common.Translations.GetText("Temporary2"))
+        cmbFilterStatus.Items.Add(common.Translations.GetText("Indefinite2"))
+        cmbFilterStatus.SelectedIndex = 0
+
+        RefreshVerifierData()
+        RefreshVerifierDataStats()
+
+        tmrUpdateTextFilter.Start()
+
+    End Sub
+
+    Private Sub menuQuit_Click(sender As Object, e As EventArgs) Handles menuQuit.Click
+        Me.Close()
+    End Sub
+
+
+    ' FILTER ...
+    ''' <summary>
+    ''' The status index and the text of the filter now shown, so that the timer filters again only
+    ''' when one of them changes.
+    ''' </summary>
+    Private FilterShown As String = "0|"
+
+    Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click, menuFind.Click
+        TabsStats.SelectedPage = TabFilter
+        txtFilterText.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' While a filter is set, ValidatorData_Previous holds the items of ValidatorData that pass it
+    ''' (the same objects), and RefreshVerifierData shows them.
+    ''' </summary>
+    Private Sub tmrUpdateTextFilter_Tick(sender As Object, e As EventArgs) Handles tmrUpdateTextFilter.Tick
+
+        If ValidatorData Is Nothing Then Exit Sub
+
+        Dim FilterStatus As Integer = cmbFilterStatus.SelectedIndex
+        Dim FilterText As String = txtFilterText.Text
+
+        If FilterStatus & "|" & FilterText = FilterShown Then Exit Sub
+        FilterShown = FilterStatus & "|" & FilterText
+
+        If FilterStatus <= 0 AndAlso FilterText = "" Then
+            ValidatorData_Previous = Nothing
+        Else
+            ValidatorData_Previous = New ValidatorDataClass()
+            ValidatorData_Previous.Items = ValidatorData.Items.Where(Function(m) (FilterStatus <= 0 OrElse Val(m.Status) = FilterStatus - 1) AndAlso
+                                                                         (FilterText = "" OrElse m.Email.IndexOf(FilterText, StringComparison.OrdinalIgnoreCase) >= 0)).ToList()
+        End If
+
+        RefreshVerifierData()
+
+    End Sub
+
+    Private Sub RadButton1_Click(sender As Object, e As EventArgs) Handles RadButton1.Click
+        ResetFilter()
+    End Sub
+
+    ''' <summary>
+    ''' Clears the filter's fields and shows the whole list again.
+    ''' </summary>
+    Private Sub ResetFilter()
+
+        cmbFilterStatus.SelectedIndex = 0
+        txtFilterText.Text = ""
+        FilterShown = "0|"
+
+        If ValidatorData_Previous IsNot Nothing Then
+            ValidatorData_Previous = Nothing
+            RefreshVerifierData()
+        End If
+
+    End Sub
+
 End Class

@@ -21,4 +21,11 @@ Public Class FrmProcessing
 
         Me.RadWaitingBar1.StartWaiting()
     End Sub
+
+    ''' <summary>
+    ''' Shows how far the work has got, in percent.
+    ''' </summary>
+    Friend Sub DebugData(ByVal Percentage As Integer)
+        Me.RadLabel1.Text = common.Translations.GetText("WaitProcessing", -1) & " " & Percentage & "%"
+    End Sub
 End Class

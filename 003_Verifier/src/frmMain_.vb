@@ -422,7 +422,7 @@ Partial Public Class FrmMain
         'chekiraj licencu
         Dim BasicOrBetter As Boolean = _Settings.Settings1.LicensesThisPC.Where(Function(m As AccountReplyClass.LicenseClass) m.Type = AccountReplyClass.LicenseTypeEnum.Basic OrElse m.Type = AccountReplyClass.LicenseTypeEnum.Premium).Count <> 0
         If Not BasicOrBetter Then
-            Using k As New FrmPurchase
+            Using k As New MainForm
 
                 k.ShowDialog(Me)
             End Using
@@ -531,7 +531,7 @@ Partial Public Class FrmMain
                                 ' The export runs off the UI thread. The wait form is closed back
                                 ' on the UI thread and cleared so it is not reused.
                                 Task.Run(Sub()
-                                             ExportContcatsToCsv(ExportFilter, FilePath, CsvDelim, ",", SelectedCOlumns)
+                                             ExportCSV(FilePath, SelectedCOlumns, CsvDelim, ExportFilter)
                                              Me.BeginInvoke(Sub()
                                                                 frmWaitInstance.Close()
                                                                 frmWaitInstance.Dispose()
@@ -548,7 +548,7 @@ Partial Public Class FrmMain
                                 If Path.GetExtension(FilePath) = "" Then FilePath = FilePath & ".xlsx"
 
                                 Task.Run(Sub()
-                                             ExportContcatsToXlsx(ExportFilter, FilePath, SelectedCOlumns)
+                                             ExportExcel(FilePath, SelectedCOlumns, ExportFilter)
                                              Me.BeginInvoke(Sub()
                                                                 frmWaitInstance.Close()
                                                                 frmWaitInstance.Dispose()
