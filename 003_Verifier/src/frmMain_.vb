@@ -420,7 +420,7 @@ Partial Public Class FrmMain
 
 
         'chekiraj licencu
-        Dim BasicOrBetter As Boolean = _Settings.Settings1.LicensesThisPC.Where(Function(m As AccountReplyClass.LicenseClass) m.Type = AccountReplyClass.LicenseTypeEnum.Basic OrElse m.Type = AccountReplyClass.LicenseTypeEnum.Premium).Count <> 0
+        Dim BasicOrBetter As Boolean = _Settings.Settings1.LicensesThisPC.Where(Function(m As AccountReplyClass.LicenseClass) m.Type = AccountReplyClass.LicenseTypeEnum.EmailVerifierSingleComputer OrElse m.Type = AccountReplyClass.LicenseTypeEnum.EmailVerifierSingleServer).Count <> 0
         If Not BasicOrBetter Then
             Using k As New MainForm
 

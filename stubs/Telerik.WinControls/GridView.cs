@@ -556,8 +556,9 @@ namespace Telerik.WinControls.UI
                 Text = Convert.ToString(e.Value),
             };
             CellFormatting?.Invoke(this, new CellFormattingEventArgs(element));
-            e.Value = element.Text;
+            e.Value = element.ColumnInfo != null && element.ColumnInfo.DisableHTMLRendering ? element.Text : HtmlLikeText.ToPlain(element.Text);
             e.FormattingApplied = true;
+            if (((string)e.Value ?? "").IndexOf('\n') >= 0) e.CellStyle.WrapMode = DataGridViewTriState.True;
             if (!element.ForeColor.IsEmpty) e.CellStyle.ForeColor = element.ForeColor;
             if (!element.BackColor.IsEmpty) e.CellStyle.BackColor = element.BackColor;
             else if (EnableAlternatingRowColor && e.RowIndex % 2 == 1 && !TableElement.AlternatingRowColor.IsEmpty)
@@ -575,12 +576,16 @@ namespace Telerik.WinControls.UI
             if (e.Handled || e.RowIndex < 0 || e.ColumnIndex < 0) return;
             Image image;
             if (!cellImages.TryGetValue(((long)e.RowIndex << 16) | (uint)e.ColumnIndex, out image)) return;
-            e.PaintBackground(e.ClipBounds, (e.State & DataGridViewElementStates.Selected) != 0);
+            bool selected = (e.State & DataGridViewElementStates.Selected) != 0;
             var bounds = e.CellBounds;
+            using (var brush = new SolidBrush(selected ? e.CellStyle.SelectionBackColor : e.CellStyle.BackColor))
+            {
+                e.Graphics.FillRectangle(brush, bounds);
+            }
+            e.Paint(bounds, DataGridViewPaintParts.Border);
             int size = Math.Min(image.Height, bounds.Height - 2);
             e.Graphics.DrawImage(image, bounds.X + 2, bounds.Y + (bounds.Height - size) / 2, size, size);
             var textBounds = new Rectangle(bounds.X + size + 4, bounds.Y, Math.Max(0, bounds.Width - size - 4), bounds.Height);
-            bool selected = (e.State & DataGridViewElementStates.Selected) != 0;
             TextRenderer.DrawText(e.Graphics, Convert.ToString(e.FormattedValue), e.CellStyle.Font, textBounds,
                 selected ? e.CellStyle.SelectionForeColor : e.CellStyle.ForeColor,
                 TextFormatFlags.VerticalCenter | TextFormatFlags.Left | TextFormatFlags.EndEllipsis);
