@@ -161,4 +161,222 @@ Partial Public Class FrmMain
 
     End Sub
 
+    ' IMPORT ...
+    ''' <summary>
+    ''' The delimiter of the CSV file being imported, as FrmOpenFile gave it.
+    ''' </summary>
+    Private ImportDelim As String = ";"
+
+    Private Sub btnOpen_Click(sender As Object, e As EventArgs) Handles btnOpen.Click, menuImport.Click
+
+        Using f As New FrmOpenFile
+
+            If f.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+
+            Dim FileName As String = f.txtFile.Text
+            Dim ClearData As Boolean = f.chkClear.Checked
+            Dim skipDuplicities As Boolean = f.chkUnique.Checked
+
+            Dim ImportSub As Threading.ParameterizedThreadStart
+            Dim Args As Object()
+
+            If f.radioCSV.Checked OrElse f.radioExcel.Checked Then
+
+                ' The first row names the columns; the user picks the one with the addresses.
+                Dim Fields As New List(Of String)
+                Try
+                    If f.radioCSV.Checked Then
+                        Select Case f.cmbDelim.SelectedIndex
+                            Case 0 : ImportDelim = vbTab
+                            Case 1 : ImportDelim = ","
+                            Case Else : ImportDelim = ";"
+                        End Select
+                        Using parser As New FileIO.TextFieldParser(FileName)
+                            GetCSVFields(parser, ImportDelim, Fields, Log)
+                        End Using
+                    Else
+                        Using Wb As New ClosedXML.Excel.XLWorkbook(FileName)
+                            Dim FirstRow = Wb.Worksheet(1).FirstRowUsed()
+                            If FirstRow IsNot Nothing Then
+                                For Each c In FirstRow.Cells(1, FirstRow.LastCellUsed().Address.ColumnNumber)
+                                    Fields.Add(c.GetString())
+                                Next
+                            End If
+                        End Using
+                    End If
+                Catch ex As Exception
+                    Log.Write(ex)
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End Try
+
+                Using c As New FrmCSVChooseColumn
+                    c.cmbChooseColumn.Items.Clear()
+                    For Each Field In Fields
+                        c.cmbChooseColumn.Items.Add(Field)
+                    Next
+                    If Fields.Count > 0 Then c.cmbChooseColumn.SelectedIndex = 0
+                    If c.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+                    Args = New Object() {FileName, c.cmbChooseColumn.SelectedItem.Text, c.cmbChooseColumn.SelectedIndex, ClearData, True}
+                End Using
+
+                If f.radioCSV.Checked Then
+                    ImportSub = AddressOf StartImportCSV
+                Else
+                    ImportSub = AddressOf StartImportExcel
+                End If
+
+            ElseIf f.radioTXT.Checked Then
+                ImportSub = AddressOf StartImportTXT
+                Args = New Object() {FileName, ClearData, skipDuplicities}
+            Else
+                ImportSub = AddressOf StartImportZalveNoProject
+                Args = New Object() {FileName, ClearData, skipDuplicities}
+            End If
+
+            frmWaitInstance = New FrmProcessing
+            frmWaitInstance.Show()
+
+            Dim t As New Threading.Thread(ImportSub)
+            t.IsBackground = True
+            t.Start(Args)
+
+        End Using
+
+    End Sub
+
+    ''' <summary>
+    ''' Reads the CSV rows after the header and adds the value of the chosen column of each, found by
+    ''' its name in the header, else by its index. Rows that have no such column are skipped.
+    ''' </summary>
+    Private Sub GetCSVData(ByVal reader As FileIO.TextFieldParser, ByVal name As String, ByVal id As Integer, ByVal ClearData As Boolean, ByVal SkipFirstRow As Boolean, ByVal total As Integer)
+
+        If ClearData Then ClearVerifierData()
+
+        reader.HasFieldsEnclosedInQuotes = True
+        reader.SetDelimiters(ImportDelim)
+
+        Dim LineNum As Integer = 0
+        Do While Not reader.EndOfData
+
+            Dim fields As String() = reader.ReadFields()
+            LineNum += 1
+
+            If LineNum = 1 AndAlso SkipFirstRow Then
+                If fields IsNot Nothing AndAlso Array.IndexOf(fields, name) >= 0 Then id = Array.IndexOf(fields, name)
+                Continue Do
+            End If
+
+            If fields IsNot Nothing AndAlso id < fields.Length AndAlso Trim(fields(id)) <> "" Then
+                AddImportedEmail(Trim(fields(id)))
+            End If
+
+            If LineNum Mod 1000 = 0 AndAlso total > 0 Then
+                Dim PerComplete As Integer = CInt(LineNum * 100 / total)
+                BeginInvoke(Sub() frmWaitInstance.DebugData(PerComplete))
+            End If
+
+        Loop
+
+    End Sub
+
+    ''' <summary>
+    ''' The Excel path of the import: the chosen column of the first worksheet, read like the CSV
+    ''' one. obj holds the file name, the column's name and index, the clear flag and the
+    ''' skip-first-row flag.
+    ''' </summary>
+    Private Sub StartImportExcel(obj As Object)
+
+        Dim FileName As String = obj(0)
+        Dim id As Integer = CInt(Val(obj(2)))
+        Dim ClearData As Boolean = obj(3)
+        Dim SkipFirstRow As Boolean = obj(4)
+
+        Try
+
+            If ClearData Then ClearVerifierData()
+
+            Using Wb As New ClosedXML.Excel.XLWorkbook(FileName)
+                Dim Rows = Wb.Worksheet(1).RowsUsed().ToList()
+                For r = If(SkipFirstRow, 1, 0) To Rows.Count - 1
+                    Dim sEmail As String = Trim(Rows(r).Cell(id + 1).GetString())
+                    If sEmail <> "" Then AddImportedEmail(sEmail)
+                Next
+            End Using
+
+        Catch ex As Exception
+            Log.Write(ex)
+        End Try
+
+        BeginInvoke(
+            Sub()
+
+                RefreshVerifierData()
+
+                frmWaitInstance.Close()
+                frmWaitInstance.Dispose()
+
+                RefreshVerifierDataStats()
+
+            End Sub)
+
+    End Sub
+
+    Private Sub AddImportedEmail(ByVal sEmail As String)
+
+        Dim itm = New ValidatorDataClass.ValidatorDataClassItem()
+
+        itm.ID = GetGUID()
+        itm.Email = sEmail
+        itm.Status = VerifierEnum.NotChecked
+        itm.Log = ""
+        ValidatorData.Items.Add(itm)
+
+    End Sub
+
+    ' PASTE, COPY, SELECT ...
+    Private Sub menuPaste_Click(sender As Object, e As EventArgs) Handles menuPaste.Click, m_context_Paste.Click
+
+        Using f As New frmPaste
+
+            If f.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+
+            Dim arrLinks = New List(Of String)()
+            GetEmailsFromPlainText(arrLinks, f.txt1.Text, StopButtonPressed)
+
+            If arrLinks.Count = 0 Then Exit Sub
+
+            ResetFilter()
+            For Each strLink In arrLinks
+                AddImportedEmail(strLink)
+            Next
+
+            RefreshVerifierData()
+            RefreshVerifierDataStats()
+
+        End Using
+
+    End Sub
+
+    Private Sub menuCopy_Click(sender As Object, e As EventArgs) Handles menuCopy.Click, m_context_Copy.Click
+
+        Dim sb As New Text.StringBuilder()
+        For Each row As GridViewRowInfo In LW1.SelectedRows
+            sb.AppendLine(CType(row.DataBoundItem, ValidatorDataClass.ValidatorDataClassItem).Email)
+        Next
+
+        If sb.Length > 0 Then Clipboard.SetText(sb.ToString())
+
+    End Sub
+
+    Private Sub menuSelectAll_Click(sender As Object, e As EventArgs) Handles menuSelectAll.Click, m_context_SelectAll.Click
+        LW1.SelectAll()
+    End Sub
+
+    Private Sub menuInvert_Click(sender As Object, e As EventArgs) Handles menuInvert.Click, m_context_Invert.Click
+        For Each row As GridViewRowInfo In LW1.Rows
+            row.IsSelected = Not row.IsSelected
+        Next
+    End Sub
+
 End Class
