@@ -612,6 +612,7 @@ Partial Public Class FrmMain
     Private Sub RefreshTime()
         Dim TimeDiff As TimeSpan = Now.Subtract(Settings1.ValidationStartTime)
         Me.BeginInvoke(New Action(Sub()
+                                      lblTime.Text = TimeDiff.ToString("hh\:mm\:ss")
                                   End Sub))
     End Sub
 

@@ -75,9 +75,8 @@ Partial Public Class FrmMain
 
     Private Sub FrmMain_Load(sender As Object, e As EventArgs) Handles Me.Load
 
-        ValidatorData = New ValidatorDataClass()
-        ValidatorData_Previous = Nothing
-        VerifierThreads = New List(Of VerifierThreadsClass)()
+        If ValidatorData Is Nothing Then ValidatorData = New ValidatorDataClass()
+        If VerifierThreads Is Nothing Then VerifierThreads = New List(Of VerifierThreadsClass)()
 
         LW1.ContextMenuStrip = menuLW1
 

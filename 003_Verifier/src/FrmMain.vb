@@ -78,7 +78,7 @@ Partial Public Class FrmMain
                         TotalLinks = 0
 
                         BeginInvoke(Sub()
-
+                                        frmWaitInstance.DebugData(PerComplete)
                                     End Sub)
 
                     End If
@@ -648,7 +648,20 @@ Partial Public Class FrmMain
                                                    End Function).Count
 
             BeginInvoke(Sub()
+                            lblProgress.Text = common.Translations.GetText("Verified") & ": " & (wsCount - noTest) & " / " & wsCount
+                            lblValid.Text = common.Translations.GetText("Valid") & ": " & valid
+                            lblInvalid.Text = common.Translations.GetText("Invalid") & ": " & invalid
+                            lblUnknown.Text = common.Translations.GetText("Indefinite") & ": " & checkAgain
+                            lblTemp.Text = common.Translations.GetText("Temporary") & ": " & temporary
 
+                            For Each bar In {barProgress, barValid, barInvalid, barUnknown, barTemp}
+                                bar.Maximum = wsCount
+                            Next
+                            barProgress.Value = wsCount - noTest
+                            barValid.Value = valid
+                            barInvalid.Value = invalid
+                            barUnknown.Value = checkAgain
+                            barTemp.Value = temporary
                         End Sub)
 
         End If
