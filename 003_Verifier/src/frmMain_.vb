@@ -354,7 +354,7 @@ Partial Public Class FrmMain
             Using reader = New StreamReader(FileName, System.Text.Encoding.UTF8)
 
                 For Each item2 In reader.ReadUntil("<%end%>")
-                    Dim item = item2
+                    Dim item = item2.TrimStart(ControlChars.Cr, ControlChars.Lf)
 
                     total_Items += 1
                     debug_counter += 1
