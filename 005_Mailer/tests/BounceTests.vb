@@ -46,20 +46,52 @@ Public Class BounceTests
         Return _SQL.LoadEmailList(CurrentEmailListID, False).Items.Single(Function(c) c.Email = email).IsSubscribed
     End Function
 
-    ''' <summary>Opens frmProcessBounces on the first profile pointed at the server, as its Load shows it.</summary>
-    Private Shared Function OpenForm(server As ImapServer, password As String) As frmProcessBounces
-        DataLayerTests.FreshStart()
-        CurrentEmailListID = CInt(_Settings.Settings1.LastEmailListID)
-        Dim f As New frmProcessBounces
-        f.Show()
+    ''' <summary>Points the shown profile at the server, as a user types it in.</summary>
+    Private Shared Sub PointAt(f As frmProcessBounces, server As ImapServer, password As String)
         f.chkSSL.Checked = False
         f.chkTLS.Checked = False
         f.txtPOP3.Text = "127.0.0.1"
         f.txtPort.Text = server.Port.ToString()
         f.txtLogin.Text = "bounces"
         f.txtPassword.Text = password
+    End Sub
+
+    ''' <summary>Opens frmProcessBounces on its own, on a first run's settings and the sample list.</summary>
+    Private Shared Function OpenForm(server As ImapServer, password As String) As frmProcessBounces
+        DataLayerTests.FreshStart()
+        CurrentEmailListID = CInt(_Settings.Settings1.LastEmailListID)
+        Dim f As New frmProcessBounces
+        f.Show()
+        PointAt(f, server, password)
         Return f
     End Function
+
+    ''' <summary>
+    ''' Clicks a main-window button; once the bounce window it opens is idle, runs work in it and closes it.
+    ''' </summary>
+    Private Shared Sub InBounceWindow(click As Action, work As Action(Of frmProcessBounces))
+        Dim opened As frmProcessBounces = Nothing
+        Dim failure As Exception = Nothing
+        Dim onIdle As EventHandler =
+            Sub()
+                If frmProcessBouncesInstance Is Nothing OrElse opened IsNot Nothing Then Exit Sub
+                opened = frmProcessBouncesInstance
+                Try
+                    work(opened)
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                opened.Close()
+            End Sub
+        AddHandler Windows.Forms.Application.Idle, onIdle
+        Try
+            click()
+        Finally
+            RemoveHandler Windows.Forms.Application.Idle, onIdle
+        End Try
+        Assert.NotNull(opened)
+        If failure IsNot Nothing Then Throw failure
+    End Sub
 
     Private Shared Sub WaitForEnd(f As frmProcessBounces)
         Dim until = Now.AddSeconds(60)
@@ -75,14 +107,23 @@ Public Class BounceTests
     End Function
 
     <Fact>
-    Public Sub StartClassifiesTheMailboxAndAppliesTheProfile()
+    Public Sub MainWindowButtonsOpenTheBounceWindowWhoseStartProcessesTheMailbox()
         Using server As New ImapServer()
-            Dim f = OpenForm(server, "secret")
-            Try
-                ' The default profile acts on hard bounces and unsubscribe requests by unsubscribing.
-                f.btnStart.PerformClick()
-                WaitForEnd(f)
-                Dim log = f.txtLog.Text
+            DataLayerTests.ClearSettings()
+            _MainModule.Start({})
+            ' The timer's automatic run has its own test.
+            _Settings.Settings1.SyncBouncesDelay = 0
+            Using main As New FrmMain
+                main.Show()
+                Dim log As String = ""
+                ' The first run's profile acts on hard bounces and unsubscribe requests by unsubscribing.
+                InBounceWindow(Sub() main.btnProcessBounces.PerformClick(),
+                    Sub(f)
+                        PointAt(f, server, "secret")
+                        f.btnStart.PerformClick()
+                        WaitForEnd(f)
+                        log = f.txtLog.Text
+                    End Sub)
                 Assert.Contains(LogLine("[+]", "test1@testzalveno.com", SettingsClass.BounceProfileClass.BounceTypeClass.BounceTypeEnum.Hard), log)
                 Assert.Contains(LogLine("[-]", "test2@testzalveno.com", SettingsClass.BounceProfileClass.BounceTypeClass.BounceTypeEnum.Soft), log)
                 Assert.Contains(LogLine("[-]", "test3@testzalveno.com", SettingsClass.BounceProfileClass.BounceTypeClass.BounceTypeEnum.AutoReply_OutOfOffice), log)
@@ -95,9 +136,42 @@ Public Class BounceTests
                 Assert.Equal(4, _Settings.Settings1.BounceEmailsCache.Count)
                 ' Each new bounce is read and marked deleted on the server.
                 Assert.Equal({"ST", "ST", "ST", "ST"}, server.Flags())
-            Finally
-                f.Close()
-            End Try
+                ' The contacts page shows the change.
+                Dim shown = CType(main.LWList.DataSource, List(Of EmailListClass.EmailListItem))
+                Assert.False(shown.Single(Function(c) c.Email = "test1@testzalveno.com").IsSubscribed)
+
+                main.MainTab.SelectedPage = main.pageSettings
+                InBounceWindow(Sub() main.btnProcessBounces2.PerformClick(), Sub(f) Assert.Equal("127.0.0.1", f.txtPOP3.Text))
+                InBounceWindow(Sub() main.btnProcessBouncesReport.PerformClick(), Sub(f) Assert.Equal("127.0.0.1", f.txtPOP3.Text))
+                main.Close()
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TimerRunsTheAutomaticProfiles()
+        Using server As New ImapServer()
+            DataLayerTests.ClearSettings()
+            _MainModule.Start({})
+            Dim p = _Settings.Settings1.BounceProfiles(0)
+            p.Server = "127.0.0.1"
+            p.Port = server.Port
+            p.SSL = False
+            p.Login = "bounces"
+            p.Password = "secret"
+            _Settings.Settings1.SyncBouncesDelay = 1
+            Using main As New FrmMain
+                main.Show()
+                Dim until = Now.AddSeconds(30)
+                Do
+                    Windows.Forms.Application.DoEvents()
+                    Threading.Thread.Sleep(200)
+                Loop Until Not Subscribed("test1@testzalveno.com") OrElse Now > until
+                Assert.False(Subscribed("test1@testzalveno.com"))
+                Assert.True(Subscribed("test2@testzalveno.com"))
+                Assert.False(Subscribed("test4@testzalveno.com"))
+                main.Close()
+            End Using
         End Using
     End Sub
 
