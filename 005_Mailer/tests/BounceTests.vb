@@ -36,9 +36,14 @@ Public Class BounceTests
                 Select(Function(n) If(n.Contains(":2,"), n.Substring(n.IndexOf(":2,") + 3), "")).ToArray()
         End Function
 
-        Public Sub Dispose() Implements IDisposable.Dispose
+        ''' <summary>Sends a signal to every process of this dovecot (its own process group).</summary>
+        Public Sub Signal(name As String)
             Dim pid = Path.Combine(Dir, "run", "master.pid")
-            If File.Exists(pid) Then Process.GetProcessById(CInt(File.ReadAllText(pid).Trim())).Kill()
+            If File.Exists(pid) Then Process.Start("kill", "-" & name & " -- -" & File.ReadAllText(pid).Trim()).WaitForExit()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Signal("KILL")
         End Sub
     End Class
 
@@ -180,8 +185,11 @@ Public Class BounceTests
         Using server As New ImapServer()
             Dim f = OpenForm(server, "secret")
             Try
+                ' The server is held so that the run waits for it until Stop has been clicked.
+                server.Signal("STOP")
                 f.btnStart.PerformClick()
                 f.btnStop.PerformClick()
+                server.Signal("CONT")
                 WaitForEnd(f)
                 Assert.DoesNotContain("[+]", f.txtLog.Text)
                 Assert.True(Subscribed("test1@testzalveno.com"))
