@@ -118,6 +118,12 @@ Public Class BounceTests
             _MainModule.Start({})
             ' The timer's automatic run has its own test.
             _Settings.Settings1.SyncBouncesDelay = 0
+            ' A mailing sent to test1 (it hard-bounces) and test3 (it answers out of office).
+            Dim report As New SettingsClass.ReportClass With {.ID = Guid.NewGuid().ToString(), .StartDateTime = Now}
+            _Settings.Settings1.Reports.Add(report)
+            For Each c In _SQL.LoadEmailList(CInt(_Settings.Settings1.LastEmailListID), False).Items.Where(Function(m) m.Email = "test1@testzalveno.com" OrElse m.Email = "test3@testzalveno.com")
+                _SQL.AddMailingInfoToEmail(report.ID, c.ID, _Settings.Settings1.LastMessageID, "Example Email", SettingsClass.ReportClass.SendingStatusEnum.Processed, Now, "")
+            Next
             Using main As New FrmMain
                 main.Show()
                 Dim log As String = ""
@@ -148,6 +154,9 @@ Public Class BounceTests
                 main.MainTab.SelectedPage = main.pageSettings
                 InBounceWindow(Sub() main.btnProcessBounces2.PerformClick(), Sub(f) Assert.Equal("127.0.0.1", f.txtPOP3.Text))
                 InBounceWindow(Sub() main.btnProcessBouncesReport.PerformClick(), Sub(f) Assert.Equal("127.0.0.1", f.txtPOP3.Text))
+                ' The reports page then counts the mailing's hard bounce and its bounce info.
+                Assert.Equal(1, report.BounceFailedNum)
+                Assert.Equal(1, report.BounceInfoNum)
                 main.Close()
             End Using
         End Using
