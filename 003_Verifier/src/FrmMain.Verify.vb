@@ -1,0 +1,161 @@
+Imports System.Threading
+Imports common
+Imports KellermanSoftware.NetEmailValidation
+
+Partial Public Class FrmMain
+
+    ''' <summary>
+    ''' Set by Stop; the import scan and the verifier end when it is True.
+    ''' </summary>
+    Friend StopButtonPressed As Boolean
+
+    Private Sub menuStart_FastMode_Click(sender As Object, e As EventArgs) Handles menuStart_FastMode.Click, m_Start_FastMode.Click
+        StartVerify(VerifierMode.FastMode)
+    End Sub
+
+    Private Sub menuStart_withDirectConnection_Click(sender As Object, e As EventArgs) Handles menuStart_withDirectConnection.Click, m_Start_DirectConnection.Click
+        StartVerify(VerifierMode.Full_DirectConnection)
+    End Sub
+
+    Private Sub menuStart_withScripts_Click(sender As Object, e As EventArgs) Handles menuStart_withScripts.Click, m_Start_WithScripts.Click
+        ' Script mode needs at least one script whose test passed; else the script tab opens.
+        If GetScript() Is Nothing Then
+            ShowSettings(True)
+            If GetScript() Is Nothing Then Exit Sub
+        End If
+        StartVerify(VerifierMode.Full_WithScripts)
+    End Sub
+
+    Private Sub btnStop_Click(sender As Object, e As EventArgs) Handles btnStop.Click, m_Stop.Click
+        StopButtonPressed = True
+        If _tokenSource IsNot Nothing Then _tokenSource.Cancel()
+        btnStop.Enabled = False
+        m_Stop.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Runs DoVerifier on a background thread over the items still NotChecked.
+    ''' </summary>
+    Private Sub StartVerify(ByVal Mode As VerifierMode)
+        If IsRunning OrElse ValidatorData Is Nothing Then Exit Sub
+        If ValidatorData.Items.Find(Function(m) m.Status = VerifierEnum.NotChecked) Is Nothing Then Exit Sub
+
+        Settings1.VerifierMode = Mode
+        Settings1.ValidationStartTime = Now
+        If Settings1.NumThreads < 1 Then Settings1.NumThreads = 1
+        If Settings1.ScriptThreadsNum < 1 Then Settings1.ScriptThreadsNum = 1
+        VerifierThreads = New List(Of VerifierThreadsClass)
+        StopButtonPressed = False
+        _tokenSource = New CancellationTokenSource
+        IsRunning = True
+
+        SetVerifyButtons(True)
+        lblStatus.Text = GetText("Verifying", -1)
+        tmrRefreshProgress.Start()
+
+        Dim T As New Thread(AddressOf DoVerifier)
+        T.IsBackground = True
+        T.Start()
+    End Sub
+
+    Private Sub SetVerifyButtons(ByVal Running As Boolean)
+        btnStart2.Enabled = Not Running
+        m_Start_FastMode.Enabled = Not Running
+        m_Start_DirectConnection.Enabled = Not Running
+        m_Start_WithScripts.Enabled = Not Running
+        btnStop.Enabled = Running
+        m_Stop.Enabled = Running
+    End Sub
+
+    ''' <summary>
+    ''' Called by DoVerifier on its thread when the run is over or stopped.
+    ''' </summary>
+    Private Sub EndVerify()
+        IsRunning = False
+        If Not Me.IsHandleCreated Then Exit Sub
+        Me.Invoke(Sub()
+                      tmrRefreshProgress.Stop()
+                      SetVerifyButtons(False)
+                      lblStatus.Text = If(StopButtonPressed, GetText("Stopped", -1), GetText("Done", -1))
+                      RefreshVerifierData()
+                  End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The settings onto a new validator. The mailbox (SMTP) check runs only in the direct mode:
+    ''' the quick mode stops after syntax and MX, the script mode asks the script instead.
+    ''' </summary>
+    Private Sub PrepareValidator1(ByVal Validator1 As EmailValidation)
+        Validator1.Timeout = If(Settings1.Timeout > 0, Settings1.Timeout, 30)
+        Validator1.Retries = If(Settings1.NumTry > 0, Settings1.NumTry, 1)
+        Validator1.HeloName = If(Settings1.HELO, "")
+        Validator1.SmtpPort = If(Val(Settings1.Email_MailBox_SMTP_Port) > 0, CInt(Val(Settings1.Email_MailBox_SMTP_Port)), 25)
+        Validator1.CheckSyntax = Settings1.Email_Syntax
+        Validator1.CheckMX = Settings1.Email_MX
+        Validator1.CheckMailbox = Settings1.VerifierMode = VerifierMode.Full_DirectConnection AndAlso Settings1.Email_MailBox
+        Validator1.CheckCatchAll = Validator1.CheckMailbox AndAlso Settings1.Email_CatchAll
+    End Sub
+
+    ''' <summary>
+    ''' Takes the validator library's name out of a message shown to the user.
+    ''' </summary>
+    Friend Function ReplaceKellermanTexts(ByVal Text As String) As String
+        If Text Is Nothing Then Return ""
+        Return Text.Replace("KellermanSoftware.NetEmailValidation.", "").Replace("KellermanSoftware", "").Replace("Kellerman", "")
+    End Function
+
+    ''' <summary>
+    ''' Repaints the row of the item with this ID once its status and log are set.
+    ''' </summary>
+    Private Sub RefreshVerifierRow(ByVal ID As String)
+        For Each row In LW1.Rows
+            Dim itm = TryCast(row.DataBoundItem, ValidatorDataClass.ValidatorDataClassItem)
+            If itm IsNot Nothing AndAlso itm.ID = ID Then
+                row.InvalidateRow()
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Private Sub ShowVerifierDataStats(ByVal Total As Integer, ByVal NotChecked As Integer, ByVal Valid As Integer, ByVal Invalid As Integer, ByVal Temporary As Integer, ByVal NotSure As Integer)
+        Dim Checked As Integer = Total - NotChecked
+        lblProgress.Text = GetText("Verified", -1) & ": " & Checked & " / " & Total
+        lblValid.Text = GetText("Valid", -1) & ": " & Valid
+        lblInvalid.Text = GetText("Invalid", -1) & ": " & Invalid
+        lblTemp.Text = GetText("Disposable", -1) & ": " & Temporary
+        lblUnknown.Text = GetText("Indefinite", -1) & ": " & NotSure
+        SetBar(barProgress, Checked, Total)
+        SetBar(barValid, Valid, Total)
+        SetBar(barInvalid, Invalid, Total)
+        SetBar(barTemp, Temporary, Total)
+        SetBar(barUnknown, NotSure, Total)
+    End Sub
+
+    Private Shared Sub SetBar(ByVal Bar As ProgressBar, ByVal Value As Integer, ByVal Total As Integer)
+        Bar.Maximum = 100
+        Bar.Value = If(Total > 0, CInt(Value * 100 / Total), 0)
+    End Sub
+
+    Private Sub btnPort25_Click(sender As Object, e As EventArgs) Handles btnPort25.Click
+        Using F As New frmPort
+            F.ShowDialog(Me)
+        End Using
+    End Sub
+
+End Class
+
+''' <summary>
+''' What Verify gives for one address: its status and the log shown for its row.
+''' </summary>
+Friend Class VerifierResultClass
+    Public Property Status As VerifierEnum
+    Public Property Log As String = ""
+End Class
+
+''' <summary>
+''' How many addresses a script is checking now (script mode, DoVerifier2).
+''' </summary>
+Friend Class ScriptProcessingIDsClass
+    Public Property ID As String
+    Public Property NumThreads As Integer
+End Class
