@@ -163,6 +163,7 @@ Partial Public Class FrmMain
                 End If
             End SyncLock
             Dim A As New Action(Sub()
+                                    RefreshVerifierRow(LI_ID)
                                 End Sub)
             If Me.Visible Then Me.BeginInvoke(A)
 
@@ -612,6 +613,7 @@ Partial Public Class FrmMain
     Private Sub RefreshTime()
         Dim TimeDiff As TimeSpan = Now.Subtract(Settings1.ValidationStartTime)
         Me.BeginInvoke(New Action(Sub()
+                                      lblTime.Text = String.Format("{0:00}:{1:00}:{2:00}", Int(TimeDiff.TotalHours), TimeDiff.Minutes, TimeDiff.Seconds)
                                   End Sub))
     End Sub
 

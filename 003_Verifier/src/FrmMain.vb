@@ -648,7 +648,7 @@ Partial Public Class FrmMain
                                                    End Function).Count
 
             BeginInvoke(Sub()
-
+                            ShowVerifierDataStats(wsCount, noTest, valid, invalid, temporary, checkAgain)
                         End Sub)
 
         End If
