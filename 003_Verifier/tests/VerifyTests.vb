@@ -1,0 +1,130 @@
+Imports System.Threading
+Imports Xunit
+
+''' <summary>
+''' Verification through FrmMain's engine (its Start and Stop items) against the DNS and SMTP
+''' servers of LocalMailServers, and the port check of frmPort.
+''' </summary>
+<Collection("MailServers")>
+Public Class VerifyTests
+    Private ReadOnly Servers As LocalMailServers
+
+    Public Sub New(ByVal Servers As LocalMailServers)
+        Me.Servers = Servers
+        Settings1 = New SettingsClass With {
+            .NumThreads = 3, .NumTry = 1, .Timeout = 5, .HELO = "tester.test",
+            .FromEmail_List = New List(Of String) From {"sender@good.test"},
+            .Email_Syntax = True, .Email_MX = True, .Email_MailBox = True,
+            .Email_MailBox_SMTP_Port = CStr(Servers.SmtpPort),
+            .Email_Temporary = True, .TemporaryList_List = New List(Of String) From {"@tempmail.test"},
+            .Email_BlackList = True, .BlackList_List = New List(Of String) From {"abuse@"},
+            .ScriptThreadsNum = 1}
+    End Sub
+
+    Private Shared Function NewMain(ParamArray Emails As String()) As FrmMain
+        ValidatorData = New ValidatorDataClass()
+        For Each E In Emails
+            ValidatorData.Items.Add(New ValidatorDataClass.ValidatorDataClassItem With {.ID = Guid.NewGuid.ToString, .Email = E, .Status = VerifierEnum.NotChecked, .Log = ""})
+        Next
+        Dim F As New FrmMain()
+        F.Show()
+        Application.DoEvents()
+        Return F
+    End Function
+
+    ''' <summary>Pumps messages until the run is over; False when it is still running after Seconds.</summary>
+    Private Shared Function WaitRunEnd(ByVal F As FrmMain, ByVal Seconds As Integer) As Boolean
+        Dim Until As Date = Now.AddSeconds(Seconds)
+        Do While Now < Until
+            Application.DoEvents()
+            If Not IsRunning AndAlso F.btnStop.Enabled = False Then Return True
+            Thread.Sleep(20)
+        Loop
+        Return False
+    End Function
+
+    Private Shared Function StatusOf(ByVal Email As String) As VerifierEnum
+        Return ValidatorData.Items.Find(Function(m) m.Email = Email).Status
+    End Function
+
+    <Fact>
+    Public Sub FullDirect_GivesEachAddressItsStatus()
+        Dim F = NewMain("ok.user@good.test", "nobody@good.test", "someone@nomx.test", "bad@@syntax", "x@tempmail.test", "abuse@good.test")
+        Try
+            F.menuStart_withDirectConnection.PerformClick()
+            Assert.True(WaitRunEnd(F, 60))
+            Assert.Equal(VerifierEnum.Valid, StatusOf("ok.user@good.test"))
+            Assert.Equal(VerifierEnum.Invalid, StatusOf("nobody@good.test"))
+            Assert.Contains("550", ValidatorData.Items.Find(Function(m) m.Email = "nobody@good.test").Log)
+            Assert.Equal(VerifierEnum.Invalid, StatusOf("someone@nomx.test"))
+            Assert.Contains("FAILED MX CHECK", ValidatorData.Items.Find(Function(m) m.Email = "someone@nomx.test").Log)
+            Assert.Equal(VerifierEnum.Invalid, StatusOf("bad@@syntax"))
+            Assert.Equal(VerifierEnum.Temp, StatusOf("x@tempmail.test"))
+            Assert.Equal(VerifierEnum.Invalid, StatusOf("abuse@good.test"))
+            Assert.Contains("Blacklist", ValidatorData.Items.Find(Function(m) m.Email = "abuse@good.test").Log)
+            Assert.Equal("Verified: 6 / 6", F.lblProgress.Text)
+            Assert.Equal("Valid: 1", F.lblValid.Text)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub QuickMode_AsksNoMailbox_CatchAllProbe_GivesNotSure()
+        Dim F = NewMain("nobody@good.test", "someone@nomx.test")
+        Try
+            F.m_Start_FastMode.PerformClick()
+            Assert.True(WaitRunEnd(F, 30))
+            Assert.Equal(VerifierEnum.Valid, StatusOf("nobody@good.test"))
+            Assert.Equal(VerifierEnum.Invalid, StatusOf("someone@nomx.test"))
+        Finally
+            F.Close()
+        End Try
+        Settings1.Email_CatchAll = True
+        F = NewMain("ok@catchall.test", "ok@good.test")
+        Try
+            F.m_Start_DirectConnection.PerformClick()
+            Assert.True(WaitRunEnd(F, 30))
+            Assert.Equal(VerifierEnum.NotSure, StatusOf("ok@catchall.test"))
+            Assert.Equal(VerifierEnum.Valid, StatusOf("ok@good.test"))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Stop_EndsTheRunAndLeavesTheRestNotChecked()
+        Settings1.NumThreads = 1
+        Dim F = NewMain("slow1@good.test", "slow2@good.test", "slow3@good.test", "slow4@good.test", "slow5@good.test")
+        Try
+            F.menuStart_withDirectConnection.PerformClick()
+            Assert.True(F.btnStop.Enabled)
+            Dim Until As Date = Now.AddSeconds(10)
+            Do While VerifierThreads.Count = 0 AndAlso Now < Until
+                Application.DoEvents()
+                Thread.Sleep(20)
+            Loop
+            F.m_Stop.PerformClick()
+            Assert.True(WaitRunEnd(F, 20))
+            Assert.True(F.btnStart2.Enabled)
+            Assert.True(ValidatorData.Items.Where(Function(m) m.Status = VerifierEnum.NotChecked).Count >= 3)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PortCheck_OpenAndClosed()
+        Using P As New frmPort()
+            P.Show()
+            Application.DoEvents()
+            Assert.Equal(Color.Green, P.lblStatus.ForeColor)
+        End Using
+        Settings1.Email_MailBox_SMTP_Port = CStr(LocalMailServers.FreePort())
+        Using P As New frmPort()
+            P.Show()
+            Application.DoEvents()
+            Assert.Equal(Color.Red, P.lblStatus.ForeColor)
+        End Using
+    End Sub
+End Class
