@@ -143,19 +143,3 @@ Partial Public Class FrmMain
     End Sub
 
 End Class
-
-''' <summary>
-''' What Verify gives for one address: its status and the log shown for its row.
-''' </summary>
-Friend Class VerifierResultClass
-    Public Property Status As VerifierEnum
-    Public Property Log As String = ""
-End Class
-
-''' <summary>
-''' How many addresses a script is checking now (script mode, DoVerifier2).
-''' </summary>
-Friend Class ScriptProcessingIDsClass
-    Public Property ID As String
-    Public Property NumThreads As Integer
-End Class
