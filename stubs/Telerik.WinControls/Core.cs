@@ -8,7 +8,7 @@ using System.Windows.Forms;
 namespace Telerik.WinControls
 {
     public enum ElementVisibility { Visible, Hidden, Collapsed }
-    public enum RadDropDownStyle { DropDown, DropDownList }
+    public enum RadDropDownStyle { DropDown = 0, DropDownList = 2 }
     public enum RadAutoSizeMode { Auto, FitToAvailableSize, WrapAroundChildren }
     public enum RadFormBehavior { Default, ChromeApplication }
 
@@ -132,6 +132,11 @@ namespace Telerik.WinControls
     }
 
     public enum RadMessageIcon { None, Info, Question, Exclamation, Error }
+}
+
+namespace Telerik.WinControls.Primitives
+{
+    public partial class LineShape : RadElement { }
 }
 
 namespace Telerik.WinControls.Enumerations
