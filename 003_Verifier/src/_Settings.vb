@@ -50,6 +50,7 @@ Module _Settings
             Settings1.ScriptThreadsNum = 1
             SaveSettings()
         End If
+        SettingsListsFromText()
     End Sub
 
     ''' <summary>
