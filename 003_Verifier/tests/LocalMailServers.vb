@@ -3,6 +3,8 @@ Imports System.Net.Sockets
 Imports System.Threading
 Imports Xunit
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' DNS and SMTP on this machine for the verification tests: Debian's dnsmasq answers for the
 ''' test domains (good.test and catchall.test have an MX pointing at 127.0.0.1, any other .test
@@ -112,7 +114,58 @@ Public Class LocalMailServers
         End Try
     End Sub
 
+    Private ReadOnly Started As New List(Of Process)
+
+    ''' <summary>
+    ''' The URL of verifier_script.php served by php -S on 127.0.0.1 (asking this fixture's DNS and
+    ''' SMTP servers), once StartScriptServer has saved the script into ScriptDir.
+    ''' </summary>
+    Public ScriptUrl As String
+    Public ReadOnly ScriptDir As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "verifier-script-" & Guid.NewGuid.ToString("N"))).FullName
+
+    Public Sub StartScriptServer()
+        If ScriptUrl IsNot Nothing Then Exit Sub
+        Dim Port As Integer = FreePort()
+        StartServer("php", "-S 127.0.0.1:" & Port & " -t " & ScriptDir, Port, New Dictionary(Of String, String) From {
+            {"VERIFIER_DNS_SERVER", "127.0.0.1:" & DnsPort}, {"VERIFIER_SMTP_PORT", CStr(SmtpPort)}, {"VERIFIER_TIMEOUT", "5"}})
+        ScriptUrl = "http://127.0.0.1:" & Port & "/verifier_script.php"
+    End Sub
+
+    ''' <summary>
+    ''' Starts a server program (php -S, microsocks) that listens on Port of 127.0.0.1, and waits
+    ''' until it accepts connections; it ends with the fixture.
+    ''' </summary>
+    Public Sub StartServer(ByVal Exe As String, ByVal Args As String, ByVal Port As Integer, Optional ByVal Env As Dictionary(Of String, String) = Nothing)
+        Dim Info As New ProcessStartInfo(Exe, Args) With {.UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True}
+        If Env IsNot Nothing Then
+            For Each KV In Env
+                Info.EnvironmentVariables(KV.Key) = KV.Value
+            Next
+        End If
+        Dim P = Process.Start(Info)
+        P.BeginErrorReadLine()
+        P.BeginOutputReadLine()
+        Started.Add(P)
+        Dim Until As Date = Now.AddSeconds(10)
+        Do While Now < Until AndAlso Not P.HasExited
+            Try
+                Using C As New TcpClient("127.0.0.1", Port)
+                    Exit Sub
+                End Using
+            Catch ex As SocketException
+                Thread.Sleep(100)
+            End Try
+        Loop
+        Throw New TimeoutException(Exe & " does not listen on " & Port)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        For Each P In Started
+            Try
+                If Not P.HasExited Then P.Kill()
+            Catch ex As Exception
+            End Try
+        Next
         Listener.Stop()
         Try
             If Not Dnsmasq.HasExited Then Dnsmasq.Kill()

@@ -11,7 +11,11 @@ Public Class VerifyTests
 
     Public Sub New(ByVal Servers As LocalMailServers)
         Me.Servers = Servers
-        Settings1 = New SettingsClass With {
+        Settings1 = TestSettings(Servers)
+    End Sub
+
+    Friend Shared Function TestSettings(ByVal Servers As LocalMailServers) As SettingsClass
+        Return New SettingsClass With {
             .NumThreads = 3, .NumTry = 1, .Timeout = 5, .HELO = "tester.test",
             .FromEmail_List = New List(Of String) From {"sender@good.test"},
             .Email_Syntax = True, .Email_MX = True, .Email_MailBox = True,
@@ -19,12 +23,12 @@ Public Class VerifyTests
             .Email_Temporary = True, .TemporaryList_List = New List(Of String) From {"@tempmail.test"},
             .Email_BlackList = True, .BlackList_List = New List(Of String) From {"abuse@"},
             .ScriptThreadsNum = 1}
-    End Sub
+    End Function
 
-    Private Shared Function NewMain(ParamArray Emails As String()) As FrmMain
-        ValidatorData = New ValidatorDataClass()
+    Friend Shared Function NewMain(ParamArray Emails As String()) As FrmMain
+        ValidatorData = New common.ValidatorDataClass()
         For Each E In Emails
-            ValidatorData.Items.Add(New ValidatorDataClass.ValidatorDataClassItem With {.ID = Guid.NewGuid.ToString, .Email = E, .Status = VerifierEnum.NotChecked, .Log = ""})
+            ValidatorData.Items.Add(New common.ValidatorDataClass.ValidatorDataClassItem With {.ID = Guid.NewGuid.ToString, .Email = E, .Status = VerifierEnum.NotChecked, .Log = ""})
         Next
         Dim F As New FrmMain()
         F.Show()
@@ -33,7 +37,7 @@ Public Class VerifyTests
     End Function
 
     ''' <summary>Pumps messages until the run is over; False when it is still running after Seconds.</summary>
-    Private Shared Function WaitRunEnd(ByVal F As FrmMain, ByVal Seconds As Integer) As Boolean
+    Friend Shared Function WaitRunEnd(ByVal F As FrmMain, ByVal Seconds As Integer) As Boolean
         Dim Until As Date = Now.AddSeconds(Seconds)
         Do While Now < Until
             Application.DoEvents()
@@ -43,7 +47,7 @@ Public Class VerifyTests
         Return False
     End Function
 
-    Private Shared Function StatusOf(ByVal Email As String) As VerifierEnum
+    Friend Shared Function StatusOf(ByVal Email As String) As VerifierEnum
         Return ValidatorData.Items.Find(Function(m) m.Email = Email).Status
     End Function
 
