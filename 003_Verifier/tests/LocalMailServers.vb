@@ -3,8 +3,6 @@ Imports System.Net.Sockets
 Imports System.Threading
 Imports Xunit
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' DNS and SMTP on this machine for the verification tests: Debian's dnsmasq answers for the
 ''' test domains (good.test and catchall.test have an MX pointing at 127.0.0.1, any other .test

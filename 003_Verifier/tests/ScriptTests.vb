@@ -47,14 +47,14 @@ Public Class ScriptTests
 
     <Fact>
     Public Sub ScriptMode_GivesTheStatusesOfTheDirectMode()
-        Settings1.Scripts = New List(Of SettingsClass.ScriptClass) From {New SettingsClass.ScriptClass With {.ID = "1", .URL = Servers.ScriptUrl, .Status = SettingsClass.ScriptStatus.OK}}
-        Dim F = VerifyTests.NewMain("ok.user@good.test", "nobody@good.test", "someone@nomx.test")
+        Dim Scripts As New List(Of SettingsClass.ScriptClass) From {New SettingsClass.ScriptClass With {.ID = "1", .URL = Servers.ScriptUrl, .Status = SettingsClass.ScriptStatus.OK}}
+        Dim F = VerifyTests.NewMain(Servers, Sub(S) S.Scripts = Scripts, "ok.user@good.test", "nobody@good.test", "someone@nomx.test")
         Try
             F.menuStart_withScripts.PerformClick()
             Assert.True(VerifyTests.WaitRunEnd(F, 60))
             Assert.Equal(VerifierEnum.Valid, VerifyTests.StatusOf("ok.user@good.test"))
             Assert.Equal(VerifierEnum.Invalid, VerifyTests.StatusOf("nobody@good.test"))
-            Assert.Contains("Verify via script", ValidatorData.Items.Find(Function(m) m.Email = "nobody@good.test").Log)
+            Assert.Contains("Verify via script", VerifyTests.LogOf("nobody@good.test"))
             Assert.Equal(VerifierEnum.Invalid, VerifyTests.StatusOf("someone@nomx.test"))
         Finally
             F.Close()

@@ -11,7 +11,6 @@ Public Class VerifyTests
 
     Public Sub New(ByVal Servers As LocalMailServers)
         Me.Servers = Servers
-        Settings1 = TestSettings(Servers)
     End Sub
 
     Friend Shared Function TestSettings(ByVal Servers As LocalMailServers) As SettingsClass
@@ -25,14 +24,14 @@ Public Class VerifyTests
             .ScriptThreadsNum = 1}
     End Function
 
-    Friend Shared Function NewMain(ParamArray Emails As String()) As FrmMain
-        ValidatorData = New common.ValidatorDataClass()
+    ''' <summary>The program started (Program.StartMain) with the test settings (changed by Change) and a list of Emails.</summary>
+    Friend Shared Function NewMain(ByVal Servers As LocalMailServers, ByVal Change As Action(Of SettingsClass), ParamArray Emails As String()) As FrmMain
+        Dim F = StartMain()
+        Settings1 = TestSettings(Servers)
+        If Change IsNot Nothing Then Change(Settings1)
         For Each E In Emails
-            ValidatorData.Items.Add(New common.ValidatorDataClass.ValidatorDataClassItem With {.ID = Guid.NewGuid.ToString, .Email = E, .Status = VerifierEnum.NotChecked, .Log = ""})
+            ValidatorData.Items.Add(NewItem(E))
         Next
-        Dim F As New FrmMain()
-        F.Show()
-        Application.DoEvents()
         Return F
     End Function
 
@@ -51,21 +50,25 @@ Public Class VerifyTests
         Return ValidatorData.Items.Find(Function(m) m.Email = Email).Status
     End Function
 
+    Friend Shared Function LogOf(ByVal Email As String) As String
+        Return ValidatorData.Items.Find(Function(m) m.Email = Email).Log
+    End Function
+
     <Fact>
     Public Sub FullDirect_GivesEachAddressItsStatus()
-        Dim F = NewMain("ok.user@good.test", "nobody@good.test", "someone@nomx.test", "bad@@syntax", "x@tempmail.test", "abuse@good.test")
+        Dim F = NewMain(Servers, Nothing, "ok.user@good.test", "nobody@good.test", "someone@nomx.test", "bad@@syntax", "x@tempmail.test", "abuse@good.test")
         Try
             F.menuStart_withDirectConnection.PerformClick()
             Assert.True(WaitRunEnd(F, 60))
             Assert.Equal(VerifierEnum.Valid, StatusOf("ok.user@good.test"))
             Assert.Equal(VerifierEnum.Invalid, StatusOf("nobody@good.test"))
-            Assert.Contains("550", ValidatorData.Items.Find(Function(m) m.Email = "nobody@good.test").Log)
+            Assert.Contains("550", LogOf("nobody@good.test"))
             Assert.Equal(VerifierEnum.Invalid, StatusOf("someone@nomx.test"))
-            Assert.Contains("FAILED MX CHECK", ValidatorData.Items.Find(Function(m) m.Email = "someone@nomx.test").Log)
+            Assert.Contains("FAILED MX CHECK", LogOf("someone@nomx.test"))
             Assert.Equal(VerifierEnum.Invalid, StatusOf("bad@@syntax"))
             Assert.Equal(VerifierEnum.Temp, StatusOf("x@tempmail.test"))
             Assert.Equal(VerifierEnum.Invalid, StatusOf("abuse@good.test"))
-            Assert.Contains("Blacklist", ValidatorData.Items.Find(Function(m) m.Email = "abuse@good.test").Log)
+            Assert.Contains("Blacklist", LogOf("abuse@good.test"))
             Assert.Equal("Verified: 6 / 6", F.lblProgress.Text)
             Assert.Equal("Valid: 1", F.lblValid.Text)
         Finally
@@ -74,8 +77,8 @@ Public Class VerifyTests
     End Sub
 
     <Fact>
-    Public Sub QuickMode_AsksNoMailbox_CatchAllProbe_GivesNotSure()
-        Dim F = NewMain("nobody@good.test", "someone@nomx.test")
+    Public Sub QuickMode_AsksNoMailbox_CatchAllDomain_IsNotSure()
+        Dim F = NewMain(Servers, Nothing, "nobody@good.test", "someone@nomx.test")
         Try
             F.m_Start_FastMode.PerformClick()
             Assert.True(WaitRunEnd(F, 30))
@@ -84,8 +87,7 @@ Public Class VerifyTests
         Finally
             F.Close()
         End Try
-        Settings1.Email_CatchAll = True
-        F = NewMain("ok@catchall.test", "ok@good.test")
+        F = NewMain(Servers, Sub(S) S.Email_CatchAll = True, "ok@catchall.test", "ok@good.test")
         Try
             F.m_Start_DirectConnection.PerformClick()
             Assert.True(WaitRunEnd(F, 30))
@@ -98,8 +100,7 @@ Public Class VerifyTests
 
     <Fact>
     Public Sub Stop_EndsTheRunAndLeavesTheRestNotChecked()
-        Settings1.NumThreads = 1
-        Dim F = NewMain("slow1@good.test", "slow2@good.test", "slow3@good.test", "slow4@good.test", "slow5@good.test")
+        Dim F = NewMain(Servers, Sub(S) S.NumThreads = 1, "slow1@good.test", "slow2@good.test", "slow3@good.test", "slow4@good.test", "slow5@good.test")
         Try
             F.menuStart_withDirectConnection.PerformClick()
             Assert.True(F.btnStop.Enabled)
@@ -119,16 +120,17 @@ Public Class VerifyTests
 
     <Fact>
     Public Sub PortCheck_OpenAndClosed()
+        Settings1 = TestSettings(Servers)
         Using P As New frmPort()
             P.Show()
             Application.DoEvents()
-            Assert.Equal(Color.Green, P.lblStatus.ForeColor)
+            Assert.Equal(Drawing.Color.Green, P.lblStatus.ForeColor)
         End Using
         Settings1.Email_MailBox_SMTP_Port = CStr(LocalMailServers.FreePort())
         Using P As New frmPort()
             P.Show()
             Application.DoEvents()
-            Assert.Equal(Color.Red, P.lblStatus.ForeColor)
+            Assert.Equal(Drawing.Color.Red, P.lblStatus.ForeColor)
         End Using
     End Sub
 End Class
