@@ -77,6 +77,8 @@ Partial Public Class FrmMain
                       tmrRefreshProgress.Stop()
                       SetVerifyButtons(False)
                       lblStatus.Text = If(StopButtonPressed, GetText("Stopped", -1), GetText("Done", -1))
+                      ' The import reads the same flag: left set, it would end the next import at once.
+                      StopButtonPressed = False
                       RefreshVerifierData()
                   End Sub)
     End Sub
@@ -105,7 +107,8 @@ Partial Public Class FrmMain
     End Function
 
     ''' <summary>
-    ''' Repaints the row of the item with this ID once its status and log are set.
+    ''' Repaints the row of the item with this ID once its status and log are set. An address
+    ''' that was still being checked when Stop ended the run also brings the counters up to date.
     ''' </summary>
     Private Sub RefreshVerifierRow(ByVal ID As String)
         For Each row In LW1.Rows
@@ -115,6 +118,10 @@ Partial Public Class FrmMain
                 Exit For
             End If
         Next
+        If Not IsRunning Then
+            RefreshVerifierDataStats()
+            RefreshLiveThreads()
+        End If
     End Sub
 
     Private Sub ShowVerifierDataStats(ByVal Total As Integer, ByVal NotChecked As Integer, ByVal Valid As Integer, ByVal Invalid As Integer, ByVal Temporary As Integer, ByVal NotSure As Integer)

@@ -338,6 +338,8 @@ Partial Public Class FrmSettings
         If ToCheck.Count = 0 Then Exit Sub
         StopCheck = False
         btnCheck.Enabled = False
+        btnCheckStop.Enabled = True
+        Dim Port As Integer = If(Val(txtSMTP_Port.Text) > 0, CInt(Val(txtSMTP_Port.Text)), 25)
         Dim Options As New ParallelOptions With {.MaxDegreeOfParallelism = Math.Max(1, Settings1.NumThreads)}
         Dim TimeoutMs As Integer = If(Settings1.Timeout > 0, Settings1.Timeout, 30) * 1000
         Task.Run(Sub()
@@ -347,12 +349,13 @@ Partial Public Class FrmSettings
                                                                 Exit Sub
                                                             End If
                                                             Dim Watch = Stopwatch.StartNew()
-                                                            Dim OK As Boolean = CheckProxy(P, Settings1.Email_MailBox_SMTP_Port, TimeoutMs)
+                                                            Dim OK As Boolean = CheckProxy(P, Port, TimeoutMs)
                                                             P.ReplyTime = If(OK, CStr(Watch.ElapsedMilliseconds), "")
                                                             P.Status = If(OK, SettingsClass.ProxyStatus.OK, SettingsClass.ProxyStatus.Bad)
                                                         End Sub)
                      If IsHandleCreated AndAlso Not IsDisposed Then BeginInvoke(Sub()
                                                                                    btnCheck.Enabled = True
+                                                                                   btnCheckStop.Enabled = False
                                                                                    UpdateCounter()
                                                                                    LWProxy.Invalidate()
                                                                                End Sub)

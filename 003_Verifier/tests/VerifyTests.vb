@@ -112,6 +112,7 @@ Public Class VerifyTests
             F.m_Stop.PerformClick()
             Assert.True(WaitRunEnd(F, 20))
             Assert.True(F.btnStart2.Enabled)
+            Assert.False(F.StopButtonPressed)
             Assert.True(ValidatorData.Items.Where(Function(m) m.Status = VerifierEnum.NotChecked).Count >= 3)
         Finally
             F.Close()
