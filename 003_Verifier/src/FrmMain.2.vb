@@ -613,7 +613,7 @@ Partial Public Class FrmMain
     Private Sub RefreshTime()
         Dim TimeDiff As TimeSpan = Now.Subtract(Settings1.ValidationStartTime)
         Me.BeginInvoke(New Action(Sub()
-                                      lblTime.Text = String.Format("{0:00}:{1:00}:{2:00}", Int(TimeDiff.TotalHours), TimeDiff.Minutes, TimeDiff.Seconds)
+                                      lblTime.Text = TimeDiff.ToString("hh\:mm\:ss")
                                   End Sub))
     End Sub
 

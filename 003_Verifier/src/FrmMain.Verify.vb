@@ -124,25 +124,6 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub ShowVerifierDataStats(ByVal Total As Integer, ByVal NotChecked As Integer, ByVal Valid As Integer, ByVal Invalid As Integer, ByVal Temporary As Integer, ByVal NotSure As Integer)
-        Dim Checked As Integer = Total - NotChecked
-        lblProgress.Text = GetText("Verified", -1) & ": " & Checked & " / " & Total
-        lblValid.Text = GetText("Valid", -1) & ": " & Valid
-        lblInvalid.Text = GetText("Invalid", -1) & ": " & Invalid
-        lblTemp.Text = GetText("Disposable", -1) & ": " & Temporary
-        lblUnknown.Text = GetText("Indefinite", -1) & ": " & NotSure
-        SetBar(barProgress, Checked, Total)
-        SetBar(barValid, Valid, Total)
-        SetBar(barInvalid, Invalid, Total)
-        SetBar(barTemp, Temporary, Total)
-        SetBar(barUnknown, NotSure, Total)
-    End Sub
-
-    Private Shared Sub SetBar(ByVal Bar As ProgressBar, ByVal Value As Integer, ByVal Total As Integer)
-        Bar.Maximum = 100
-        Bar.Value = If(Total > 0, CInt(Value * 100 / Total), 0)
-    End Sub
-
     Private Sub btnPort25_Click(sender As Object, e As EventArgs) Handles btnPort25.Click
         Using F As New frmPort
             F.ShowDialog(Me)
