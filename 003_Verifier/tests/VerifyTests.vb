@@ -27,6 +27,7 @@ Public Class VerifyTests
     ''' <summary>The program started (Program.StartMain) with the test settings (changed by Change) and a list of Emails.</summary>
     Friend Shared Function NewMain(ByVal Servers As LocalMailServers, ByVal Change As Action(Of SettingsClass), ParamArray Emails As String()) As FrmMain
         Dim F = StartMain()
+        F.btnNew.PerformClick()
         Settings1 = TestSettings(Servers)
         If Change IsNot Nothing Then Change(Settings1)
         For Each E In Emails
