@@ -96,6 +96,21 @@ Partial Public Class FrmMain
         Validator1.CheckMX = Settings1.Email_MX
         Validator1.CheckMailbox = Settings1.VerifierMode = VerifierMode.Full_DirectConnection AndAlso Settings1.Email_MailBox
         Validator1.CheckCatchAll = Validator1.CheckMailbox AndAlso Settings1.Email_CatchAll
+        ' "Use proxy": each check goes through one of the proxies whose test passed, taken at random.
+        If Settings1.ProxyEnabled AndAlso Settings1.Proxies IsNot Nothing Then
+            Dim Working As List(Of SettingsClass.ProxyClass)
+            SyncLock Settings1.Proxies
+                Working = Settings1.Proxies.Where(Function(m) m.Status = SettingsClass.ProxyStatus.OK).ToList()
+            End SyncLock
+            If Working.Count > 0 Then
+                Dim P = Working(New Random().Next(Working.Count))
+                Validator1.ProxyHost = P.Address
+                Validator1.ProxyPort = CInt(Val(P.Port))
+                Validator1.ProxyType = CType(P.Type, KellermanSoftware.NetEmailValidation.ProxyType)
+                Validator1.ProxyUser = P.Login & ""
+                Validator1.ProxyPassword = P.Password & ""
+            End If
+        End If
     End Sub
 
     ''' <summary>

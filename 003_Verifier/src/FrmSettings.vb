@@ -219,11 +219,7 @@ Partial Public Class FrmSettings
     ''' HELO: this computer's full host name.
     ''' </summary>
     Private Sub btnRefresh_Click(sender As Object, e As EventArgs) Handles btnRefresh.Click
-        Try
-            HELO.Text = Net.Dns.GetHostEntry(Net.Dns.GetHostName()).HostName
-        Catch ex As Exception
-            HELO.Text = Net.Dns.GetHostName()
-        End Try
+        HELO.Text = DetectHELO()
     End Sub
 
     Private Sub RefreshProxies()

@@ -128,6 +128,17 @@ Partial Module MainModule
     End Function
 
     ''' <summary>
+    ''' The name given in HELO: this computer's full host name.
+    ''' </summary>
+    Friend Function DetectHELO() As String
+        Try
+            Return Net.Dns.GetHostEntry(Net.Dns.GetHostName()).HostName
+        Catch ex As Exception
+            Return Net.Dns.GetHostName()
+        End Try
+    End Function
+
+    ''' <summary>
     ''' The lists that the verifier reads, made from the comma-separated texts that the settings
     ''' store and the settings window edits (MAIL FROM, black list, temporary domains).
     ''' </summary>

@@ -51,6 +51,8 @@ Module _Settings
             SaveSettings()
         End If
         SettingsListsFromText()
+        ' "Refresh at program startup" of the HELO setting.
+        If Settings1.HELOAutoUpdate Then Settings1.HELO = DetectHELO()
     End Sub
 
     ''' <summary>

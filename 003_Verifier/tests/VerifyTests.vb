@@ -100,6 +100,27 @@ Public Class VerifyTests
     End Sub
 
     <Fact>
+    Public Sub UseProxy_ChecksGoThroughAWorkingProxy()
+        Dim ProxyPort As Integer = LocalMailServers.FreePort()
+        Servers.StartServer("microsocks", "-i 127.0.0.1 -p " & ProxyPort, ProxyPort)
+        Dim F = NewMain(Servers, Sub(S)
+                                     S.ProxyEnabled = True
+                                     S.Proxies = New List(Of SettingsClass.ProxyClass) From {
+                                         New SettingsClass.ProxyClass With {.Address = "127.0.0.1", .Port = CStr(LocalMailServers.FreePort()), .Type = SettingsClass.ProxyType.Socks5, .Status = SettingsClass.ProxyStatus.Bad},
+                                         New SettingsClass.ProxyClass With {.Address = "127.0.0.1", .Port = CStr(ProxyPort), .Type = SettingsClass.ProxyType.Socks5, .Status = SettingsClass.ProxyStatus.OK}}
+                                 End Sub, "ok.user@good.test", "nobody@good.test")
+        Try
+            F.m_Start_DirectConnection.PerformClick()
+            Assert.True(WaitRunEnd(F, 30))
+            Assert.Equal(VerifierEnum.Valid, StatusOf("ok.user@good.test"))
+            Assert.Contains("Pass : Proxy 127.0.0.1:" & ProxyPort, LogOf("ok.user@good.test"))
+            Assert.Equal(VerifierEnum.Invalid, StatusOf("nobody@good.test"))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Stop_EndsTheRunAndLeavesTheRestNotChecked()
         Dim F = NewMain(Servers, Sub(S) S.NumThreads = 1, "slow1@good.test", "slow2@good.test", "slow3@good.test", "slow4@good.test", "slow5@good.test")
         Try

@@ -1,7 +1,8 @@
 // Stand-in for the KellermanSoftware.NetEmailValidation library, which can't be had.
 // Written from the Verifier's calls (FrmMain.2.vb, FrmMain.Verify.vb): only the members it uses.
 // It does real checks: address syntax; MX lookup through DnsClient; an SMTP conversation
-// (HELO, MAIL FROM, RCPT TO, and a probe of a made-up mailbox for catch-all) with the MX host.
+// (HELO, MAIL FROM, RCPT TO, and a probe of a made-up mailbox for catch-all) with the MX host,
+// directly or through a proxy (SOCKS4/4A, SOCKS5, HTTP CONNECT).
 // The DNS server comes from the environment variable VERIFIER_DNS_SERVER ("host[:port]"),
 // else the system's resolvers; the SMTP port and timeout from the caller's settings.
 using System;
@@ -44,6 +45,8 @@ namespace KellermanSoftware.NetEmailValidation
         TimedOut
     }
 
+    public enum ProxyType { Socks4, Socks4A, Socks5, Http }
+
     public class Result
     {
         public bool IsValid { get; set; }
@@ -78,6 +81,12 @@ namespace KellermanSoftware.NetEmailValidation
         public bool CheckMX { get; set; } = true;
         public bool CheckMailbox { get; set; } = true;
         public bool CheckCatchAll { get; set; }
+        /// <summary>A proxy that the SMTP connection goes through; none when ProxyHost is empty.</summary>
+        public string ProxyHost { get; set; } = "";
+        public int ProxyPort { get; set; }
+        public ProxyType ProxyType { get; set; } = ProxyType.Socks5;
+        public string ProxyUser { get; set; } = "";
+        public string ProxyPassword { get; set; } = "";
 
         public Result ValidEmail(string email)
         {
@@ -210,11 +219,12 @@ namespace KellermanSoftware.NetEmailValidation
         bool SmtpConversation(IPAddress ip, string host, string email, Result r, StringBuilder log)
         {
             int ms = Math.Max(1, Timeout) * 1000;
-            using (var client = new TcpClient(ip.AddressFamily))
+            bool viaProxy = !string.IsNullOrEmpty(ProxyHost);
+            using (var client = viaProxy ? new TcpClient() : new TcpClient(ip.AddressFamily))
             {
                 try
                 {
-                    var connect = client.BeginConnect(ip, SmtpPort, null, null);
+                    var connect = viaProxy ? client.BeginConnect(ProxyHost, ProxyPort, null, null) : client.BeginConnect(ip, SmtpPort, null, null);
                     if (!connect.AsyncWaitHandle.WaitOne(ms) || !client.Connected)
                     {
                         r.Status = ValidationStatus.SmtpConnectFailed;
@@ -231,6 +241,17 @@ namespace KellermanSoftware.NetEmailValidation
                 }
                 client.ReceiveTimeout = ms;
                 client.SendTimeout = ms;
+                if (viaProxy)
+                {
+                    try { OpenTunnel(client.GetStream(), ip, SmtpPort); }
+                    catch (Exception ex)
+                    {
+                        r.Status = ValidationStatus.SmtpConnectFailed;
+                        log.AppendLine("Fail : Proxy " + ProxyHost + ":" + ProxyPort + " " + ex.Message);
+                        return false;
+                    }
+                    log.AppendLine("Pass : Proxy " + ProxyHost + ":" + ProxyPort);
+                }
                 log.AppendLine("Pass : SMTP Connect " + host + ":" + SmtpPort);
                 try
                 {
@@ -264,6 +285,67 @@ namespace KellermanSoftware.NetEmailValidation
                     return false;
                 }
             }
+        }
+
+        /// <summary>Asks the proxy for a connection to ip:port (SOCKS4/4A, SOCKS5 with or without login, HTTP CONNECT).</summary>
+        void OpenTunnel(NetworkStream s, IPAddress ip, int port)
+        {
+            byte[] ipBytes = ip.GetAddressBytes();
+            byte hi = (byte)(port >> 8), lo = (byte)(port & 255);
+            var user = Encoding.ASCII.GetBytes(ProxyUser ?? "");
+            var pass = Encoding.ASCII.GetBytes(ProxyPassword ?? "");
+            if (ProxyType == ProxyType.Socks5)
+            {
+                Write(s, 5, 1, (byte)(user.Length == 0 ? 0 : 2));
+                byte method = Read(s, 2)[1];
+                if (method == 2)
+                {
+                    Write(s, new byte[] { 1, (byte)user.Length }.Concat(user).Concat(new[] { (byte)pass.Length }).Concat(pass).ToArray());
+                    if (Read(s, 2)[1] != 0) throw new IOException("login refused");
+                }
+                else if (method != 0) throw new IOException("no acceptable method");
+                Write(s, new byte[] { 5, 1, 0, (byte)(ipBytes.Length == 4 ? 1 : 4) }.Concat(ipBytes).Concat(new[] { hi, lo }).ToArray());
+                var reply = Read(s, 4);
+                if (reply[1] != 0) throw new IOException("connection refused by the proxy (" + reply[1] + ")");
+                Read(s, (reply[3] == 1 ? 4 : reply[3] == 4 ? 16 : Read(s, 1)[0]) + 2);
+            }
+            else if (ProxyType == ProxyType.Http)
+            {
+                string target = ip + ":" + port;
+                string req = "CONNECT " + target + " HTTP/1.1\r\nHost: " + target + "\r\n";
+                if (user.Length > 0) req += "Proxy-Authorization: Basic " + Convert.ToBase64String(user.Concat(new[] { (byte)':' }).Concat(pass).ToArray()) + "\r\n";
+                Write(s, Encoding.ASCII.GetBytes(req + "\r\n"));
+                string status = ReadLine(s);
+                if (!status.Contains(" 200")) throw new IOException(status);
+                while (ReadLine(s) != "") { }
+            }
+            else
+            {
+                Write(s, new byte[] { 4, 1, hi, lo }.Concat(ipBytes.Take(4)).Concat(user).Concat(new byte[] { 0 }).ToArray());
+                if (Read(s, 8)[1] != 0x5A) throw new IOException("connection refused by the proxy");
+            }
+        }
+
+        static void Write(NetworkStream s, params byte[] bytes) { s.Write(bytes, 0, bytes.Length); }
+
+        static byte[] Read(NetworkStream s, int count)
+        {
+            var buffer = new byte[count];
+            for (int done = 0; done < count;)
+            {
+                int n = s.Read(buffer, done, count - done);
+                if (n <= 0) throw new IOException("the proxy closed the connection");
+                done += n;
+            }
+            return buffer;
+        }
+
+        static string ReadLine(NetworkStream s)
+        {
+            var line = new StringBuilder();
+            for (int b = s.ReadByte(); b >= 0 && b != '\n'; b = s.ReadByte())
+                if (b != '\r') line.Append((char)b);
+            return line.ToString();
         }
 
         /// <summary>Sets r from the reply code to RCPT (or the code that ended the conversation earlier).</summary>
