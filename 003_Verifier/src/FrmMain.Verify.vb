@@ -42,8 +42,6 @@ Partial Public Class FrmMain
 
         Settings1.VerifierMode = Mode
         Settings1.ValidationStartTime = Now
-        If Settings1.NumThreads < 1 Then Settings1.NumThreads = 1
-        If Settings1.ScriptThreadsNum < 1 Then Settings1.ScriptThreadsNum = 1
         VerifierThreads = New List(Of VerifierThreadsClass)
         StopButtonPressed = False
         _tokenSource = New CancellationTokenSource
