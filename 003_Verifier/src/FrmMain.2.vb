@@ -163,6 +163,7 @@ Partial Public Class FrmMain
                 End If
             End SyncLock
             Dim A As New Action(Sub()
+                                    RefreshVerifierRow(LI_ID)
                                 End Sub)
             If Me.Visible Then Me.BeginInvoke(A)
 
