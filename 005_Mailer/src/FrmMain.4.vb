@@ -258,6 +258,13 @@ Partial Public Class FrmMain
         End If
     End Sub
 
+    Private Sub menuClearHistory_Click(sender As Object, e As EventArgs) Handles menuClearHistory.Click
+        For Each r As GridViewRowInfo In LWList.SelectedRows
+            Dim itm = TryCast(r.DataBoundItem, EmailListClass.EmailListItem)
+            If itm IsNot Nothing Then _SQL.ClearSQLEmailReports(itm.ID)
+        Next
+    End Sub
+
 #End Region
 
 #Region "LIST BLACKLIST"
@@ -389,6 +396,29 @@ Partial Public Class FrmMain
         lblLic.Text = GetText("ComputerName", -1) + ": " + Settings1.ComputerName + " License: " + LicText
 
 
+    End Sub
+
+    Private Sub chkMinimizeToTray_ToggleStateChanged(sender As Object, args As EventArgs) Handles chkMinimizeToTray.ToggleStateChanged, chkOnlyNewSubscribers.ToggleStateChanged, txtSyncUnsubscribeRequests.ValueChanged, txtSyncBounces.ValueChanged
+        If LoadingForm Then Exit Sub
+        Settings1.MinimizeToTray = chkMinimizeToTray.Checked
+        Settings1.OnlyNewSubscribers = chkOnlyNewSubscribers.Checked
+        Settings1.SyncUnsubscribeDelay = txtSyncUnsubscribeRequests.Value
+        Settings1.SyncBouncesDelay = txtSyncBounces.Value
+        SaveSettings()
+    End Sub
+
+    Private Sub btnExecQuery_Click(sender As Object, e As EventArgs) Handles btnExecQuery.Click
+        Try
+            MsgBox(GetText("Completed", -1) & ": " & _SQL.ExecQuery(txtQuery.Text), MsgBoxStyle.Information)
+        Catch ex As Exception
+            MsgBox(GetText("Error", -1) & ": " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+
+    ''' <summary>Each tab's help button opens the manual's page of that tab.</summary>
+    Private Sub btnHelp0_Click(sender As Object, e As EventArgs) Handles btnHelp0.Click, btnHelp1.Click, btnHelp2.Click, btnHelp3.Click, btnHelp4.Click, btnHelp5.Click
+        Dim pages = {ManualPageEnum.sozdanie_soobshcheniya, ManualPageEnum.poluchateli_soobshcheniya, ManualPageEnum.nastrojki_smtp, ManualPageEnum.otpravka, ManualPageEnum.planirovshchik, ManualPageEnum.otchety}
+        GoManual(pages(Array.IndexOf(New Object() {btnHelp0, btnHelp1, btnHelp2, btnHelp3, btnHelp4, btnHelp5}, sender)))
     End Sub
 
 #End Region

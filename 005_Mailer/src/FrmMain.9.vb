@@ -485,6 +485,8 @@ Partial Public Class FrmMain
             If requests IsNot Nothing Then
                 If Settings1.Unsubscribed Is Nothing Then Settings1.Unsubscribed = New List(Of UnsubscribeRequestClass)
                 For Each r In requests
+                    ' The server hands out every request it keeps; one synced before is passed over.
+                    If Settings1.Unsubscribed.Exists(Function(u) u.Email = r.Email AndAlso u.ListID = r.ListID AndAlso u.DateTime1 = r.DateTime1) Then Continue For
                     If r.Type = UnsubscribeRequestClass.TypeClass.AllLists Then
                         For Each l In _SQL.GetEmailLists()
                             count += _SQL.UnsubscribeEmailsFromList(l.ID, r.Email)

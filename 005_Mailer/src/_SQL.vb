@@ -4,8 +4,7 @@ Module _SQL
 
 
     ''' <summary>
-    ''' Runs txt exactly as given, with no parameters, and discards the affected-row count. Callers
-    ''' always receive Nothing.
+    ''' Runs txt exactly as given, with no parameters, and returns the affected-row count.
     ''' </summary>
     Friend Function ExecQuery(ByVal txt As String) As String
         Using conn As New SQLiteConnection
@@ -17,7 +16,7 @@ Module _SQL
             Using cmd As New SQLiteCommand
                 cmd.Connection = conn
                 cmd.CommandText = txt
-                cmd.ExecuteNonQuery()
+                ExecQuery = CStr(cmd.ExecuteNonQuery())
             End Using
 
             conn.Close()

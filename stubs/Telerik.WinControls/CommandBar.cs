@@ -41,6 +41,12 @@ namespace Telerik.WinControls.UI
         public void BeginInit() { }
         public void EndInit() { }
 
+        // The bar is as high as its items, whatever height the designer gives it (often 0).
+        protected override void SetBoundsCore(int x, int y, int width, int height, BoundsSpecified specified)
+        {
+            base.SetBoundsCore(x, y, width, Math.Max(height, GetPreferredSize(Size.Empty).Height), specified);
+        }
+
         /// <summary>Shows every item of every strip, in order, with a separator between strips.</summary>
         internal void Rebuild()
         {
