@@ -56,7 +56,7 @@ Public Class SettingsClass
     <DataMember()> _
     Public Property HWID As String
     <DataMember()> _
-    Public Property LicensesThisPC As List(Of common.AccountReplyClass.LicenseClass)
+    Public Property LicensesThisPC As New List(Of common.AccountReplyClass.LicenseClass)
     <DataMember()> _
     Public Property UnsubscribeURL As String
     <DataMember()> _

@@ -1,0 +1,122 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+Imports _Mailer_
+
+''' <summary>
+''' The main window's remaining jobs from the program's start: the unsubscribe sync, the program
+''' settings and language, the SQL query and clearing a contact's mailing history.
+''' </summary>
+Public Class MiscTests
+
+    ''' <summary>The program's start on a fresh settings folder, as a user of its own on the vendor stand-in.</summary>
+    Private Shared Function StartMain() As FrmMain
+        DataLayerTests.ClearSettings()
+        _MainModule.Start({"misc" & Guid.NewGuid.ToString("N") & "@example.com:secret"})
+        Dim f As New FrmMain
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>Runs click while a timer closes the message box that it shows; gives that box's text.</summary>
+    Private Shared Function ClickClosingMessage(click As Action) As String
+        Dim text As String = Nothing
+        Dim ticks = 0
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               ticks += 1
+                               For Each box In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name = "MessageBoxForm").ToList()
+                                   text = CStr(box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                                   box.Close()
+                               Next
+                               If text IsNot Nothing OrElse ticks > 100 Then t.Stop()
+                           End Sub
+        t.Start()
+        click()
+        t.Stop()
+        t.Dispose()
+        Return text
+    End Function
+
+    <Fact>
+    Public Sub UnsubscribeLinksOpenedAtTheServerAreSynced()
+        Using f = StartMain()
+            Dim sample = CInt(_Settings.Settings1.LastEmailListID)
+            Dim other = _SQL.AddEmailList("Other", EmailListDBTypes.Normal)
+            _SQL.AddEmailsToList(other, New EmailListClass.EmailListItem With {.Email = "test3@testzalveno.com", .IsActive = True, .IsSubscribed = True, .SubscribeDate = Now})
+            Using web As New Net.WebClient
+                ' one recipient leaves the sample list, another every list
+                web.DownloadString(_Settings.Settings1.UnsubscribeURL & "?email=test2@testzalveno.com&list=" & sample & "&report=")
+                web.DownloadString(_Settings.Settings1.UnsubscribeURL & "?email=test3@testzalveno.com&list=&report=")
+            End Using
+
+            Assert.EndsWith(" 3", ClickClosingMessage(AddressOf f.btnSyncUnsubscribes.PerformClick))
+            Dim subscribed = Function(id As Integer) _SQL.LoadEmailList(id, True).Items.Select(Function(c) c.Email).ToArray()
+            Assert.Equal({"test1@testzalveno.com", "test4@testzalveno.com", "test5@testzalveno.com"}, subscribed(sample))
+            Assert.Empty(subscribed(other))
+            ' a second sync takes nothing twice; the requests are kept in the settings and shown
+            Assert.EndsWith(" 0", ClickClosingMessage(AddressOf f.btnEmailListSync.PerformClick))
+            _Settings.LoadSettings()
+            Assert.Equal({"test2@testzalveno.com", "test3@testzalveno.com"}, _Settings.Settings1.Unsubscribed.Select(Function(u) u.Email).ToArray())
+            Using u As New frmUnsubscribed
+                u.Show()
+                Assert.Equal(2, u.LW1.Rows.Count)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ProgramSettingsAndLanguageAreSaved()
+        Using f = StartMain()
+            f.MainTab.SelectedPage = f.pageProgramSettings
+            Assert.Contains("DemoLicense", f.lblLic.Text)
+            f.chkMinimizeToTray.Checked = True
+            f.chkOnlyNewSubscribers.Checked = False
+            f.txtSyncUnsubscribeRequests.Value = 15
+            f.txtSyncBounces.Value = 0
+            ClickClosingMessage(AddressOf f.btnChangeLanguage.Items(3).PerformClick)
+            Try
+                _Settings.LoadSettings()
+                Assert.True(_Settings.Settings1.MinimizeToTray)
+                Assert.False(_Settings.Settings1.OnlyNewSubscribers)
+                Assert.Equal(15, _Settings.Settings1.SyncUnsubscribeDelay)
+                Assert.Equal(0, _Settings.Settings1.SyncBouncesDelay)
+                Assert.Equal(4, common.Translations.LoadedLanguageIdx)
+                Assert.Contains("<LastIdx>4<", IO.File.ReadAllText(common.GetAppDataPath() & "\settings-lang.xml"))
+            Finally
+                common.Translations.SaveTransSettings(1)
+                common.Translations.LoadLanguage(1)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SqlQueryShowsItsRowCountOrItsError()
+        Using f = StartMain()
+            f.MainTab.SelectedPage = f.pageProgramSettings
+            f.txtQuery.Text = "UPDATE Emails SET Company='Acme' WHERE Email IN ('test1@testzalveno.com', 'test2@testzalveno.com')"
+            Assert.EndsWith(": 2", ClickClosingMessage(AddressOf f.btnExecQuery.PerformClick))
+            Assert.Equal(2, _SQL.LoadEmailList(CInt(_Settings.Settings1.LastEmailListID), False).Items.Where(Function(c) c.Company = "Acme").Count())
+            f.txtQuery.Text = "UPDATE Nowhere SET x=1"
+            Assert.Contains("no such table: Nowhere", ClickClosingMessage(AddressOf f.btnExecQuery.PerformClick))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClearHistoryEmptiesTheSelectedContactsReports()
+        Using f = StartMain()
+            Dim first = CType(f.LWList.Rows(0).DataBoundItem, EmailListClass.EmailListItem)
+            Dim second = CType(f.LWList.Rows(1).DataBoundItem, EmailListClass.EmailListItem)
+            For Each id In {first.ID, first.ID, second.ID}
+                _SQL.AddMailingInfoToEmail(Guid.NewGuid.ToString, id, "m", "s", SettingsClass.ReportClass.SendingStatusEnum.Processed, Now, "")
+            Next
+            f.LWList.ClearSelection()
+            f.LWList.Rows(0).IsSelected = True
+            f.menuClearHistory.PerformClick()
+            Assert.Empty(_SQL.LoadEmailHistory(first.ID))
+            Assert.Single(_SQL.LoadEmailHistory(second.ID))
+        End Using
+    End Sub
+
+End Class
