@@ -45,9 +45,13 @@ Public Class MiscTests
             Dim sample = CInt(_Settings.Settings1.LastEmailListID)
             Dim other = _SQL.AddEmailList("Other", EmailListDBTypes.Normal)
             _SQL.AddEmailsToList(other, New EmailListClass.EmailListItem With {.Email = "test3@testzalveno.com", .IsActive = True, .IsSubscribed = True, .SubscribeDate = Now})
+            ' the link of a message to test2, as the program fills it in
+            Dim link = GetType(FrmMain).GetMethod("UnsubscribeLinkHtml", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+            Dim test2 = _SQL.LoadEmailList(sample, False).Items.Single(Function(c) c.Email = "test2@testzalveno.com")
+            Dim html = CStr(GetType(FrmMain).GetMethod("FillTags", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {link, test2, ""}))
             Using web As New Net.WebClient
-                ' one recipient leaves the sample list, another every list
-                web.DownloadString(_Settings.Settings1.UnsubscribeURL & "?email=test2@testzalveno.com&list=" & sample & "&report=")
+                ' test2 leaves the sample list through that link, test3 every list
+                web.DownloadString(Text.RegularExpressions.Regex.Match(html, "href=""([^""]+)""").Groups(1).Value)
                 web.DownloadString(_Settings.Settings1.UnsubscribeURL & "?email=test3@testzalveno.com&list=&report=")
             End Using
 
