@@ -10,14 +10,4 @@ namespace Telerik.WinControls.UI
         /// <summary>Where the item lays out its content in the bar (the ToolStrip's own Alignment is left or right).</summary>
         public new ContentAlignment Alignment { get; set; }
     }
-
-    public partial class RadCommandBar
-    {
-        /// <summary>A bar sizes itself to its items: a designer height of 0 (the Mailer's) takes the bar's own height.</summary>
-        protected override void SetBoundsCore(int x, int y, int width, int height, BoundsSpecified specified)
-        {
-            if (height < 2) height = Math.Max(GetPreferredSize(new Size(width, 0)).Height, 30);
-            base.SetBoundsCore(x, y, width, height, specified);
-        }
-    }
 }
