@@ -174,6 +174,7 @@ Partial Public Class FrmMain
                 End Try
 
             Next
+            Task.WaitAll(tasks.ToArray)
 
             ' ************************* END
             Report.EndDateTime = Now
@@ -251,7 +252,7 @@ Partial Public Class FrmMain
         End If
     End Function
 
-    Private Sub btnStartMailing_Click(sender As Object, e As EventArgs)
+    Private Sub btnStartMailing_Click(sender As Object, e As EventArgs) Handles btnStartSending.Click
         ShowNag()
         ' Unsaved edits are saved first, because DoSend reads the message from
         ' Settings1.Messages, not from the editor.

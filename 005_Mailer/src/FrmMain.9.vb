@@ -12,7 +12,7 @@ Partial Public Class FrmMain
     Inherits Telerik.WinControls.UI.RadForm
 
     Private ProcessSending As Boolean
-    Private m_Terminate_Sending As Boolean
+    Friend m_Terminate_Sending As Boolean
     Private ReportUpdateTick As Integer
     Private LastUnsubscribeSync As Date
     Private LastBounceSync As Date
@@ -337,7 +337,8 @@ Partial Public Class FrmMain
             Text = Text.Replace("%" & p.Name & "%", CStr(If(p.GetValue(Item, Nothing), "")))
         Next
         Text = Text.Replace("%Date%", Now.ToShortDateString).Replace("%Time%", Now.ToShortTimeString)
-        Dim link = Settings1.UnsubscribeURL & "?email=" & Uri.EscapeDataString(If(Item.Email, "")) & "&list=" & CurrentEmailListID & "&report=" & ReportID
+        Dim rep = Settings1.Reports.Find(Function(r) r.ID = ReportID)
+        Dim link = Settings1.UnsubscribeURL & "?email=" & Uri.EscapeDataString(If(Item.Email, "")) & "&list=" & If(rep IsNot Nothing, rep.EmailListID, CStr(CurrentEmailListID)) & "&report=" & ReportID
         Text = Text.Replace("%UnsubscribeURL%", link)
         Return Spin(Text)
     End Function
@@ -364,7 +365,7 @@ Partial Public Class FrmMain
         If Msg.PlainTextOnly Then
             body.TextBody = FillTags(Msg.Body_Plain, Item, ReportID)
         Else
-            body.HtmlBody = FillTags(Msg.Body_HTML, Item, ReportID)
+            body.HtmlBody = EmbedImages(body, FillTags(Msg.Body_HTML, Item, ReportID))
             If Not Msg.DisablePlainText Then body.TextBody = FillTags(Msg.Body_Plain, Item, ReportID)
         End If
         If Msg.Attachments IsNot Nothing Then
@@ -379,18 +380,48 @@ Partial Public Class FrmMain
         Return mime
     End Function
 
+    ''' <summary>Html with each image that lies in a local file sent along with it as a linked part (cid:).</summary>
+    Private Shared Function EmbedImages(Body As BodyBuilder, Html As String) As String
+        Dim doc As New HtmlAgilityPack.HtmlDocument
+        doc.LoadHtml(Html)
+        Dim imgs = doc.DocumentNode.SelectNodes("//img[@src]")
+        If imgs Is Nothing Then Return Html
+        For Each img In imgs
+            Dim src = img.GetAttributeValue("src", "")
+            Dim isFileUri = src.StartsWith("file:", StringComparison.OrdinalIgnoreCase)
+            If src.Contains("://") AndAlso Not isFileUri Then Continue For
+            Dim local = If(isFileUri, New Uri(src).LocalPath, src)
+            If Not File.Exists(local) Then Continue For
+            Dim part = Body.LinkedResources.Add(local)
+            part.ContentId = MimeKit.Utils.MimeUtils.GenerateMessageId()
+            img.SetAttributeValue("src", "cid:" & part.ContentId)
+        Next
+        Return doc.DocumentNode.OuterHtml
+    End Function
+
     Private Shared Sub SendMime(Mime As MimeMessage, Smtp As SettingsClass.SMTPSettingsClass)
-        Using client As New MailKit.Net.Smtp.SmtpClient
+        Using client = ConnectSMTP(Smtp)
+            client.Send(Mime)
+            client.Disconnect(True)
+        End Using
+    End Sub
+
+    ''' <summary>A client connected to the profile's server and logged in (unless the profile needs no login).</summary>
+    Private Shared Function ConnectSMTP(Smtp As SettingsClass.SMTPSettingsClass) As MailKit.Net.Smtp.SmtpClient
+        Dim client As New MailKit.Net.Smtp.SmtpClient
+        Try
             client.Timeout = 60000
             Dim options = MailKit.Security.SecureSocketOptions.None
             If Smtp.SSL AndAlso Not Smtp.TLS Then options = MailKit.Security.SecureSocketOptions.SslOnConnect
             If Smtp.TLS Then options = MailKit.Security.SecureSocketOptions.StartTls
             client.Connect(Smtp.Server, CInt(Val(Smtp.Port)), options)
             If Not Smtp.SMTPAuthNotRequired Then client.Authenticate(Smtp.Login, Smtp.Password)
-            client.Send(Mime)
-            client.Disconnect(True)
-        End Using
-    End Sub
+            Return client
+        Catch
+            client.Dispose()
+            Throw
+        End Try
+    End Function
 
     ''' <summary>
     ''' Sends the message to one contact through profile SettingNum, counts it in the report and

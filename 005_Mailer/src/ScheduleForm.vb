@@ -6,6 +6,30 @@ Partial Public Class ScheduleForm
     ''' </summary>
     Private Shared _radioState As RadioGroupState
 
+    Public Sub New()
+        InitializeComponent()
+        For d = 0 To 6
+            cmbDayOfWeek.Items.Add(New Telerik.WinControls.UI.RadListDataItem(Globalization.CultureInfo.CurrentCulture.DateTimeFormat.GetDayName(CType(d, DayOfWeek))) With {.Tag = d})
+        Next
+        For d = 1 To 31
+            cmbDayOfMonth.Items.Add(New Telerik.WinControls.UI.RadListDataItem(CStr(d)) With {.Tag = d})
+        Next
+        _radioState = New RadioGroupState(radioOnceOnly, radioEveryDay, radioEveryWeek, radioEveryMonth, radioEveryXMinutes, radioEveryXHours, radioEveryXDays)
+    End Sub
+
+    Private Sub ScheduleForm_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Me.Text = common.Translations.GetText("Schedule", -1)
+        btnCancel.Text = common.Translations.GetText("Cancel", -1)
+    End Sub
+
+    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        Me.DialogResult = DialogResult.OK
+    End Sub
+
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        Me.DialogResult = DialogResult.Cancel
+    End Sub
+
     ''' <summary>
     ''' Writes the schedule chosen in the dialog into Item: its type, and the date, times, days and
     ''' intervals that the scheduler's timer reads for each type.

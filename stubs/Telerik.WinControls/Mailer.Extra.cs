@@ -20,4 +20,14 @@ namespace Telerik.WinControls.UI
             base.SetBoundsCore(x, y, width, height, specified);
         }
     }
+
+    public partial class RadDateTimePicker
+    {
+        /// <summary>A value before the picker's first date (a time of day alone, as the Mailer's scheduler sets it) keeps its time on that date.</summary>
+        public new DateTime Value
+        {
+            get { return base.Value; }
+            set { base.Value = value < MinDate ? MinDate.Date + value.TimeOfDay : value; }
+        }
+    }
 }
