@@ -50,6 +50,9 @@ Module _Settings
             Settings1.ScriptThreadsNum = 1
             SaveSettings()
         End If
+        SettingsListsFromText()
+        ' "Refresh at program startup" of the HELO setting.
+        If Settings1.HELOAutoUpdate Then Settings1.HELO = DetectHELO()
     End Sub
 
     ''' <summary>
