@@ -314,7 +314,9 @@ Partial Public Class FrmMain
     End Sub
 
 
-    Private Sub FrmMain_Closed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Closed
+    Private Sub FrmMain_Closed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Closed, Me.Disposed
+        ' The window keeps its timers (nothing disposes them): a closed or disposed window starts no more scheduled mailings.
+        tmrScheduler.Stop()
     End Sub
 
 

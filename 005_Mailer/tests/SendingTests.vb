@@ -19,8 +19,6 @@ Public Class SendingTests
     ''' </summary>
     Friend Shared Function OpenMailer(Count As Integer, Optional Licensed As Boolean = True, Optional Prepare As Action = Nothing) As FrmMain
         Server.Clear()
-        ' The program has one main window; a window of an earlier test keeps its scheduler timer.
-        If frmMainInstance IsNot Nothing Then frmMainInstance.tmrScheduler.Stop()
         DataLayerTests.ClearSettings()
         _MainModule.Start({"user@example.com:secret"})
         Dim s = _Settings.Settings1

@@ -11,16 +11,6 @@ namespace Telerik.WinControls.UI
         public new ContentAlignment Alignment { get; set; }
     }
 
-    public partial class RadCommandBar
-    {
-        /// <summary>A bar sizes itself to its items: a designer height of 0 (the Mailer's) takes the bar's own height.</summary>
-        protected override void SetBoundsCore(int x, int y, int width, int height, BoundsSpecified specified)
-        {
-            if (height < 2) height = Math.Max(GetPreferredSize(new Size(width, 0)).Height, 30);
-            base.SetBoundsCore(x, y, width, height, specified);
-        }
-    }
-
     public partial class RadDateTimePicker
     {
         /// <summary>A value before the picker's first date (a time of day alone, as the Mailer's scheduler sets it) keeps its time on that date.</summary>
