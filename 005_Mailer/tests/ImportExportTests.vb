@@ -68,10 +68,10 @@ Public Class ImportExportTests
 
     ''' <summary>
     ''' Runs the wizard: Choose picks the source and fills its page; the linking page maps Email,
-    ''' Name and City to the source fields numbered in Map. Returns the counters it shows
+    ''' Name and City to the source fields named in Map. Returns the counters it shows
     ''' (added/removed/subscribed/skipped).
     ''' </summary>
-    Private Shared Function Import(f As FrmMain, choose As Action(Of FrmImport), Optional map() As Integer = Nothing) As String
+    Private Shared Function Import(f As FrmMain, choose As Action(Of FrmImport), Optional map() As String = Nothing) As String
         Dim counters As String = Nothing
         Drive(Sub() f.btnEmailListImport3.PerformClick(),
               Sub(d)
@@ -79,10 +79,10 @@ Public Class ImportExportTests
                   choose(w)
                   w.btnNext.PerformClick()
                   If w.TabsImport.SelectedPage Is w.LinkingStep Then
-                      map = If(map, {1, 2, 3})
-                      w.cmbEmail.SelectedIndex = map(0)
-                      If map.Length > 1 Then w.cmbName.SelectedIndex = map(1)
-                      If map.Length > 2 Then w.cmbCity.SelectedIndex = map(2)
+                      map = If(map, {"Email", "First", "City"})
+                      For Each pair In {w.cmbEmail, w.cmbName, w.cmbCity}.Zip(map, Function(c, name) Tuple.Create(c, name))
+                          pair.Item1.SelectedIndex = pair.Item1.Items.IndexOf(pair.Item1.Items.Cast(Of Telerik.WinControls.UI.RadListDataItem).Single(Function(it) it.Text.EndsWith(") " & pair.Item2)))
+                      Next
                       w.btnNext.PerformClick()
                   End If
                   Assert.Same(w.StatusStep, w.TabsImport.SelectedPage)
@@ -143,7 +143,7 @@ Public Class ImportExportTests
             f.LoadShowList(id)
             Dim file = TempFile("source." & source), url As String = Nothing, server As Net.HttpListener = Nothing
             Dim text = "Write to ann@example.org" & vbLf & "or to <bob@example.org>, not to not-an-address."
-            Dim map() As Integer = Nothing
+            Dim map() As String = Nothing
             Dim choose As Action(Of FrmImport) = Nothing
             Select Case source
                 Case "csv"
@@ -188,6 +188,7 @@ Public Class ImportExportTests
                     p.Contacts.Add(New common.ProjectClass.ContactClass With {.Value = "not-an-address", .Name = "X", .City = "Y"})
                     p.Contacts.Add(New common.ProjectClass.ContactClass With {.Value = "bob@example.org", .Name = "Bob", .City = "Rome"})
                     common.UniversalGetXMLFromObject_AndSave(p, Nothing, file)
+                    map = {"Value", "Name", "City"}
                 Case "lvp"
                     Dim v As New common.ValidatorDataClass
                     For Each c In New String()() {New String() {"ann@example.org", "Ann", "Oslo"}, New String() {"not-an-address", "X", "Y"}, New String() {"bob@example.org", "Bob", "Rome"}}
@@ -197,8 +198,7 @@ Public Class ImportExportTests
                         v.Items.Add(item)
                     Next
                     common.UniversalGetXMLFromObject_AndSave(v, Nothing, file)
-                    ' Email, Status, Name, City
-                    map = {1, 3, 4}
+                    map = {"Email", "Name", "City"}
             End Select
             If choose Is Nothing Then choose = Sub(w)
                                                    w.radioFrom_LEP_LVP.IsChecked = True
@@ -231,14 +231,14 @@ Public Class ImportExportTests
             IO.File.WriteAllText(file, "Email" & vbLf & "TEST2@testzalveno.com" & vbLf)
             Dim janeNow = Function() _SQL.LoadEmailList(_MainModule.CurrentEmailListID, False).Items.SingleOrDefault(Function(c) c.ID = jane.ID)
 
-            Assert.Equal("0/0/0/1", Import(f, CsvFile(file), {1}))
+            Assert.Equal("0/0/0/1", Import(f, CsvFile(file), {"Email"}))
             Assert.False(janeNow().IsSubscribed)
 
-            Assert.Equal("0/0/1/0", Import(f, CsvFile(file, subscribeIfExists:=True), {1}))
+            Assert.Equal("0/0/1/0", Import(f, CsvFile(file, subscribeIfExists:=True), {"Email"}))
             Assert.True(janeNow().IsSubscribed)
             Assert.Equal(Now.Date, janeNow().SubscribeDate.Date)
 
-            Assert.Equal("0/1/0/0", Import(f, CsvFile(file, remove:=True), {1}))
+            Assert.Equal("0/1/0/0", Import(f, CsvFile(file, remove:=True), {"Email"}))
             Assert.Null(janeNow())
             Assert.Equal(4, f.LWList.Rows.Count)
             f.Close()
