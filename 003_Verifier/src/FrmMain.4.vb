@@ -90,6 +90,8 @@ Partial Public Class FrmMain
         cmbFilterStatus.Items.Add(common.Translations.GetText("Indefinite2"))
         cmbFilterStatus.SelectedIndex = 0
 
+        LoadLanguagesMenu()
+
         RefreshVerifierData()
         RefreshVerifierDataStats()
 
@@ -375,6 +377,56 @@ Partial Public Class FrmMain
     Private Sub menuInvert_Click(sender As Object, e As EventArgs) Handles menuInvert.Click, m_context_Invert.Click
         For Each row As GridViewRowInfo In LW1.Rows
             row.IsSelected = Not row.IsSelected
+        Next
+    End Sub
+
+    ' STATUS TO ALL ...
+    Private Sub m_NotCheckedALL_Click(sender As Object, e As EventArgs) Handles m_NotCheckedALL.Click
+        SetStatus(VerifierEnum.NotChecked, True)
+    End Sub
+
+    Private Sub m_ValidALL_Click(sender As Object, e As EventArgs) Handles m_ValidALL.Click
+        SetStatus(VerifierEnum.Valid, True)
+    End Sub
+
+    Private Sub m_InvalidALL_Click(sender As Object, e As EventArgs) Handles m_InvalidALL.Click
+        SetStatus(VerifierEnum.Invalid, True)
+    End Sub
+
+    Private Sub m_UnknownALL_Click(sender As Object, e As EventArgs) Handles m_UnknownALL.Click
+        SetStatus(VerifierEnum.NotSure, True)
+    End Sub
+
+    Private Sub m_TemporaryALL_Click(sender As Object, e As EventArgs) Handles m_TemporaryALL.Click
+        SetStatus(VerifierEnum.Temp, True)
+    End Sub
+
+    ' HELP, ABOUT, LANGUAGE ...
+    Private Sub btnHelp_Click(sender As Object, e As EventArgs) Handles btnHelp.Click, menuGetHelp.Click
+        GoManual(ManualPageEnum.email_verifier)
+    End Sub
+
+    Private Sub mAbout_Click(sender As Object, e As EventArgs) Handles mAbout.Click
+        Using f As New SecondaryForm
+            f.ShowDialog(Me)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' One item for each language of the translation table; choosing one loads it and keeps the
+    ''' choice for the next start.
+    ''' </summary>
+    Private Sub LoadLanguagesMenu()
+        menuLanguage.Items.Clear()
+        For Each lang In GetLanguages(Log)
+            Dim item As New RadMenuItem(lang.Name)
+            item.Image = lang.Icon
+            item.Tag = lang.Idx
+            AddHandler item.Click, Sub()
+                                       SaveTransSettings(item.Tag)
+                                       LoadLanguage(item.Tag)
+                                   End Sub
+            menuLanguage.Items.Add(item)
         Next
     End Sub
 

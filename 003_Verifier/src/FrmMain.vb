@@ -470,10 +470,14 @@ Partial Public Class FrmMain
 
             Dim columnName = e.Column.FieldName
 
+            ' While a filter is set the grid shows ValidatorData_Previous, as RefreshVerifierData
+            ' binds it.
+            Dim data = If(ValidatorData_Previous Is Nothing, ValidatorData, ValidatorData_Previous)
+
             ' Row indexes past the end of the list leave the cell without a value instead of
             ' throwing.
-            If rowIndex < ValidatorData.Items.Count Then
-                Dim itm = ValidatorData.Items(rowIndex)
+            If rowIndex < data.Items.Count Then
+                Dim itm = data.Items(rowIndex)
 
                 If itm IsNot Nothing Then
                     e.Value = itm(columnName)
@@ -537,7 +541,7 @@ Partial Public Class FrmMain
     End Sub
 
 
-    Private Sub menuRemoveSelected_Click(sender As Object, e As EventArgs) Handles menuRemoveSelected.Click, m_RemoveSelected.Click
+    Private Sub menuRemoveSelected_Click(sender As Object, e As EventArgs) Handles menuRemoveSelected.Click, m_RemoveSelected.Click, m_context_removeselected.Click
 
         If LW1.SelectedRows IsNot Nothing Then
 
@@ -588,7 +592,7 @@ Partial Public Class FrmMain
 
                 Dim row = LW1.Rows.IndexOf(LW1.SelectedRows(0))
 
-                Dim strText = ValidatorData.Items(row).Log
+                Dim strText = If(ValidatorData_Previous Is Nothing, ValidatorData, ValidatorData_Previous).Items(row).Log
 
                 ' Logs that use bare line feeds get CRLF so the textbox shows the line breaks.
                 ' Logs that already contain a CR are left unchanged.
@@ -725,22 +729,22 @@ Partial Public Class FrmMain
     End Sub
 
 
-    Private Sub menuSetUnknown_Click(sender As Object, e As EventArgs) Handles menuSetUnknown.Click, m_NotChecked.Click
+    Private Sub menuSetUnknown_Click(sender As Object, e As EventArgs) Handles menuSetUnknown.Click, m_NotChecked.Click, m_context_not_checked.Click
         SetStatus(VerifierEnum.NotChecked)
     End Sub
 
-    Private Sub menuSetInvalid_Click(sender As Object, e As EventArgs) Handles menuSetInvalid.Click, m_Invalid.Click
+    Private Sub menuSetInvalid_Click(sender As Object, e As EventArgs) Handles menuSetInvalid.Click, m_Invalid.Click, m_context_invalid.Click
         SetStatus(VerifierEnum.Invalid)
     End Sub
 
-    Private Sub menuSetNotSure_Click(sender As Object, e As EventArgs) Handles menuSetNotSure.Click, m_Unknown.Click
+    Private Sub menuSetNotSure_Click(sender As Object, e As EventArgs) Handles menuSetNotSure.Click, m_Unknown.Click, m_context_unknown.Click
         SetStatus(VerifierEnum.NotSure)
     End Sub
-    Private Sub menuSetTemp_Click(sender As Object, e As EventArgs) Handles menuSetTemp.Click, m_Temporary.Click
+    Private Sub menuSetTemp_Click(sender As Object, e As EventArgs) Handles menuSetTemp.Click, m_Temporary.Click, m_context_temporary.Click
         SetStatus(VerifierEnum.Temp)
     End Sub
 
-    Private Sub menuSetValid_Click(sender As Object, e As EventArgs) Handles menuSetValid.Click, m_Valid.Click
+    Private Sub menuSetValid_Click(sender As Object, e As EventArgs) Handles menuSetValid.Click, m_Valid.Click, m_context_valid.Click
         SetStatus(VerifierEnum.Valid)
     End Sub
 

@@ -12,4 +12,8 @@ Public Class SecondaryForm
 
     End Sub
 
+    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        Me.Close()
+    End Sub
+
 End Class

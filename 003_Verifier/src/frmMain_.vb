@@ -15,7 +15,7 @@ Imports Telerik.WinControls.Enumerations
 Partial Public Class FrmMain
     Inherits Telerik.WinControls.UI.RadForm
 
-    Private Sub menuRemoveWithStatuses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuRemoveWithStatuses.Click, m_RemoveWithStatutes.Click
+    Private Sub menuRemoveWithStatuses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuRemoveWithStatuses.Click, m_RemoveWithStatutes.Click, m_context_RemoveWithStatutes.Click
 
         If LW1.SelectedRows Is Nothing Then Exit Sub
         Dim list As New List(Of Integer)
@@ -46,7 +46,7 @@ Partial Public Class FrmMain
         RefreshVerifierDataStats()
     End Sub
 
-    Private Sub menuRemoveWithDomain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuRemoveWithDomain.Click, m_RemoveWithDomain.Click
+    Private Sub menuRemoveWithDomain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuRemoveWithDomain.Click, m_RemoveWithDomain.Click, m_context_RemoveWithDomain.Click
         If LW1.SelectedRows Is Nothing Then Exit Sub
 
         Dim list As New List(Of String)
@@ -75,7 +75,7 @@ Partial Public Class FrmMain
         RefreshVerifierDataStats()
     End Sub
 
-    Private Sub menuRemoveWithAlias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuRemoveWithAlias.Click, m_RemoveWithAlias.Click
+    Private Sub menuRemoveWithAlias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuRemoveWithAlias.Click, m_RemoveWithAlias.Click, m_context_RemoveWithAlias.Click
         If LW1.SelectedRows Is Nothing Then Exit Sub
 
         Dim list As New List(Of String)

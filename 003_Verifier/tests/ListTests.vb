@@ -152,11 +152,7 @@ Public Class ListTests
     End Sub
 
     Private Sub Paste(ByVal Text As String)
-        Answer(Sub() Main.menuPaste.PerformClick(),
-               Sub(f)
-                   DirectCast(f, frmPaste).txt1.Text = Text
-                   DirectCast(f, frmPaste).btnOK.PerformClick()
-               End Sub)
+        Program.Paste(Main, Text)
     End Sub
 
     <Fact>

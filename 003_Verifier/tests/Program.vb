@@ -30,6 +30,7 @@ Friend Module Program
     ''' </summary>
     Friend Sub Answer(ByVal Click As Action, ParamArray Steps As Action(Of Form)())
         Dim Seen As New HashSet(Of Form)
+        Dim Failed As Exception = Nothing
         Dim i As Integer = 0
         Dim Until As Date = Now.AddSeconds(20)
         Using t As New Timer With {.Interval = 50}
@@ -38,8 +39,19 @@ Friend Module Program
                                        If f.Modal AndAlso f.Visible AndAlso (Not Seen.Contains(f) OrElse Now > Until) Then
                                            Seen.Add(f)
                                            If i < Steps.Length AndAlso Now <= Until Then
+                                               ' Run outside the tick, so that a box the step opens
+                                               ' is answered by the next tick.
+                                               Dim Form = f
+                                               Dim Stp = Steps(i)
                                                i += 1
-                                               Steps(i - 1)(f)
+                                               Form.BeginInvoke(New Action(Sub()
+                                                                               Try
+                                                                                   Stp(Form)
+                                                                               Catch ex As Exception
+                                                                                   Failed = ex
+                                                                                   Form.Close()
+                                                                               End Try
+                                                                           End Sub))
                                            Else
                                                f.Close()
                                            End If
@@ -50,6 +62,7 @@ Friend Module Program
             Click()
             t.Stop()
         End Using
+        If Failed IsNot Nothing Then Throw New Exception("A dialog's step failed", Failed)
     End Sub
 
     ''' <summary>Pumps messages until Done holds; False when 20 s pass first.</summary>
@@ -62,6 +75,15 @@ Friend Module Program
         Loop
         Return True
     End Function
+
+    ''' <summary>Edit > Insert with frmPaste answered.</summary>
+    Friend Sub Paste(ByVal Main As FrmMain, ByVal Text As String)
+        Answer(Sub() Main.menuPaste.PerformClick(),
+               Sub(f)
+                   DirectCast(f, frmPaste).txt1.Text = Text
+                   DirectCast(f, frmPaste).btnOK.PerformClick()
+               End Sub)
+    End Sub
 
     Friend Function NewItem(ByVal Email As String, Optional ByVal Status As VerifierEnum = VerifierEnum.NotChecked, Optional ByVal ItemLog As String = "") As ValidatorDataClass.ValidatorDataClassItem
         Return New ValidatorDataClass.ValidatorDataClassItem With {.ID = Guid.NewGuid.ToString, .Email = Email, .Status = Status, .Log = ItemLog}
