@@ -174,6 +174,7 @@ Partial Public Class FrmMain
                 End Try
 
             Next
+            Task.WaitAll(tasks.ToArray)
 
             ' ************************* END
             Report.EndDateTime = Now
@@ -196,7 +197,7 @@ Partial Public Class FrmMain
         If StringParam <> "" Then
             For Each sc In Settings1.Scheduler
                 If sc.ID = StringParam Then
-                    If sc.Type = SettingsClass.SchedulerClass.SchedulerTypeEnum.OnceOnly Then
+                    If sc.Type = SettingsClass.SchedulerClass.TypeEnum.OnlyOnce Then
                         sc.Status = SettingsClass.SchedulerClass.StatusEnum.Completed
                     Else
                         sc.Status = SettingsClass.SchedulerClass.StatusEnum.Scheduled
@@ -225,7 +226,7 @@ Partial Public Class FrmMain
     Private Function ShowNag() As Boolean
         If IsDemo() Then
 
-            Using frm As New FrmPurchase
+            Using frm As New PurchaseForm
                 frm.ShowDialog(Me)
             End Using
 
@@ -251,7 +252,7 @@ Partial Public Class FrmMain
         End If
     End Function
 
-    Private Sub btnStartMailing_Click(sender As Object, e As EventArgs)
+    Private Sub btnStartMailing_Click(sender As Object, e As EventArgs) Handles btnStartSending.Click
         ShowNag()
         ' Unsaved edits are saved first, because DoSend reads the message from
         ' Settings1.Messages, not from the editor.
@@ -512,7 +513,7 @@ Partial Public Class FrmMain
             If SettingNames.EndsWith(", ") Then SettingNames = SettingNames.TrimEnd(" "c).TrimEnd(","c)
         End If
 
-        Using frm As New FrmEditScheduler
+        Using frm As New ScheduleForm
             frm.lblMessage.Text = cmbSendingMessage.SelectedItem.Text
 
             frm.lblRecipients.Text = cmbSendingEmailList.SelectedItem.Text

@@ -85,7 +85,7 @@ Partial Public Class FrmMain
                     MsgBox(GetText("TaskInprogress", -1), MsgBoxStyle.Information)
                 Case SettingsClass.SchedulerClass.StatusEnum.Scheduled
                     Try
-                        Using f As New FrmEditScheduler
+                        Using f As New ScheduleForm
                             f.lblMessage.Text = sch.MessageName
                             f.lblRecipients.Text = sch.EmailListName
                             f.lblProfile.Text = sch.SettingsNames
@@ -314,7 +314,9 @@ Partial Public Class FrmMain
     End Sub
 
 
-    Private Sub FrmMain_Closed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Closed
+    Private Sub FrmMain_Closed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Closed, Me.Disposed
+        ' The window keeps its timers (nothing disposes them): a closed or disposed window starts no more scheduled mailings.
+        tmrScheduler.Stop()
     End Sub
 
 

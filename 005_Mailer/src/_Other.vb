@@ -585,7 +585,7 @@ Module _Other
     ''' Settings1.BounceEmailsCache are skipped, so reading the same mailbox again does not act
     ''' twice on one address.
     ''' </summary>
-    Friend Sub DoProcessBounces(DD As SettingsClass.BounceProfileClass, silentMode As Boolean)
+    Friend Sub DoProcessBounces(DD As SettingsClass.BounceProfileClass, Optional silentMode As Boolean = False)
         Dim BounceAddresses As New List(Of String)
         Dim EmailsToRemove As New List(Of EmailsToRemoveClass)
 
@@ -652,6 +652,8 @@ Module _Other
                 Dim bounce As New Chilkat.Bounce
 
                 For I = 0 To bundle.MessageCount - 1
+                    ' The form's Stop button ends the run here; what was gathered is still applied.
+                    If frmProcessBouncesInstance IsNot Nothing AndAlso frmProcessBouncesInstance.Bounces_Stop Then Exit For
                     Dim email As Chilkat.Email = bundle.GetEmail(I)
                     If Not silentMode Then AddLog_frmProcessBounces(Translations.GetText("ProcessingEmail") & " " & (I + 1) & "/" & bundle.MessageCount)
 
@@ -736,7 +738,7 @@ Module _Other
             ' SelectedListOnly acts on CurrentEmailListID alone. AllLists takes every list except
             ' those with Type -1.
             Select Case DD.ListMode
-                Case SettingsClass.BounceProfileClass.ListModeEnum.SelectedListOnly
+                Case SettingsClass.BounceProfileClass.ListModeEnum.CurrentListOnly
                     ListsToRemove.Add(CurrentEmailListID)
                 Case SettingsClass.BounceProfileClass.ListModeEnum.AllLists
                     Dim l As List(Of SettingsClass.EmailListsClass) = GetEmailLists()
