@@ -37,4 +37,28 @@ Public Class StartTests
         End Try
     End Sub
 
+    ''' <summary>Help > About shows the about form, its OK closes it; Settings > Language loads the chosen language and keeps it.</summary>
+    <Fact>
+    Public Sub AboutAndLanguage()
+        Dim Main = StartMain()
+        Try
+            Dim About As Form = Nothing
+            Answer(Sub() Main.mAbout.PerformClick(), Sub(f)
+                                                         About = f
+                                                         DirectCast(f, SecondaryForm).btnOK.PerformClick()
+                                                     End Sub)
+            Assert.IsType(Of SecondaryForm)(About)
+            Assert.True(About.IsDisposed)
+
+            Assert.Equal(7, Main.menuLanguage.Items.Count)
+            Main.menuLanguage.Items(1).PerformClick()
+            Assert.Equal(2, LoadedLanguageIdx)
+            Assert.Contains("<LastIdx>2</LastIdx>", IO.File.ReadAllText(GetAppDataPath() & "\settings-lang.xml"))
+        Finally
+            SaveTransSettings(1)
+            LoadLanguage(1)
+            Main.Close()
+        End Try
+    End Sub
+
 End Class
