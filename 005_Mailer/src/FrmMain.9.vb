@@ -269,7 +269,7 @@ Partial Public Class FrmMain
 #Region "Send page"
     Private Sub LoadShowSendParams()
         FillCombo(cmbSendingMessage, Settings1.Messages.Select(Function(m) New KeyValuePair(Of String, String)(m.ID, m.Subject)), CurrentMessageID)
-        FillCombo(cmbSendingEmailList, _SQL.GetEmailLists().Where(Function(l) l.Type <> EmailListDBTypes.BlackList).Select(Function(l) New KeyValuePair(Of String, String)(CStr(l.ID), l.Name)), CStr(CurrentEmailListID))
+        FillCombo(cmbSendingEmailList, _SQL.GetEmailLists().Select(Function(l) New KeyValuePair(Of String, String)(CStr(l.ID), l.Name)), CStr(CurrentEmailListID))
         FillCombo(cmbSendingSettings, Settings1.SMTPSettings.Select(Function(s) New KeyValuePair(Of String, String)(s.ID, s.Name)), Settings1.LastSMTPListID)
         cmbSendingSettingsChecked.Items.Clear()
         For Each s In Settings1.SMTPSettings
