@@ -652,6 +652,8 @@ Module _Other
                 Dim bounce As New Chilkat.Bounce
 
                 For I = 0 To bundle.MessageCount - 1
+                    ' The form's Stop button ends the run here; what was gathered is still applied.
+                    If frmProcessBouncesInstance IsNot Nothing AndAlso frmProcessBouncesInstance.Bounces_Stop Then Exit For
                     Dim email As Chilkat.Email = bundle.GetEmail(I)
                     If Not silentMode Then AddLog_frmProcessBounces(Translations.GetText("ProcessingEmail") & " " & (I + 1) & "/" & bundle.MessageCount)
 
