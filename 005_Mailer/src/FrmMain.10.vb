@@ -138,12 +138,6 @@ Partial Public Class FrmMain
         Clipboard.SetText(String.Join(vbCrLf, items.Select(Function(i) i.Email)))
     End Sub
 
-    Private Sub menuClearHistory_Click(sender As Object, e As EventArgs) Handles menuClearHistory.Click
-        For Each itm In SelectedContacts()
-            _SQL.ClearSQLEmailReports(itm.ID)
-        Next
-    End Sub
-
     ''' <summary>Copies (IsCopy) or moves the selected contacts to the list chosen in FrmCopyMoveContacts.</summary>
     Private Sub CopyMoveContacts(IsCopy As Boolean)
         Dim items = SelectedContacts()

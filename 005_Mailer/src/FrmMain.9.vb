@@ -108,10 +108,7 @@ Partial Public Class FrmMain
         For Each kv In Items
             Dim item As New RadListDataItem(kv.Value) With {.Tag = kv.Key}
             cmb.Items.Add(item)
-            If kv.Key = SelectID OrElse toSelect Is Nothing Then toSelect = If(kv.Key = SelectID OrElse toSelect Is Nothing, item, toSelect)
-        Next
-        For Each item As RadListDataItem In cmb.Items
-            If CStr(item.Tag) = SelectID Then toSelect = item
+            If toSelect Is Nothing OrElse kv.Key = SelectID Then toSelect = item
         Next
         cmb.SelectedItem = toSelect
         LoadingForm = wasLoading
