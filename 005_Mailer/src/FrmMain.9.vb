@@ -108,10 +108,7 @@ Partial Public Class FrmMain
         For Each kv In Items
             Dim item As New RadListDataItem(kv.Value) With {.Tag = kv.Key}
             cmb.Items.Add(item)
-            If kv.Key = SelectID OrElse toSelect Is Nothing Then toSelect = If(kv.Key = SelectID OrElse toSelect Is Nothing, item, toSelect)
-        Next
-        For Each item As RadListDataItem In cmb.Items
-            If CStr(item.Tag) = SelectID Then toSelect = item
+            If toSelect Is Nothing OrElse kv.Key = SelectID Then toSelect = item
         Next
         cmb.SelectedItem = toSelect
         LoadingForm = wasLoading
@@ -269,7 +266,7 @@ Partial Public Class FrmMain
 #Region "Send page"
     Private Sub LoadShowSendParams()
         FillCombo(cmbSendingMessage, Settings1.Messages.Select(Function(m) New KeyValuePair(Of String, String)(m.ID, m.Subject)), CurrentMessageID)
-        FillCombo(cmbSendingEmailList, _SQL.GetEmailLists().Where(Function(l) l.Type <> EmailListDBTypes.BlackList).Select(Function(l) New KeyValuePair(Of String, String)(CStr(l.ID), l.Name)), CStr(CurrentEmailListID))
+        FillCombo(cmbSendingEmailList, _SQL.GetEmailLists().Select(Function(l) New KeyValuePair(Of String, String)(CStr(l.ID), l.Name)), CStr(CurrentEmailListID))
         FillCombo(cmbSendingSettings, Settings1.SMTPSettings.Select(Function(s) New KeyValuePair(Of String, String)(s.ID, s.Name)), Settings1.LastSMTPListID)
         cmbSendingSettingsChecked.Items.Clear()
         For Each s In Settings1.SMTPSettings
