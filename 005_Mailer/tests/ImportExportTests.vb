@@ -26,46 +26,6 @@ Public Class ImportExportTests
         Return Path.Combine(dir, name)
     End Function
 
-    Private Shared Sub WaitFor(condition As Func(Of Boolean))
-        Dim until = Now.AddSeconds(30)
-        While Not condition() AndAlso Now < until
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-        Assert.True(condition())
-    End Sub
-
-    ''' <summary>
-    ''' Clicks, and hands each dialog that opens (in turn, one opened inside another's script
-    ''' included: each script has its own timer) to the next script; a dialog still open after its
-    ''' script is closed. A failed assertion inside a script fails the test.
-    ''' </summary>
-    Private Shared Sub Drive(click As Action, ParamArray scripts() As Action(Of Form))
-        Dim failure As Exception = Nothing, done As New List(Of Form), i = 0
-        Dim timers = scripts.Select(Function(script, k)
-                                        Dim t As New Timer With {.Interval = 50}
-                                        AddHandler t.Tick, Sub()
-                                                               Dim d = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso TypeOf x IsNot FrmMain AndAlso Not done.Contains(x))
-                                                               If d Is Nothing OrElse i <> k Then Return
-                                                               t.Stop()
-                                                               done.Add(d)
-                                                               i += 1
-                                                               Try
-                                                                   If failure Is Nothing Then script(d)
-                                                               Catch ex As Exception
-                                                                   failure = ex
-                                                               End Try
-                                                               If d.Visible AndAlso d.DialogResult = DialogResult.None Then d.Close()
-                                                           End Sub
-                                        t.Start()
-                                        Return t
-                                    End Function).ToList()
-        click()
-        timers.ForEach(Sub(t) t.Dispose())
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
-        Assert.Equal(scripts.Length, i)
-    End Sub
-
     ''' <summary>
     ''' Runs the wizard: Choose picks the source and fills its page; the linking page maps Email,
     ''' Name and City to the source fields named in Map. Returns the counters it shows
@@ -73,24 +33,27 @@ Public Class ImportExportTests
     ''' </summary>
     Private Shared Function Import(f As FrmMain, choose As Action(Of FrmImport), Optional map() As String = Nothing) As String
         Dim counters As String = Nothing
-        Drive(Sub() f.btnEmailListImport3.PerformClick(),
-              Sub(d)
-                  Dim w = DirectCast(d, FrmImport)
-                  choose(w)
-                  w.btnNext.PerformClick()
-                  If w.TabsImport.SelectedPage Is w.LinkingStep Then
-                      map = If(map, {"Email", "First", "City"})
-                      For Each pair In {w.cmbEmail, w.cmbName, w.cmbCity}.Zip(map, Function(c, name) Tuple.Create(c, name))
-                          pair.Item1.SelectedIndex = pair.Item1.Items.IndexOf(pair.Item1.Items.Cast(Of Telerik.WinControls.UI.RadListDataItem).Single(Function(it) it.Text.EndsWith(") " & pair.Item2)))
-                      Next
-                      w.btnNext.PerformClick()
-                  End If
-                  Assert.Same(w.StatusStep, w.TabsImport.SelectedPage)
-                  WaitFor(Function() w.lblStatus.Text = common.Translations.GetText("Completed", -1))
-                  Application.DoEvents()
-                  counters = String.Join("/", w.lblAdded.Text, w.lblRemoved.Text, w.lblSubscribed.Text, w.lblSkipped.Text)
-                  w.btnNext.PerformClick()
-              End Sub)
+        Using d As New Dialogs()
+            d.Answer(Of FrmImport)(
+                Sub(w)
+                    choose(w)
+                    w.btnNext.PerformClick()
+                    If w.TabsImport.SelectedPage Is w.LinkingStep Then
+                        map = If(map, {"Email", "First", "City"})
+                        For Each pair In {w.cmbEmail, w.cmbName, w.cmbCity}.Zip(map, Function(c, name) Tuple.Create(c, name))
+                            pair.Item1.SelectedIndex = pair.Item1.Items.IndexOf(pair.Item1.Items.Cast(Of Telerik.WinControls.UI.RadListDataItem).Single(Function(it) it.Text.EndsWith(") " & pair.Item2)))
+                        Next
+                        w.btnNext.PerformClick()
+                    End If
+                    Assert.Same(w.StatusStep, w.TabsImport.SelectedPage)
+                    Dialogs.WaitFor(Function() w.lblStatus.Text = common.Translations.GetText("Completed", -1))
+                    Application.DoEvents()
+                    counters = String.Join("/", w.lblAdded.Text, w.lblRemoved.Text, w.lblSubscribed.Text, w.lblSkipped.Text)
+                    w.btnNext.PerformClick()
+                End Sub)
+            f.btnEmailListImport3.PerformClick()
+            Assert.True(d.Done)
+        End Using
         Return counters
     End Function
 
@@ -260,43 +223,42 @@ Public Class ImportExportTests
             closed.Start()
             Dim url = "http://127.0.0.1:" & CType(closed.LocalEndpoint, Net.IPEndPoint).Port & "/list.csv"
             closed.Stop()
-            Dim told As String = Nothing
-            Drive(Sub() f.btnEmailListImport3.PerformClick(),
-                  Sub(d)
-                      Dim w = DirectCast(d, FrmImport)
-                      w.radioFromURL.IsChecked = True
-                      w.btnNext.PerformClick()
-                      w.txtURL.Text = url
-                      w.btnNext.PerformClick()
-                      Assert.Same(w.LinkingStep, w.TabsImport.SelectedPage)
-                      Assert.Equal(1, w.cmbEmail.Items.Count)
-                      w.btnNext.PerformClick()
-                      Assert.Same(w.LinkingStep, w.TabsImport.SelectedPage)
+            Using d As New Dialogs()
+                d.Answer(Of FrmImport)(
+                    Sub(w)
+                        w.radioFromURL.IsChecked = True
+                        w.btnNext.PerformClick()
+                        w.txtURL.Text = url
+                        w.btnNext.PerformClick()
+                        Assert.Same(w.LinkingStep, w.TabsImport.SelectedPage)
+                        Assert.Equal(1, w.cmbEmail.Items.Count)
+                        w.btnNext.PerformClick()
+                        Assert.Same(w.LinkingStep, w.TabsImport.SelectedPage)
 
-                      For n = 1 To 2
-                          ' Back is enabled by the wizard's timer once a page other than the first shows.
-                          WaitFor(Function() w.btnPrev.Enabled)
-                          w.btnPrev.PerformClick()
-                      Next
-                      IO.File.WriteAllText(file, Csv)
-                      CsvFile(file)(w)
-                      w.btnNext.PerformClick()
-                      w.cmbEmail.SelectedIndex = 1
-                      IO.File.Delete(file)
-                      w.btnNext.PerformClick()
-                      WaitFor(Function() w.lblStatus.Text = common.Translations.GetText("Completed", -1))
-                  End Sub,
-                  Sub(m) told = m.GetType().Name)
-            Assert.Equal("MessageBoxForm", told)
+                        For n = 1 To 2
+                            ' Back is enabled by the wizard's timer once a page other than the first shows.
+                            Dialogs.WaitFor(Function() w.btnPrev.Enabled)
+                            w.btnPrev.PerformClick()
+                        Next
+                        IO.File.WriteAllText(file, Csv)
+                        CsvFile(file)(w)
+                        w.btnNext.PerformClick()
+                        w.cmbEmail.SelectedIndex = 1
+                        IO.File.Delete(file)
+                        w.btnNext.PerformClick()
+                        Dialogs.WaitFor(Function() w.lblStatus.Text = common.Translations.GetText("Completed", -1))
+                    End Sub).Message()
+                f.btnEmailListImport3.PerformClick()
+                Assert.Equal({"No valid file selected."}, d.Messages)
+            End Using
             Assert.Equal(7, _SQL.GetCountEmailsFromList(_MainModule.CurrentEmailListID))
             f.Close()
         End Using
     End Sub
 
     ''' <summary>Picks the fields in the order given, then the filter, delimiter and file.</summary>
-    Private Shared Function ExportChoices(file As String, filter As Integer, delim As Integer, header As Boolean, bracket As Boolean, ParamArray fields() As String) As Action(Of Form)
-        Return Sub(d)
-                   Dim x = DirectCast(d, FrmExport)
+    Private Shared Function ExportChoices(file As String, filter As Integer, delim As Integer, header As Boolean, bracket As Boolean, ParamArray fields() As String) As Action(Of FrmExport)
+        Return Sub(x)
                    For Each name In fields
                        x.LWSrcFields.ClearSelection()
                        x.LWSrcFields.Rows.Single(Function(r) DirectCast(r.DataBoundItem, ExportFieldsClass).Name = name).IsSelected = True
@@ -311,6 +273,18 @@ Public Class ImportExportTests
                End Sub
     End Function
 
+    ''' <summary>Runs the export dialog; returns the texts of the message boxes that followed.</summary>
+    Private Shared Function Export(f As FrmMain, choices As Action(Of FrmExport), Optional message As Boolean = False) As List(Of String)
+        Using d As New Dialogs()
+            d.Answer(choices)
+            If message Then d.Message()
+            f.btnEmailListExport3.PerformClick()
+            d.Pump()
+            Assert.True(d.Done)
+            Return d.Messages
+        End Using
+    End Function
+
     <Fact>
     Public Sub ExportWritesTheChosenColumnsOfTheFilteredContacts()
         Using f = StartMain()
@@ -319,18 +293,16 @@ Public Class ImportExportTests
             _SQL.SetEmailActive(items.Single(Function(c) c.Email = "test3@testzalveno.com").ID, False)
             Dim file = TempFile("export.csv")
 
-            Drive(Sub() f.btnEmailListExport3.PerformClick(), ExportChoices(file, 1, 1, True, True, "City", "Email"))
+            Export(f, ExportChoices(file, 1, 1, True, True, "City", "Email"))
             Assert.Equal({"City,Email", "New York,<test1@testzalveno.com>", "Paris,<test3@testzalveno.com>", "Berlin,<test4@testzalveno.com>", "Moscow,<test5@testzalveno.com>"}, IO.File.ReadAllLines(file))
 
-            Drive(Sub() f.btnEmailListExport3.PerformClick(), ExportChoices(file, 4, 0, False, False, "Name", "Email"))
+            Export(f, ExportChoices(file, 4, 0, False, False, "Name", "Email"))
             Assert.Equal({"James" & vbTab & "test3@testzalveno.com"}, IO.File.ReadAllLines(file))
 
             ' A file that another program holds open is not written; the user is told.
-            Dim shown As String = Nothing
             Using locked As New FileStream(file, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
-                Drive(Sub() f.btnEmailListExport3.PerformClick(), ExportChoices(file, 0, 1, True, False, "Email"), Sub(m) shown = m.GetType().Name)
+                Assert.Contains(file, Export(f, ExportChoices(file, 0, 1, True, False, "Email"), True).Single())
             End Using
-            Assert.Equal("MessageBoxForm", shown)
             Assert.DoesNotContain("test1@testzalveno.com", IO.File.ReadAllText(file))
             f.Close()
         End Using
