@@ -76,7 +76,7 @@ Partial Public Class FrmMain
                             End If
 
                             ' The array is 0-based and ClosedXML cells are 1-based.
-                            Ws.Cell(i + 1, k + 1).Value = T
+                            Ws.Cell(CInt(i + 1), CInt(k + 1)).Value = T
                         Next
                     Next
 
@@ -163,6 +163,7 @@ Partial Public Class FrmMain
                 End If
             End SyncLock
             Dim A As New Action(Sub()
+                                    RefreshVerifierRow(LI_ID)
                                 End Sub)
             If Me.Visible Then Me.BeginInvoke(A)
 
@@ -612,6 +613,7 @@ Partial Public Class FrmMain
     Private Sub RefreshTime()
         Dim TimeDiff As TimeSpan = Now.Subtract(Settings1.ValidationStartTime)
         Me.BeginInvoke(New Action(Sub()
+                                      lblTime.Text = TimeDiff.ToString("hh\:mm\:ss")
                                   End Sub))
     End Sub
 

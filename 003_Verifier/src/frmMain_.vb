@@ -15,7 +15,7 @@ Imports Telerik.WinControls.Enumerations
 Partial Public Class FrmMain
     Inherits Telerik.WinControls.UI.RadForm
 
-    Private Sub menuRemoveWithStatuses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuRemoveWithStatuses.Click, m_RemoveWithStatutes.Click
+    Private Sub menuRemoveWithStatuses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuRemoveWithStatuses.Click, m_RemoveWithStatutes.Click, m_context_RemoveWithStatutes.Click
 
         If LW1.SelectedRows Is Nothing Then Exit Sub
         Dim list As New List(Of Integer)
@@ -46,7 +46,7 @@ Partial Public Class FrmMain
         RefreshVerifierDataStats()
     End Sub
 
-    Private Sub menuRemoveWithDomain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuRemoveWithDomain.Click, m_RemoveWithDomain.Click
+    Private Sub menuRemoveWithDomain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuRemoveWithDomain.Click, m_RemoveWithDomain.Click, m_context_RemoveWithDomain.Click
         If LW1.SelectedRows Is Nothing Then Exit Sub
 
         Dim list As New List(Of String)
@@ -75,7 +75,7 @@ Partial Public Class FrmMain
         RefreshVerifierDataStats()
     End Sub
 
-    Private Sub menuRemoveWithAlias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuRemoveWithAlias.Click, m_RemoveWithAlias.Click
+    Private Sub menuRemoveWithAlias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuRemoveWithAlias.Click, m_RemoveWithAlias.Click, m_context_RemoveWithAlias.Click
         If LW1.SelectedRows Is Nothing Then Exit Sub
 
         Dim list As New List(Of String)
@@ -354,7 +354,7 @@ Partial Public Class FrmMain
             Using reader = New StreamReader(FileName, System.Text.Encoding.UTF8)
 
                 For Each item2 In reader.ReadUntil("<%end%>")
-                    Dim item = item2
+                    Dim item = item2.TrimStart(ControlChars.Cr, ControlChars.Lf)
 
                     total_Items += 1
                     debug_counter += 1
@@ -422,7 +422,7 @@ Partial Public Class FrmMain
         'chekiraj licencu
         Dim BasicOrBetter As Boolean = _Settings.Settings1.LicensesThisPC.Where(Function(m As AccountReplyClass.LicenseClass) m.Type = AccountReplyClass.LicenseTypeEnum.EmailVerifierSingleComputer OrElse m.Type = AccountReplyClass.LicenseTypeEnum.EmailVerifierSingleServer).Count <> 0
         If Not BasicOrBetter Then
-            Using k As New FrmPurchase
+            Using k As New MainForm
 
                 k.ShowDialog(Me)
             End Using
@@ -531,7 +531,7 @@ Partial Public Class FrmMain
                                 ' The export runs off the UI thread. The wait form is closed back
                                 ' on the UI thread and cleared so it is not reused.
                                 Task.Run(Sub()
-                                             ExportContcatsToCsv(ExportFilter, FilePath, CsvDelim, ",", SelectedCOlumns)
+                                             ExportCSV(FilePath, SelectedCOlumns, CsvDelim, ExportFilter)
                                              Me.BeginInvoke(Sub()
                                                                 frmWaitInstance.Close()
                                                                 frmWaitInstance.Dispose()
@@ -548,7 +548,7 @@ Partial Public Class FrmMain
                                 If Path.GetExtension(FilePath) = "" Then FilePath = FilePath & ".xlsx"
 
                                 Task.Run(Sub()
-                                             ExportContcatsToXlsx(ExportFilter, FilePath, SelectedCOlumns)
+                                             ExportExcel(FilePath, SelectedCOlumns, ExportFilter)
                                              Me.BeginInvoke(Sub()
                                                                 frmWaitInstance.Close()
                                                                 frmWaitInstance.Dispose()
