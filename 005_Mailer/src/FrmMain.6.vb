@@ -431,7 +431,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub btnImportEmail2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnImportEmail2.Click
-        Using ofd As New OpenFileDialog With {.Filter = "XML (*.xml)|*.xml|HTML (*.html;*.htm)|*.html;*.htm"}
+        Using ofd As New OpenFileDialog With {.Filter = "XML (*.xml)|*.xml"}
             If ofd.ShowDialog(Me) = DialogResult.OK Then ImportMessage(ofd.FileName)
         End Using
     End Sub
@@ -447,18 +447,13 @@ Partial Public Class FrmMain
         UniversalGetXMLFromObject_AndSave(CurrentMessage(), Log, FileName)
     End Sub
 
-    ''' <summary>Adds as a new message a file that ExportMessage wrote, or an HTML file as the body.</summary>
+    ''' <summary>Adds as a new message a file that ExportMessage wrote.</summary>
     Friend Sub ImportMessage(FileName As String)
         Dim msg As New MessageClass
-        If Path.GetExtension(FileName).ToLower = ".xml" Then
-            UniversalGetObjectFromXML_AndRead(FileName, msg, Log)
-        ElseIf File.Exists(FileName) Then
-            msg.Subject = Path.GetFileNameWithoutExtension(FileName)
-            msg.Body_HTML = PrepareTemplate(File.ReadAllText(FileName), FileName)
-        End If
+        UniversalGetObjectFromXML_AndRead(FileName, msg, Log)
         ' A file that could not be read (its error is logged) gives no message.
         If msg.Subject Is Nothing AndAlso msg.Body_HTML Is Nothing Then
-            MsgBox(GetText("FileNotFound", -1) & ": " & FileName, MsgBoxStyle.Exclamation)
+            MsgBox(GetText("Error", -1) & ": " & FileName, MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         AddMessage(msg)

@@ -164,7 +164,10 @@ Public Class MessageTests
         Dim frm = StartMain()
         Try
             Dim sample = _MainModule.CurrentMessageID
-            frm.ImportMessage(Path.Combine(Application.StartupPath, "Templates", "sample-email.html"))
+            Dim exported = Path.Combine(Path.GetTempPath(), "mailer-export-" & Guid.NewGuid.ToString & ".xml")
+            frm.ExportMessage(exported)
+            frm.ImportMessage(exported)
+            File.Delete(exported)
             Dim id = _MainModule.CurrentMessageID
 
             Reply(DialogResult.No)
