@@ -33,7 +33,7 @@ Public Class MessageTests
 
     Private Shared Sub CloseMain(frm As FrmMain)
         _MainModule.currentmessageDontSaved = False
-        frm.Close()
+        If Not frm.IsDisposed Then frm.Close()
         frm.Dispose()
     End Sub
 
@@ -101,6 +101,16 @@ Public Class MessageTests
             Reply(DialogResult.No)
             frm.cmbMessageList.SelectedIndex = 0
             Assert.Equal("Offer", _Settings.LoadMessage(id).Subject)
+
+            ' Closing the window asks too.
+            frm.txtPlainText.Text = "Changed"
+            Dim asked = False
+            OnDialog(Sub(d)
+                         asked = True
+                         d.DialogResult = DialogResult.No
+                     End Sub)
+            frm.Close()
+            Assert.True(asked)
         Finally
             CloseMain(frm)
         End Try
