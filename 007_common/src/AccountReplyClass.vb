@@ -59,9 +59,5 @@ Public Class AccountReplyClass
         <EnumMember()> EmailVerifierSingleServer = 12
 
         <EnumMember()> EmailSenderSingleServer = 13
-
-        <EnumMember()> Basic = 21
-
-        <EnumMember()> Premium = 22
     End Enum
 End Class
