@@ -61,14 +61,11 @@ namespace KellermanSoftware.NetEmailValidation
             @"^[A-Za-z0-9!#$%&'*+/=?^_`{|}~-]+(\.[A-Za-z0-9!#$%&'*+/=?^_`{|}~-]+)*@([A-Za-z0-9]([A-Za-z0-9-]*[A-Za-z0-9])?\.)+[A-Za-z]{2,}$",
             RegexOptions.Compiled);
 
+        // The Verifier passes its licence user and key here; this stand-in has no licence of its own to check.
         public EmailValidation(string user, string key)
         {
-            UserName = user;
-            LicenseKey = key;
         }
 
-        public string UserName { get; }
-        public string LicenseKey { get; }
         public string FromEmail { get; set; } = "";
         /// <summary>Name given in HELO; the machine's name when empty.</summary>
         public string HeloName { get; set; } = "";

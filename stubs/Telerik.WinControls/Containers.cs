@@ -168,9 +168,7 @@ namespace Telerik.WinControls.UI
         public RootRadElement RootElement { get; } = new RootRadElement();
         public Collection<WaitingBarIndicatorElement> WaitingIndicators { get; } = new Collection<WaitingBarIndicatorElement>();
         public int WaitingStep { get; set; }
-        public int WaitingSpeed { get; set; }
         public WaitingBarStyles WaitingStyle { get; set; }
-        public bool IsWaiting { get; private set; }
         public void BeginInit() { }
         public void EndInit() { }
 
@@ -182,13 +180,11 @@ namespace Telerik.WinControls.UI
 
         public void StartWaiting()
         {
-            IsWaiting = true;
             Style = ProgressBarStyle.Marquee;
         }
 
         public void StopWaiting()
         {
-            IsWaiting = false;
             Style = ProgressBarStyle.Blocks;
             Value = Minimum;
         }

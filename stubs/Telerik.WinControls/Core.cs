@@ -23,7 +23,6 @@ namespace Telerik.WinControls
         public virtual string Text { get; set; }
         public virtual ElementVisibility Visibility { get; set; }
         public Size MinSize { get; set; }
-        public Size MaxSize { get; set; }
         public Padding Padding { get; set; }
         public Padding Margin { get; set; }
         public Color BackColor { get; set; }

@@ -122,8 +122,6 @@ namespace Telerik.WinControls.UI
 
         public new RadListDataItemCollection Items { get; private set; }
 
-        public RadDropDownListElement DropDownListElement { get { return element; } }
-
         public RadElement GetChildAt(int index)
         {
             if (index != 0) throw new ArgumentOutOfRangeException(nameof(index));

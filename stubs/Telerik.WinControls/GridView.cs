@@ -60,7 +60,6 @@ namespace Telerik.WinControls.UI
         public string HeaderText { get { return Host.HeaderText; } set { Host.HeaderText = value; } }
         public string FieldName { get; set; }
         public int Width { get { return Host.Width; } set { Host.Width = value; } }
-        public bool IsVisible { get { return Host.Visible; } set { Host.Visible = value; } }
         public bool ReadOnly { get { return Host.ReadOnly; } set { Host.ReadOnly = value; } }
         public int Index { get { return Host.Index; } }
         public object Tag { get; set; }
@@ -365,7 +364,6 @@ namespace Telerik.WinControls.UI
             AllowUserToDeleteRows = false;
             base.SelectionMode = DataGridViewSelectionMode.FullRowSelect;
             base.AutoGenerateColumns = false;
-            AutoGenerateColumns = true;
             BackgroundColor = SystemColors.Window;
             RowHeadersVisible = false;
             MasterTemplate = new GridViewTemplate(this);
@@ -379,7 +377,6 @@ namespace Telerik.WinControls.UI
         public GridTableElement TableElement { get; } = new GridTableElement();
         public new GridViewColumnCollection Columns { get; private set; }
         public new GridViewRowCollection Rows { get; private set; }
-        public new bool AutoGenerateColumns { get; set; }
 
         // Settings that only shape the look or switch off features this grid does not have.
         public bool ShowNoDataText { get; set; }
@@ -462,7 +459,7 @@ namespace Telerik.WinControls.UI
                 BoundList = listSource != null ? listSource.GetList() : value as IList;
                 var binding = BoundList as IBindingList;
                 if (binding != null) binding.ListChanged += BoundListChanged;
-                if (value != null && AutoGenerateColumns && Columns.Count == 0) GenerateColumns();
+                if (value != null && Columns.Count == 0) GenerateColumns();
                 RefreshRows();
             }
         }
