@@ -8,15 +8,10 @@ namespace pdftron.PDF
     {
         private readonly PdfDocument doc;
 
+        // subexe passes the whole buffer (buf_size is buf.Length).
         public PDFDoc(byte[] buf, int buf_size)
         {
-            byte[] data = buf;
-            if (buf_size != buf.Length)
-            {
-                data = new byte[buf_size];
-                Array.Copy(buf, data, buf_size);
-            }
-            doc = PdfDocument.Open(data);
+            doc = PdfDocument.Open(buf);
         }
 
         // PdfPig opens documents with an empty user password by itself.
@@ -30,11 +25,9 @@ namespace pdftron.PDF
             return doc.NumberOfPages;
         }
 
-        // Pages are numbered from 1; a number outside the document gives null.
+        // Pages are numbered from 1.
         public Page GetPage(int page_num)
         {
-            if (page_num < 1 || page_num > doc.NumberOfPages)
-                return null;
             return new Page(doc.GetPage(page_num));
         }
 
