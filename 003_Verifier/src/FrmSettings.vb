@@ -196,7 +196,7 @@ Partial Public Class FrmSettings
     ''' One entry per line, stored comma-separated like the lists LoadSettings makes.
     ''' </summary>
     Private Shared Function JoinLines(ByVal Text As String) As String
-        Return String.Join(",", Text.Split({vbCr, vbLf, ","}, StringSplitOptions.RemoveEmptyEntries).Select(Function(m) m.Trim()).Where(Function(m) m <> ""))
+        Return String.Join(",", SplitList(Text))
     End Function
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click

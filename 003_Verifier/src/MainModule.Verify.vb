@@ -148,7 +148,7 @@ Partial Module MainModule
         Settings1.TemporaryList_List = SplitList(Settings1.TemporaryList_Str)
     End Sub
 
-    Private Function SplitList(ByVal Text As String) As List(Of String)
+    Friend Function SplitList(ByVal Text As String) As List(Of String)
         Return (Text & "").Split({",", vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(m) m.Trim()).Where(Function(m) m <> "").ToList()
     End Function
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The type of AppState.CurrentTracker; no code reads or sets its members.
+''' The type of MainModule.CurrentTracker; no code reads or sets its members.
 ''' </summary>
 Friend Class ProgressTracker
 End Class
