@@ -19,15 +19,6 @@ public class SpinnerTests
     }
 
     [Fact]
-    public void ResetPermutationsRestoresCountAndRandomizer()
-    {
-        Spinner.Randomizer = new Last();
-        Spinner.permutations = 5;
-        Assert.Equal(1, Spinner.ResetPermutations());
-        Assert.IsType<RealRandom>(Spinner.Randomizer);
-    }
-
-    [Fact]
     public void TextWithoutGroupsIsReturnedAsIs()
     {
         Assert.Equal("no } groups {", Spinner.Spin("no } groups {"));

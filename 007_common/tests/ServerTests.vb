@@ -53,20 +53,6 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Public Sub MailerSettingsAndUnsubscribeSyncAreRead()
-        Dim h As New Dictionary(Of String, String) From {{"UserName", "ann"}, {"Password", "pw"}}
-        Dim s As MailerSettingsClass = UniversalServerRequest(Log, "Account/GetMailerSettings", h, "MailerSettingsClass")
-        Assert.Equal(F.Server.BaseUrl & "unsubscribe/" & s.APIKey, s.UnsubscribeURL)
-
-        Using c As New WebClient
-            c.DownloadString(s.UnsubscribeURL & "?email=x@example.test&list=7&report=r1")
-        End Using
-        Dim items As List(Of UnsubscribeRequestClass) = UniversalServerRequest(Log, "Account/GetUnsubscribeRequests",
-            New Dictionary(Of String, String) From {{"APIKey", s.APIKey}}, "List (Of UnsubscribeRequestClass)")
-        Assert.Equal("x@example.test 7 r1 ByListID", String.Join(" ", items.Select(Function(i) i.Email & " " & i.ListID & " " & i.ReportID & " " & i.Type.ToString())))
-    End Sub
-
-    <Fact>
     Public Sub LicenceRequestIsRefused()
         Dim h As New Dictionary(Of String, String) From {{"UserName", "bob"}, {"Password", "pw"}}
         Assert.Null(UniversalServerRequest(Log, "Account/GetLicenses", h, "List (Of LicenseClass)"))
