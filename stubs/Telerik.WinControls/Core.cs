@@ -104,29 +104,9 @@ namespace Telerik.WinControls
 
     public static partial class RadMessageBox
     {
-        public static DialogResult Show(string text)
-        {
-            return MessageBox.Show(text);
-        }
-
-        public static DialogResult Show(string text, string caption)
-        {
-            return MessageBox.Show(text, caption);
-        }
-
-        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons)
-        {
-            return MessageBox.Show(text, caption, buttons);
-        }
-
         public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, RadMessageIcon icon)
         {
             return MessageBox.Show(text, caption, buttons, ToIcon(icon));
-        }
-
-        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, RadMessageIcon icon)
-        {
-            return MessageBox.Show(owner, text, caption, buttons, ToIcon(icon));
         }
 
         private static MessageBoxIcon ToIcon(RadMessageIcon icon)
