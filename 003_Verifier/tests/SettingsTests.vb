@@ -17,18 +17,6 @@ Public Class SettingsTests
         Settings1.Proxies = New List(Of SettingsClass.ProxyClass)
     End Sub
 
-    ''' <summary>Runs Fill (which fills the dialog and clicks its OK) on the dialog of type T as soon as it is open.</summary>
-    Private Shared Sub AnswerDialog(Of T As Form)(ByVal Fill As Action(Of T))
-        Dim Tm As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler Tm.Tick, Sub()
-                                Dim D = Application.OpenForms.OfType(Of T).FirstOrDefault()
-                                If D Is Nothing Then Exit Sub
-                                Tm.Stop()
-                                Fill(D)
-                            End Sub
-        Tm.Start()
-    End Sub
-
     <Fact>
     Public Sub SavedSettings_AreReadBackAfterARestart_CancelKeepsThem()
         Using F As New FrmSettings
@@ -54,11 +42,10 @@ Public Class SettingsTests
             F.Show()
             F.NumThreads.Value = 9
             F.Tabs.SelectedPage = F.TabsProxy
-            AnswerDialog(Of ProxySettingsForm)(Sub(D)
-                                                   D.txtProxyAdd.Text = "127.0.0.1:1"
-                                                   D.btnOK.PerformClick()
-                                               End Sub)
-            F.btn_Add_Proxy_List.PerformClick()
+            Answer(Sub() F.btn_Add_Proxy_List.PerformClick(), Sub(D)
+                                                                 DirectCast(D, ProxySettingsForm).txtProxyAdd.Text = "127.0.0.1:1"
+                                                                 DirectCast(D, ProxySettingsForm).btnOK.PerformClick()
+                                                             End Sub)
             Assert.Equal(1, Settings1.Proxies.Count)
             F.btnCancel.PerformClick()
         End Using
@@ -74,18 +61,18 @@ Public Class SettingsTests
             F.Show()
             F.Tabs.SelectedPage = F.TabsProxy
             Application.DoEvents()
-            AnswerDialog(Of ProxyCredentialsForm)(Sub(D)
-                                                     D.txtAddress.Text = "127.0.0.1"
-                                                     D.txtPort.Text = CStr(ProxyPort)
-                                                     D.cmbProxyType.SelectedIndex = SettingsClass.ProxyType.Socks5
-                                                     D.btnOK.PerformClick()
-                                                 End Sub)
-            F.btn_Add_Proxy_Single.PerformClick()
-            AnswerDialog(Of ProxySettingsForm)(Sub(D)
-                                                   D.txtProxyAdd.Text = "127.0.0.1:" & LocalMailServers.FreePort() & vbCrLf & "127.0.0.1:" & LocalMailServers.FreePort()
-                                                   D.btnOK.PerformClick()
-                                               End Sub)
-            F.btn_Add_Proxy_List.PerformClick()
+            Answer(Sub() F.btn_Add_Proxy_Single.PerformClick(), Sub(Form)
+                                                                   Dim D = DirectCast(Form, ProxyCredentialsForm)
+                                                                   D.txtAddress.Text = "127.0.0.1"
+                                                                   D.txtPort.Text = CStr(ProxyPort)
+                                                                   D.cmbProxyType.SelectedIndex = SettingsClass.ProxyType.Socks5
+                                                                   D.btnOK.PerformClick()
+                                                               End Sub)
+            Answer(Sub() F.btn_Add_Proxy_List.PerformClick(), Sub(Form)
+                                                                 Dim D = DirectCast(Form, ProxySettingsForm)
+                                                                 D.txtProxyAdd.Text = "127.0.0.1:" & LocalMailServers.FreePort() & vbCrLf & "127.0.0.1:" & LocalMailServers.FreePort()
+                                                                 D.btnOK.PerformClick()
+                                                             End Sub)
             Assert.Equal(3, F.LWProxy.Rows.Count)
 
             F.btnCheck.PerformClick()
