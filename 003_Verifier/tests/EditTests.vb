@@ -124,12 +124,7 @@ Public Class EditTests
 
     ''' <summary>Exports with FrmSaveFile answered, a licence set here; returns what the vendor's server recorded.</summary>
     Private Function Export(ByVal Format As Func(Of FrmSaveFile, RadioButton), ByVal FileName As String) As String
-        Dim Port As Integer
-        Dim Probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        Probe.Start()
-        Port = CType(Probe.LocalEndpoint, IPEndPoint).Port
-        Probe.Stop()
-        Dim Server As New VendorServer.VendorServer(Port)
+        Dim Server As New VendorServer.VendorServer(LocalMailServers.FreePort())
         Server.Start()
         SERVER_URL = Server.BaseUrl & "v7/api"
         Try
