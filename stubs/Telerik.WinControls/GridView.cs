@@ -1,5 +1,5 @@
 // Stand-in for Telerik UI for WinForms: RadGridView, a DataGridView in virtual mode over its own rows
-// (one per item of the bound list, or added by value), with the grid's events raised for each cell.
+// (one per item of the bound list), with the grid's events raised for each cell.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -131,40 +131,7 @@ namespace Telerik.WinControls.UI
         }
     }
 
-    /// <summary>One value of a row.</summary>
-    public partial class GridViewCellInfo
-    {
-        private readonly GridViewRowInfo row;
-        private readonly GridViewDataColumn column;
-
-        internal GridViewCellInfo(GridViewRowInfo row, GridViewDataColumn column)
-        {
-            this.row = row;
-            this.column = column;
-        }
-
-        public GridViewDataColumn ColumnInfo { get { return column; } }
-        public GridViewRowInfo RowInfo { get { return row; } }
-
-        public object Value
-        {
-            get { return row.GetValue(column); }
-            set { row.SetValue(column, value); row.InvalidateRow(); }
-        }
-    }
-
-    public partial class GridViewCellInfoCollection
-    {
-        private readonly GridViewRowInfo row;
-
-        internal GridViewCellInfoCollection(GridViewRowInfo row) { this.row = row; }
-
-        public int Count { get { return row.Grid.Columns.Count; } }
-        public GridViewCellInfo this[int index] { get { return new GridViewCellInfo(row, row.Grid.Columns[index]); } }
-        public GridViewCellInfo this[string name] { get { return new GridViewCellInfo(row, row.Grid.Columns[name]); } }
-    }
-
-    /// <summary>A row: a bound item, or values added by hand.</summary>
+    /// <summary>A row: a bound item, with the values edited into columns that the item has no property for.</summary>
     public partial class GridViewRowInfo
     {
         private readonly Dictionary<GridViewDataColumn, object> values = new Dictionary<GridViewDataColumn, object>();
@@ -173,12 +140,10 @@ namespace Telerik.WinControls.UI
         {
             Grid = grid;
             DataBoundItem = dataBoundItem;
-            Cells = new GridViewCellInfoCollection(this);
         }
 
         internal RadGridView Grid { get; private set; }
         public object DataBoundItem { get; private set; }
-        public GridViewCellInfoCollection Cells { get; private set; }
         public object Tag { get; set; }
         public int Index { get { return Grid.Rows.IndexOf(this); } }
 
@@ -247,16 +212,6 @@ namespace Telerik.WinControls.UI
         public GridViewRowInfo this[int index] { get { return List[index]; } }
         public int IndexOf(GridViewRowInfo row) { return List.IndexOf(row); }
 
-        /// <summary>Adds an unbound row holding the values in column order.</summary>
-        public GridViewRowInfo Add(params object[] values)
-        {
-            var row = new GridViewRowInfo(grid, null);
-            for (int i = 0; i < values.Length && i < grid.Columns.Count; i++) row.SetValue(grid.Columns[i], values[i]);
-            List.Add(row);
-            grid.SyncRowCount();
-            return row;
-        }
-
         /// <summary>Removes the row, and its item from the bound list where the list allows it.</summary>
         public void Remove(GridViewRowInfo row)
         {
@@ -271,14 +226,6 @@ namespace Telerik.WinControls.UI
                 try { list.Remove(row.DataBoundItem); }
                 finally { grid.Updating = false; }
             }
-            grid.SyncRowCount();
-        }
-
-        public void RemoveAt(int index) { Remove(List[index]); }
-
-        public void Clear()
-        {
-            List.Clear();
             grid.SyncRowCount();
         }
 
