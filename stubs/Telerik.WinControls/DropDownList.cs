@@ -69,20 +69,7 @@ namespace Telerik.WinControls.UI
             Inner.Add(item);
         }
 
-        public void AddRange(IEnumerable<RadListDataItem> items)
-        {
-            foreach (var item in items) Add(item);
-        }
-
         public void Clear() { Inner.Clear(); }
-        public void Remove(RadListDataItem item) { Inner.Remove(item); }
-        public void RemoveAt(int index) { Inner.RemoveAt(index); }
-
-        public void Insert(int index, RadListDataItem item)
-        {
-            item.Owner = owner;
-            Inner.Insert(index, item);
-        }
 
         public int IndexOf(RadListDataItem item)
         {

@@ -56,15 +56,7 @@ namespace Telerik.WinControls.UI
 
         public void Add(ListViewDataItem item) { owner.Items.Add(item.Host); }
 
-        public void AddRange(params ListViewDataItem[] items)
-        {
-            foreach (var item in items) Add(item);
-        }
-
-        public void Remove(ListViewDataItem item) { owner.Items.Remove(item.Host); }
-        public void RemoveAt(int index) { owner.Items.RemoveAt(index); }
         public void Clear() { owner.Items.Clear(); }
-        public int IndexOf(ListViewDataItem item) { return owner.Items.IndexOf(item.Host); }
 
         public IEnumerator<ListViewDataItem> GetEnumerator()
         {
@@ -145,12 +137,6 @@ namespace Telerik.WinControls.UI
         public RadCheckedListBox()
         {
             CheckBoxes = true;
-        }
-
-        /// <summary>Checks or unchecks the items from first to last, both included.</summary>
-        public void SetItemCheckedRange(int first, int last, bool isChecked)
-        {
-            for (int i = Math.Max(0, first); i <= last && i < Items.Count; i++) Items[i].Checked = isChecked;
         }
     }
 
