@@ -11,8 +11,6 @@ namespace Telerik.WinControls.UI.Data
 {
     public partial class PositionChangedEventArgs : EventArgs
     {
-        public PositionChangedEventArgs(int position) { Position = position; }
-        public int Position { get; private set; }
     }
 
     public delegate void PositionChangedEventHandler(object sender, PositionChangedEventArgs e);
@@ -157,7 +155,7 @@ namespace Telerik.WinControls.UI
         protected override void OnSelectedIndexChanged(EventArgs e)
         {
             base.OnSelectedIndexChanged(e);
-            SelectedIndexChanged?.Invoke(this, new PositionChangedEventArgs(SelectedIndex));
+            SelectedIndexChanged?.Invoke(this, new PositionChangedEventArgs());
         }
 
         internal virtual RadListDataItem CreateItem(string text) { return new RadListDataItem(text); }
