@@ -11,8 +11,6 @@ namespace Telerik.WinControls.UI.Data
 {
     public partial class PositionChangedEventArgs : EventArgs
     {
-        public PositionChangedEventArgs(int position) { Position = position; }
-        public int Position { get; private set; }
     }
 
     public delegate void PositionChangedEventHandler(object sender, PositionChangedEventArgs e);
@@ -72,20 +70,7 @@ namespace Telerik.WinControls.UI
             Inner.Add(item);
         }
 
-        public void AddRange(IEnumerable<RadListDataItem> items)
-        {
-            foreach (var item in items) Add(item);
-        }
-
         public void Clear() { Inner.Clear(); }
-        public void Remove(RadListDataItem item) { Inner.Remove(item); }
-        public void RemoveAt(int index) { Inner.RemoveAt(index); }
-
-        public void Insert(int index, RadListDataItem item)
-        {
-            item.Owner = owner;
-            Inner.Insert(index, item);
-        }
 
         public int IndexOf(RadListDataItem item)
         {
@@ -124,8 +109,6 @@ namespace Telerik.WinControls.UI
         internal ComboBox.ObjectCollection BaseItems { get { return base.Items; } }
 
         public new RadListDataItemCollection Items { get; private set; }
-
-        public RadDropDownListElement DropDownListElement { get { return element; } }
 
         public RadElement GetChildAt(int index)
         {
@@ -175,7 +158,7 @@ namespace Telerik.WinControls.UI
         protected override void OnSelectedIndexChanged(EventArgs e)
         {
             base.OnSelectedIndexChanged(e);
-            SelectedIndexChanged?.Invoke(this, new PositionChangedEventArgs(SelectedIndex));
+            SelectedIndexChanged?.Invoke(this, new PositionChangedEventArgs());
         }
 
         internal virtual RadListDataItem CreateItem(string text) { return new RadListDataItem(text); }
