@@ -91,4 +91,11 @@ Public Class ExtractorTests
             dlg.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub InputDialogCancelCloses()
+        Dim dlg = OpenInputDialog("")
+        dlg.btnCancel.PerformClick()
+        Assert.True(dlg.IsDisposed)
+    End Sub
 End Class

@@ -53,6 +53,13 @@ Public Class ServerTests
     End Sub
 
     <Fact>
+    Public Sub MailerSettingsAreRead()
+        Dim h As New Dictionary(Of String, String) From {{"UserName", "ann"}, {"Password", "pw"}}
+        Dim s As MailerSettingsClass = UniversalServerRequest(Log, "Account/GetMailerSettings", h, "MailerSettingsClass")
+        Assert.Equal(F.Server.BaseUrl & "unsubscribe/" & s.APIKey, s.UnsubscribeURL)
+    End Sub
+
+    <Fact>
     Public Sub LicenceRequestIsRefused()
         Dim h As New Dictionary(Of String, String) From {{"UserName", "bob"}, {"Password", "pw"}}
         Assert.Null(UniversalServerRequest(Log, "Account/GetLicenses", h, "List (Of LicenseClass)"))
