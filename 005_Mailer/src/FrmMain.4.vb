@@ -397,7 +397,7 @@ Partial Public Class FrmMain
 
         Dim LicText = ""
         Try
-            ' The first Lifetime or Basic license found is shown; other license types fall through
+            ' The first sender license found (single server or single computer) is shown; other license types fall through
             ' to the demo text.
             Dim l = Settings1.LicensesThisPC.Find(Function(m) m.Type = AccountReplyClass.LicenseTypeEnum.EmailSenderSingleServer Or m.Type = AccountReplyClass.LicenseTypeEnum.EmailSenderSingleComputer)
             If l IsNot Nothing Then
