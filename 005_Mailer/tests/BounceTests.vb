@@ -22,7 +22,7 @@ Public Class BounceTests
             l.Start()
             Port = CType(l.LocalEndpoint, IPEndPoint).Port
             l.Stop()
-            Dim script = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "imap", "start-dovecot.sh")
+            Dim script = Path.Combine(DataLayerTests.TestFolder, "imap", "start-dovecot.sh")
             Using p = Process.Start(New ProcessStartInfo("bash", """" & script & """ """ & Dir & """ " & Port) With {.UseShellExecute = False, .RedirectStandardError = True})
                 Dim err = p.StandardError.ReadToEnd()
                 Assert.True(p.WaitForExit(20000) AndAlso p.ExitCode = 0, "dovecot did not start: " & err)

@@ -9,6 +9,9 @@ Imports _Mailer_
 ''' </summary>
 Public Class DataLayerTests
 
+    ''' <summary>The tests' own folder, where the build puts the files that the program ships.</summary>
+    Friend Shared ReadOnly TestFolder As String = Path.GetDirectoryName(GetType(DataLayerTests).Assembly.Location)
+
     ''' <summary>Removes the Mailer's settings, database and messages, then starts as a first run.</summary>
     Friend Shared Sub FreshStart()
         ClearSettings()
@@ -41,7 +44,7 @@ Public Class DataLayerTests
         ' host the program's folder is the host's, so the shipped files are put there.
         Dim templates = Path.Combine(Windows.Forms.Application.StartupPath, "Templates")
         Directory.CreateDirectory(templates)
-        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Templates"))
+        For Each f In Directory.GetFiles(Path.Combine(TestFolder, "Templates"))
             File.Copy(f, Path.Combine(templates, Path.GetFileName(f)), True)
         Next
     End Sub

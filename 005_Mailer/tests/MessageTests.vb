@@ -18,7 +18,7 @@ Public Class MessageTests
         For Each d In {"Social", "sa"}
             Dim target = Path.Combine(Application.StartupPath, d)
             Directory.CreateDirectory(target)
-            For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, d))
+            For Each f In Directory.GetFiles(Path.Combine(DataLayerTests.TestFolder, d))
                 File.Copy(f, Path.Combine(target, Path.GetFileName(f)), True)
             Next
         Next

@@ -85,7 +85,7 @@ Public Class SendingTests
         Dim image = Path.Combine(Path.GetTempPath(), "msend-logo.png")
         Dim f = OpenMailer(3, Prepare:=Sub()
                                            File.WriteAllText(attachment, "price list")
-                                           File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Templates", "sample-email.html"), image, True)
+                                           File.Copy(Path.Combine(DataLayerTests.TestFolder, "Templates", "sample-email.html"), image, True)
                                            Dim id = _Settings.Settings1.LastMessageID
                                            Dim msg = _Settings.LoadMessage(id)
                                            msg.Subject = "News for %Name%"
