@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports Xunit
 Imports _Mailer_
 
@@ -18,10 +16,7 @@ Public Class BounceTests
         Public ReadOnly Port As Integer
 
         Public Sub New()
-            Dim l As New TcpListener(IPAddress.Loopback, 0)
-            l.Start()
-            Port = CType(l.LocalEndpoint, IPEndPoint).Port
-            l.Stop()
+            Port = DataLayerTests.FreePort()
             Dim script = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "imap", "start-dovecot.sh")
             Using p = Process.Start(New ProcessStartInfo("bash", """" & script & """ """ & Dir & """ " & Port) With {.UseShellExecute = False, .RedirectStandardError = True})
                 Dim err = p.StandardError.ReadToEnd()
@@ -176,12 +171,7 @@ Public Class BounceTests
             _Settings.Settings1.SyncBouncesDelay = 1
             Using main As New FrmMain
                 main.Show()
-                Dim until = Now.AddSeconds(30)
-                Do
-                    Windows.Forms.Application.DoEvents()
-                    Threading.Thread.Sleep(200)
-                Loop Until Not Subscribed("test1@testzalveno.com") OrElse Now > until
-                Assert.False(Subscribed("test1@testzalveno.com"))
+                Dialogs.WaitUntil(Function() Not Subscribed("test1@testzalveno.com"))
                 Assert.True(Subscribed("test2@testzalveno.com"))
                 Assert.False(Subscribed("test4@testzalveno.com"))
                 main.Close()

@@ -23,11 +23,7 @@ Public Class DataLayerTests
     ''' </summary>
     Friend Shared Sub ClearSettings()
         If Server Is Nothing Then
-            Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            probe.Start()
-            Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-            probe.Stop()
-            Server = New VendorServer.VendorServer(port)
+            Server = New VendorServer.VendorServer(FreePort())
             Server.Start()
             common.SERVER_URL = Server.BaseUrl & "v7/api"
         End If
@@ -46,7 +42,15 @@ Public Class DataLayerTests
         Next
     End Sub
 
-    Private Shared Function ListID(name As String) As Integer
+    ''' <summary>A loopback port that nothing listens on.</summary>
+    Friend Shared Function FreePort() As Integer
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        FreePort = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+    End Function
+
+    Friend Shared Function ListID(name As String) As Integer
         Return _SQL.GetEmailLists().Single(Function(l) l.Name = name).ID
     End Function
 

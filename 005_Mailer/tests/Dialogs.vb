@@ -21,9 +21,6 @@ Friend Class Dialogs
         For Each f As Form In Application.OpenForms
             Initial.Add(f)
         Next
-        For Each f As Form In Application.OpenForms
-            Seen.Add(f)
-        Next
         Tmr.Start()
     End Sub
 
@@ -48,13 +45,14 @@ Friend Class Dialogs
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Runs the message loop until the condition holds (bounded).</summary>
-    Friend Shared Sub WaitFor(cond As Func(Of Boolean))
-        Dim stopAt = Now.AddSeconds(10)
-        Do Until cond() OrElse Now > stopAt
+    ''' <summary>Runs the message loop until Done holds, at most Seconds.</summary>
+    Friend Shared Sub WaitUntil(Done As Func(Of Boolean), Optional Seconds As Integer = 30)
+        Dim stopAt = Now.AddSeconds(Seconds)
+        Do Until Done() OrElse Now > stopAt
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
+        Xunit.Assert.True(Done(), "timed out")
     End Sub
 
     Private Sub Tmr_Tick(sender As Object, e As EventArgs) Handles Tmr.Tick

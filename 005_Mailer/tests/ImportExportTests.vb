@@ -11,15 +11,6 @@ Public Class ImportExportTests
 
     Private Const Csv As String = "Email;First;City" & vbLf & "ann@example.org;Ann;Oslo" & vbLf & "not-an-address;X;Y" & vbLf & "bob@example.org;Bob;Rome" & vbLf
 
-    Private Shared Function StartMain() As FrmMain
-        DataLayerTests.ClearSettings()
-        _MainModule.Start({})
-        Dim f As New FrmMain
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
     Private Shared Function TempFile(name As String) As String
         Dim dir = Path.Combine(Path.GetTempPath(), "mailer-import-tests")
         Directory.CreateDirectory(dir)
@@ -46,7 +37,7 @@ Public Class ImportExportTests
                         w.btnNext.PerformClick()
                     End If
                     Assert.Same(w.StatusStep, w.TabsImport.SelectedPage)
-                    Dialogs.WaitFor(Function() w.lblStatus.Text = common.Translations.GetText("Completed", -1))
+                    Dialogs.WaitUntil(Function() w.lblStatus.Text = common.Translations.GetText("Completed", -1))
                     Application.DoEvents()
                     counters = String.Join("/", w.lblAdded.Text, w.lblRemoved.Text, w.lblSubscribed.Text, w.lblSkipped.Text)
                     w.btnNext.PerformClick()
@@ -71,10 +62,7 @@ Public Class ImportExportTests
 
     ''' <summary>Serves Body at a loopback URL until the returned listener is closed.</summary>
     Private Shared Function Serve(body As String, ByRef url As String) As Net.HttpListener
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        url = "http://127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port & "/list.csv"
-        probe.Stop()
+        url = "http://127.0.0.1:" & DataLayerTests.FreePort() & "/list.csv"
         Dim l As New Net.HttpListener
         l.Prefixes.Add(url.Replace("list.csv", ""))
         l.Start()
@@ -101,7 +89,7 @@ Public Class ImportExportTests
     <InlineData("lep")>
     <InlineData("lvp")>
     Public Sub ImportEachSourceIntoAFreshList(source As String)
-        Using f = StartMain()
+        Using f = ListsContactsTests.StartMainWindow()
             Dim id = _SQL.AddEmailList("Imported", EmailListDBTypes.Normal)
             f.LoadShowList(id)
             Dim file = TempFile("source." & source), url As String = Nothing, server As Net.HttpListener = Nothing
@@ -187,7 +175,7 @@ Public Class ImportExportTests
 
     <Fact>
     Public Sub ImportSkipsOrResubscribesExistingAddressesAndRemoves()
-        Using f = StartMain()
+        Using f = ListsContactsTests.StartMainWindow()
             Dim jane = _SQL.LoadEmailList(_MainModule.CurrentEmailListID, False).Items.Single(Function(c) c.Email = "test2@testzalveno.com")
             _SQL.SetEmailSubscribe(jane.ID, False)
             Dim file = TempFile("jane.csv")
@@ -210,7 +198,7 @@ Public Class ImportExportTests
 
     <Fact>
     Public Sub ImportErrorPaths()
-        Using f = StartMain()
+        Using f = ListsContactsTests.StartMainWindow()
             ' A row that lacks a mapped column is skipped and counted; the rows around it go in.
             Dim file = TempFile("short.csv")
             IO.File.WriteAllText(file, "Email;First;City" & vbLf & "ann@example.org;Ann;Oslo" & vbLf & "pete@example.org" & vbLf & "bob@example.org;Bob;Rome" & vbLf)
@@ -219,10 +207,7 @@ Public Class ImportExportTests
 
             ' An unreachable URL leaves nothing to link, and Next does not start the import; a file
             ' that is gone when the import starts: the wizard says so and imports nothing.
-            Dim closed As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            closed.Start()
-            Dim url = "http://127.0.0.1:" & CType(closed.LocalEndpoint, Net.IPEndPoint).Port & "/list.csv"
-            closed.Stop()
+            Dim url = "http://127.0.0.1:" & DataLayerTests.FreePort() & "/list.csv"
             Using d As New Dialogs()
                 d.Answer(Of FrmImport)(
                     Sub(w)
@@ -237,7 +222,7 @@ Public Class ImportExportTests
 
                         For n = 1 To 2
                             ' Back is enabled by the wizard's timer once a page other than the first shows.
-                            Dialogs.WaitFor(Function() w.btnPrev.Enabled)
+                            Dialogs.WaitUntil(Function() w.btnPrev.Enabled)
                             w.btnPrev.PerformClick()
                         Next
                         IO.File.WriteAllText(file, Csv)
@@ -246,7 +231,7 @@ Public Class ImportExportTests
                         w.cmbEmail.SelectedIndex = 1
                         IO.File.Delete(file)
                         w.btnNext.PerformClick()
-                        Dialogs.WaitFor(Function() w.lblStatus.Text = common.Translations.GetText("Completed", -1))
+                        Dialogs.WaitUntil(Function() w.lblStatus.Text = common.Translations.GetText("Completed", -1))
                     End Sub).Message()
                 f.btnEmailListImport3.PerformClick()
                 Assert.Equal({"No valid file selected."}, d.Messages)
@@ -287,7 +272,7 @@ Public Class ImportExportTests
 
     <Fact>
     Public Sub ExportWritesTheChosenColumnsOfTheFilteredContacts()
-        Using f = StartMain()
+        Using f = ListsContactsTests.StartMainWindow()
             Dim items = _SQL.LoadEmailList(_MainModule.CurrentEmailListID, False).Items
             _SQL.SetEmailSubscribe(items.Single(Function(c) c.Email = "test2@testzalveno.com").ID, False)
             _SQL.SetEmailActive(items.Single(Function(c) c.Email = "test3@testzalveno.com").ID, False)

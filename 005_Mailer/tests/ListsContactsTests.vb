@@ -7,9 +7,10 @@ Imports _Mailer_
 ''' </summary>
 Public Class ListsContactsTests
 
-    Friend Shared Function StartMainWindow() As FrmMain
+    ''' <summary>The program's start (with its arguments) on a fresh settings folder, FrmMain shown on the Recipients page.</summary>
+    Friend Shared Function StartMainWindow(ParamArray args() As String) As FrmMain
         DataLayerTests.ClearSettings()
-        _MainModule.Start({})
+        _MainModule.Start(args)
         Dim f As New FrmMain
         f.Show()
         f.MainTab.SelectedPage = f.pageEmailList
@@ -27,10 +28,6 @@ Public Class ListsContactsTests
             If emails.Contains(CType(r.DataBoundItem, EmailListClass.EmailListItem).Email) Then r.IsSelected = True
         Next
     End Sub
-
-    Private Shared Function ListID(name As String) As Integer
-        Return _SQL.GetEmailLists().Single(Function(l) l.Name = name).ID
-    End Function
 
     <Fact>
     Public Sub ListsNewRenameChooseRemoveAndStats()
@@ -57,7 +54,7 @@ Public Class ListsContactsTests
             d.Message("Yes")
             Dim total As String = Nothing
             d.Answer(Of frmStats)(Sub(s)
-                                      Dialogs.WaitFor(Function() s.LW1.Rows.Count > 0)
+                                      Dialogs.WaitUntil(Function() s.LW1.Rows.Count > 0)
                                       total = CType(s.LW1.Rows(0).DataBoundItem, Object).Value
                                       s.Close()
                                   End Sub)
@@ -68,7 +65,7 @@ Public Class ListsContactsTests
 
                 f.btnListNew2.PerformClick()
                 Assert.Equal("Customers", f.cmbList2.SelectedItem.Text)
-                Assert.Equal(ListID("Customers"), _MainModule.CurrentEmailListID)
+                Assert.Equal(DataLayerTests.ListID("Customers"), _MainModule.CurrentEmailListID)
                 Assert.Equal(0, f.LWList.Rows.Count)
 
                 f.btnListRename2.PerformClick()

@@ -11,32 +11,17 @@ Public Class MiscTests
 
     ''' <summary>The program's start on a fresh settings folder, as a user of its own on the vendor stand-in.</summary>
     Private Shared Function StartMain() As FrmMain
-        DataLayerTests.ClearSettings()
-        _MainModule.Start({"misc" & Guid.NewGuid.ToString("N") & "@example.com:secret"})
-        Dim f As New FrmMain
-        f.Show()
-        Application.DoEvents()
-        Return f
+        Return ListsContactsTests.StartMainWindow("misc" & Guid.NewGuid.ToString("N") & "@example.com:secret")
     End Function
 
-    ''' <summary>Runs click while a timer closes the message box that it shows; gives that box's text.</summary>
+    ''' <summary>Runs click, answering the message box that it shows with OK; gives that box's text.</summary>
     Private Shared Function ClickClosingMessage(click As Action) As String
-        Dim text As String = Nothing
-        Dim ticks = 0
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               ticks += 1
-                               For Each box In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name = "MessageBoxForm").ToList()
-                                   text = CStr(box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                                   box.Close()
-                               Next
-                               If text IsNot Nothing OrElse ticks > 100 Then t.Stop()
-                           End Sub
-        t.Start()
-        click()
-        t.Stop()
-        t.Dispose()
-        Return text
+        Using d As New Dialogs
+            d.Message()
+            click()
+            d.Pump()
+            Return d.Messages.Single()
+        End Using
     End Function
 
     <Fact>

@@ -45,8 +45,8 @@ Public Class SchedulerTests
             Dim start = Now.AddSeconds(-1)
             _Settings.Settings1.Scheduler.AddRange(due.Concat(notDue))
 
-            SendingTests.WaitUntil(Function() due.All(Function(i) i.ReportIDs IsNot Nothing AndAlso i.Status <> SettingsClass.SchedulerClass.StatusEnum.Processing), 60)
-            SendingTests.WaitUntil(Function() SendingTests.Server.Count() = 3 * types.Count)
+            Dialogs.WaitUntil(Function() due.All(Function(i) i.ReportIDs IsNot Nothing AndAlso i.Status <> SettingsClass.SchedulerClass.StatusEnum.Processing), 60)
+            Dialogs.WaitUntil(Function() SendingTests.Server.Count() = 3 * types.Count)
             For Each i In due
                 Assert.True(i.LastExecDateTime >= start, i.Type.ToString())
                 Assert.Equal(If(i.Type = SettingsClass.SchedulerClass.TypeEnum.OnlyOnce, SettingsClass.SchedulerClass.StatusEnum.Completed, SettingsClass.SchedulerClass.StatusEnum.Scheduled), i.Status)
@@ -68,20 +68,20 @@ Public Class SchedulerTests
         Dim f = SendingTests.OpenMailer(3)
         Try
             Dim s = _Settings.Settings1
-            Dim seen = SendingTests.WithDialogs(Sub() f.btnSchedule.PerformClick(),
-                Sub(d)
-                    If TypeOf d Is FrmSchedulerTip Then
-                        CType(d, FrmSchedulerTip).chkDoNotShowSchedulerTip.Checked = True
-                        CType(d, FrmSchedulerTip).btnOK.PerformClick()
-                    ElseIf TypeOf d Is ScheduleForm Then
-                        Dim sf = CType(d, ScheduleForm)
-                        Assert.Equal("Three", sf.lblRecipients.Text)
-                        sf.radioEveryXMinutes.IsChecked = True
-                        sf.txtXMinutes.Text = "15"
-                        sf.btnOK.PerformClick()
-                    End If
-                End Sub)
-            Assert.Equal({"FrmSchedulerTip", "ScheduleForm"}, seen.Take(2))
+            Using d As New Dialogs
+                d.Answer(Of FrmSchedulerTip)(Sub(t)
+                                                 t.chkDoNotShowSchedulerTip.Checked = True
+                                                 t.btnOK.PerformClick()
+                                             End Sub)
+                d.Answer(Of ScheduleForm)(Sub(sf)
+                                              Assert.Equal("Three", sf.lblRecipients.Text)
+                                              sf.radioEveryXMinutes.IsChecked = True
+                                              sf.txtXMinutes.Text = "15"
+                                              sf.btnOK.PerformClick()
+                                          End Sub)
+                f.btnSchedule.PerformClick()
+                Assert.True(d.Done)
+            End Using
             Assert.True(s.DoNotShowSchedulerTip)
             Dim sch = s.Scheduler.Single()
             Assert.Equal(SettingsClass.SchedulerClass.TypeEnum.EveryXMinutes, sch.Type)
@@ -91,15 +91,17 @@ Public Class SchedulerTests
 
             f.MainTab.SelectedPage = f.pageScheduler
             f.LWScheduler.Rows(0).IsSelected = True
-            SendingTests.WithDialogs(Sub() f.btnEditSchedule.PerformClick(),
-                Sub(d)
-                    Dim sf = CType(d, ScheduleForm)
-                    Assert.True(sf.radioEveryXMinutes.IsChecked)
-                    Assert.Equal("15", sf.txtXMinutes.Text)
-                    sf.radioEveryDay.IsChecked = True
-                    sf.dtTime2.Value = Today.AddHours(9.5)
-                    sf.btnOK.PerformClick()
-                End Sub)
+            Using d As New Dialogs
+                d.Answer(Of ScheduleForm)(Sub(sf)
+                                              Assert.True(sf.radioEveryXMinutes.IsChecked)
+                                              Assert.Equal("15", sf.txtXMinutes.Text)
+                                              sf.radioEveryDay.IsChecked = True
+                                              sf.dtTime2.Value = Today.AddHours(9.5)
+                                              sf.btnOK.PerformClick()
+                                          End Sub)
+                f.btnEditSchedule.PerformClick()
+                Assert.True(d.Done)
+            End Using
             Assert.Equal(SettingsClass.SchedulerClass.TypeEnum.EveryDayAt, sch.Type)
             Assert.Equal("09:30", sch.EveryDayAt_Time)
 

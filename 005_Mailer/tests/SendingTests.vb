@@ -42,34 +42,6 @@ Public Class SendingTests
         Return f
     End Function
 
-    ''' <summary>Pumps the window's messages until Done holds, at most Seconds.</summary>
-    Friend Shared Sub WaitUntil(Done As Func(Of Boolean), Optional Seconds As Integer = 30)
-        Dim t = Now.AddSeconds(Seconds)
-        While Not Done() AndAlso Now < t
-            Windows.Forms.Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-        Assert.True(Done(), "timed out")
-    End Sub
-
-    ''' <summary>Runs Act while a timer hands each dialog that opens to Answer (the dialog, its type name).</summary>
-    Friend Shared Function WithDialogs(Act As Action, Answer As Action(Of Form)) As List(Of String)
-        Dim seen As New List(Of String)
-        Using tmr As New Windows.Forms.Timer With {.Interval = 100}
-            AddHandler tmr.Tick, Sub()
-                                     For Each frm In Windows.Forms.Application.OpenForms.Cast(Of Form).ToList()
-                                         If TypeOf frm Is FrmMain OrElse Not frm.Visible Then Continue For
-                                         seen.Add(frm.GetType.Name)
-                                         Answer(frm)
-                                         If frm.Visible Then frm.Close()
-                                     Next
-                                 End Sub
-            tmr.Start()
-            Act()
-        End Using
-        Return seen
-    End Function
-
     Private Shared Function Report() As SettingsClass.ReportClass
         Return _Settings.Settings1.Reports.Single()
     End Function
@@ -96,7 +68,7 @@ Public Class SendingTests
                                        End Sub)
         Try
             f.btnStartSending.PerformClick()
-            WaitUntil(AddressOf Finished)
+            Dialogs.WaitUntil(AddressOf Finished)
 
             Dim listID = _SQL.GetEmailLists().Single(Function(l) l.Name = "Three").ID
             For Each m In Server.Received()
@@ -123,9 +95,12 @@ Public Class SendingTests
     Public Sub UnlicensedRunShowsPurchaseFormStopsAt101AndMarksReport()
         Dim f = OpenMailer(105, Licensed:=False)
         Try
-            Dim seen = WithDialogs(Sub() f.btnStartSending.PerformClick(), Sub(d) d.DialogResult = DialogResult.Cancel)
-            Assert.Contains("PurchaseForm", seen)
-            WaitUntil(AddressOf Finished, 60)
+            Using d As New Dialogs
+                d.Answer(Of PurchaseForm)(Sub(p) p.DialogResult = DialogResult.Cancel)
+                f.btnStartSending.PerformClick()
+                Assert.True(d.Done)
+            End Using
+            Dialogs.WaitUntil(AddressOf Finished, 60)
             Assert.Equal(101, Server.Count())
             Assert.StartsWith("*DEMO* ", Report().Subject)
             Assert.Equal(101, Report().TotalNum)
@@ -143,9 +118,9 @@ Public Class SendingTests
                 .PauseBetweenEmails = 1
             End With
             f.btnStartSending.PerformClick()
-            WaitUntil(Function() Server.Count() >= 2)
+            Dialogs.WaitUntil(Function() Server.Count() >= 2)
             f.m_Terminate_Sending = True
-            WaitUntil(AddressOf Finished)
+            Dialogs.WaitUntil(AddressOf Finished)
             Assert.InRange(Server.Count(), 2, 5)
             Assert.Equal(Server.Count(), Report().SentNum)
             Assert.Equal(Report().SentNum, LoadReportEmails(Report().ID).Count)
@@ -160,7 +135,7 @@ Public Class SendingTests
         Try
             Server.RefuseLogin = True
             f.btnStartSending.PerformClick()
-            WaitUntil(AddressOf Finished)
+            Dialogs.WaitUntil(AddressOf Finished)
             Assert.Equal(0, Report().SentNum)
             Dim rows = LoadReportEmails(Report().ID)
             Assert.Equal(3, rows.Count)
@@ -178,11 +153,14 @@ Public Class SendingTests
         Dim f = OpenMailer(3)
         Try
             f.btnStartSending.PerformClick()
-            WaitUntil(AddressOf Finished)
+            Dialogs.WaitUntil(AddressOf Finished)
             f.MainTab.SelectedPage = f.pageReports
             Dim csv = Path.Combine(Path.GetTempPath(), "msend-report.csv")
             File.Delete(csv)
-            WithDialogs(Sub() f.btnSaveReport.PerformClick(), Sub(d) FillSaveDialog(d, csv))
+            Using d As New Dialogs
+                d.Answer(Of Form)(Sub(x) FillSaveDialog(x, csv))
+                f.btnSaveReport.PerformClick()
+            End Using
             Dim text = File.ReadAllText(csv)
             Assert.Contains("3 / 3", text)
             For i = 1 To 3
@@ -195,19 +173,10 @@ Public Class SendingTests
 
     ''' <summary>Types a file name into Mono's save dialog and presses its Save button.</summary>
     Private Shared Sub FillSaveDialog(Dialog As Form, FileName As String)
-        Dim all = Descendants(Dialog).ToList()
+        Dim all = Dialogs.AllControls(Dialog).ToList()
         all.OfType(Of ComboBox).First(Function(c) c.Text.EndsWith(".csv")).Text = FileName
         all.OfType(Of Button).First(Function(b) b.Text.Contains("Save")).PerformClick()
     End Sub
-
-    Private Shared Iterator Function Descendants(c As Control) As IEnumerable(Of Control)
-        For Each child As Control In c.Controls
-            Yield child
-            For Each d In Descendants(child)
-                Yield d
-            Next
-        Next
-    End Function
 
 End Class
 
