@@ -10,14 +10,16 @@ Friend Class Dialogs
     Private ReadOnly Answers As New Queue(Of Action(Of Form))
     Private ReadOnly Seen As New HashSet(Of Form)
     Private WithEvents Tmr As New Timer With {.Interval = 50}
-    Private ReadOnly Deadline As Date = Now.AddSeconds(20)
+    Private ReadOnly Deadline As Date
     Friend ReadOnly Messages As New List(Of String)
     ''' <summary>What an answer threw (its window is then closed).</summary>
     Friend ReadOnly Errors As New List(Of Exception)
 
     Private ReadOnly Initial As New HashSet(Of Form)
 
-    Friend Sub New()
+    ''' <summary>Windows still open Seconds after this are closed.</summary>
+    Friend Sub New(Optional Seconds As Integer = 20)
+        Deadline = Now.AddSeconds(Seconds)
         For Each f As Form In Application.OpenForms
             Initial.Add(f)
         Next

@@ -37,23 +37,6 @@ Public Class MessageTests
         frm.Dispose()
     End Sub
 
-    ''' <summary>Runs Answer on the next modal window (a form or a message box) within 30 s.</summary>
-    Private Shared Sub OnDialog(Answer As Action(Of Form))
-        Dim t As New Timer With {.Interval = 50}
-        Dim until = Now.AddSeconds(30)
-        AddHandler t.Tick, Sub()
-                               Dim d = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If d Is Nothing AndAlso Now < until Then Exit Sub
-                               t.Dispose()
-                               If d IsNot Nothing Then Answer(d)
-                           End Sub
-        t.Start()
-    End Sub
-
-    Private Shared Sub Reply(Result As DialogResult)
-        OnDialog(Sub(d) d.DialogResult = Result)
-    End Sub
-
     Private Shared Function EditorButton(frm As FrmMain, ToolTip As String) As ToolStripItem
         Return frm.HTMLEdit.ToolStripItems.Cast(Of ToolStripItem)().Single(Function(i) i.ToolTipText = ToolTip)
     End Function
@@ -63,8 +46,9 @@ Public Class MessageTests
         Dim frm = StartMain()
         Try
             Dim sample = _MainModule.CurrentMessageID
-            OnDialog(Sub(d) CType(d, FrmNewMessage).btnBlankMessage.PerformClick())
-            frm.btnNewEmail2.PerformClick()
+            Using d = New Dialogs().Answer(Of FrmNewMessage)(Sub(n) n.btnBlankMessage.PerformClick())
+                frm.btnNewEmail2.PerformClick()
+            End Using
             Dim id = _MainModule.CurrentMessageID
             Assert.NotEqual(sample, id)
             Assert.Equal(2, _Settings.Settings1.Messages.Count)
@@ -84,8 +68,9 @@ Public Class MessageTests
             ' Each edit marks the message changed; leaving it asks, and Yes saves.
             frm.chkDisablePlainText.Checked = True
             Assert.True(_MainModule.currentmessageDontSaved)
-            Reply(DialogResult.Yes)
-            frm.cmbMessageList.SelectedIndex = 0
+            Using d = New Dialogs().Message("Yes")
+                frm.cmbMessageList.SelectedIndex = 0
+            End Using
             Assert.Equal(sample, _MainModule.CurrentMessageID)
             Assert.Equal("Example Email", frm.txtSubject.Text)
             frm.cmbMessageList.SelectedIndex = 1
@@ -98,19 +83,17 @@ Public Class MessageTests
 
             ' No leaves the saved message as it was.
             frm.txtSubject.Text = "Not kept"
-            Reply(DialogResult.No)
-            frm.cmbMessageList.SelectedIndex = 0
+            Using d = New Dialogs().Message("No")
+                frm.cmbMessageList.SelectedIndex = 0
+            End Using
             Assert.Equal("Offer", _Settings.LoadMessage(id).Subject)
 
             ' Closing the window asks too.
             frm.txtPlainText.Text = "Changed"
-            Dim asked = False
-            OnDialog(Sub(d)
-                         asked = True
-                         d.DialogResult = DialogResult.No
-                     End Sub)
-            frm.Close()
-            Assert.True(asked)
+            Using d = New Dialogs().Message("No")
+                frm.Close()
+                Assert.Single(d.Messages)
+            End Using
         Finally
             CloseMain(frm)
         End Try
@@ -123,15 +106,14 @@ Public Class MessageTests
         File.WriteAllText(Path.Combine(dir, "index.html"), "<p>Business</p><img src=""logo.png"">")
         Dim frm = StartMain()
         Try
-            OnDialog(Sub(d)
-                         OnDialog(Sub(t)
-                                      Dim templates = CType(t, FrmTemplates)
-                                      templates.lstTemplates.SelectedIndex = templates.lstTemplates.Items.Cast(Of Telerik.WinControls.UI.RadListDataItem)().ToList().FindIndex(Function(i) CInt(i.Tag) = 10)
-                                      templates.btnOK.PerformClick()
-                                  End Sub)
-                         CType(d, FrmNewMessage).btnTemplate.PerformClick()
-                     End Sub)
-            frm.btnNewEmail2.PerformClick()
+            Using d As New Dialogs
+                d.Answer(Of FrmNewMessage)(Sub(n) n.btnTemplate.PerformClick())
+                d.Answer(Of FrmTemplates)(Sub(t)
+                                              t.lstTemplates.SelectedIndex = t.lstTemplates.Items.Cast(Of Telerik.WinControls.UI.RadListDataItem)().ToList().FindIndex(Function(i) CInt(i.Tag) = 10)
+                                              t.btnOK.PerformClick()
+                                          End Sub)
+                frm.btnNewEmail2.PerformClick()
+            End Using
             Assert.Equal(2, _Settings.Settings1.Messages.Count)
             Assert.StartsWith("<p>Business</p>", frm.HTMLEdit.DocumentHTML)
             Assert.Contains("/Templates/10/logo.png""", frm.HTMLEdit.DocumentHTML)
@@ -146,22 +128,24 @@ Public Class MessageTests
         Dim frm = StartMain()
         Try
             Dim id = _MainModule.CurrentMessageID
-            OnDialog(Sub(d)
-                         CType(d, FrmEditEmail).txtName.Text = "Spring news"
-                         CType(d, FrmEditEmail).btnOK.PerformClick()
-                     End Sub)
-            frm.btnEditEmail2.PerformClick()
+            Using d = New Dialogs().Answer(Of FrmEditEmail)(Sub(x)
+                                                                x.txtName.Text = "Spring news"
+                                                                x.btnOK.PerformClick()
+                                                            End Sub)
+                frm.btnEditEmail2.PerformClick()
+            End Using
             Assert.Equal("Spring news", frm.cmbMessageList.SelectedItem.Text)
             Assert.Equal("Spring news", frm.txtSubject.Text)
             Assert.Equal("Spring news", _Settings.Settings1.Messages.Single().Subject)
             Assert.Equal("Spring news", _Settings.LoadMessage(id).Subject)
             Assert.False(_MainModule.currentmessageDontSaved)
 
-            OnDialog(Sub(d)
-                         CType(d, FrmEditEmail).txtName.Text = " "
-                         CType(d, FrmEditEmail).btnOK.PerformClick()
-                     End Sub)
-            frm.btnEditEmail2.PerformClick()
+            Using d = New Dialogs().Answer(Of FrmEditEmail)(Sub(x)
+                                                                x.txtName.Text = " "
+                                                                x.btnOK.PerformClick()
+                                                            End Sub)
+                frm.btnEditEmail2.PerformClick()
+            End Using
             Assert.Equal("Spring news", frm.txtSubject.Text)
             Assert.Equal("Spring news", _Settings.LoadMessage(id).Subject)
         Finally
@@ -180,12 +164,14 @@ Public Class MessageTests
             File.Delete(exported)
             Dim id = _MainModule.CurrentMessageID
 
-            Reply(DialogResult.No)
-            frm.btnRemoveEmail2.PerformClick()
+            Using d = New Dialogs().Message("No")
+                frm.btnRemoveEmail2.PerformClick()
+            End Using
             Assert.Equal(2, _Settings.Settings1.Messages.Count)
 
-            Reply(DialogResult.Yes)
-            frm.btnRemoveEmail2.PerformClick()
+            Using d = New Dialogs().Message("Yes")
+                frm.btnRemoveEmail2.PerformClick()
+            End Using
             Assert.Equal(sample, _Settings.Settings1.Messages.Single().ID)
             Assert.False(File.Exists(_Settings.GetMessagePath(id)))
             Assert.Equal(sample, _MainModule.CurrentMessageID)
@@ -204,8 +190,9 @@ Public Class MessageTests
             frm.chkReturnReceipt.Checked = True
             frm.ExportMessage(file)
             ' The shown message is left unsaved: the export took it as the editor shows it.
-            Reply(DialogResult.No)
-            frm.ImportMessage(file)
+            Using d = New Dialogs().Message("No")
+                frm.ImportMessage(file)
+            End Using
             Dim id = _MainModule.CurrentMessageID
             Assert.NotEqual(sample, id)
             Dim copy = _Settings.LoadMessage(id)
@@ -218,13 +205,10 @@ Public Class MessageTests
             Assert.Equal({"Example Email", "Example Email"}, _Settings.Settings1.Messages.Select(Function(m) m.Subject).ToArray())
 
             ' A missing file: a message box, and no message added.
-            Dim asked As String = Nothing
-            OnDialog(Sub(d)
-                         asked = d.GetType.Name
-                         d.DialogResult = DialogResult.OK
-                     End Sub)
-            frm.ImportMessage(file & ".missing.xml")
-            Assert.NotNull(asked)
+            Using d = New Dialogs().Message()
+                frm.ImportMessage(file & ".missing.xml")
+                Assert.Contains(".missing.xml", d.Messages.Single())
+            End Using
             Assert.Equal(2, _Settings.Settings1.Messages.Count)
             Assert.Equal(id, _MainModule.CurrentMessageID)
         Finally
@@ -245,14 +229,14 @@ Public Class MessageTests
             Dim tags = CType(EditorButton(frm, "Insert Tag"), ToolStripDropDownButton).DropDownItems.Cast(Of ToolStripItem)()
             tags.Single(Function(i) CStr(i.Tag) = "Name").PerformClick()
             EditorButton(frm, "Insert Unsubscribe link").PerformClick()
-            OnDialog(Sub(d)
-                         Dim s = CType(d, FrmInsertSocial)
-                         s.cmbSocial.SelectedIndex = 1
-                         s.cmbSize.SelectedIndex = 3
-                         s.txtURL.Text = "https://t.me/example"
-                         s.btnOK.PerformClick()
-                     End Sub)
-            EditorButton(frm, "Insert Social Links").PerformClick()
+            Using d = New Dialogs().Answer(Of FrmInsertSocial)(Sub(s)
+                                                                   s.cmbSocial.SelectedIndex = 1
+                                                                   s.cmbSize.SelectedIndex = 3
+                                                                   s.txtURL.Text = "https://t.me/example"
+                                                                   s.btnOK.PerformClick()
+                                                               End Sub)
+                EditorButton(frm, "Insert Social Links").PerformClick()
+            End Using
             Dim icon = New Uri(Application.StartupPath & "\Social\Telegram48x48.png").AbsoluteUri
             Assert.Equal("<hr>%Name%<a href=""%UnsubscribeURL%"">Unsubscribe</a><a href=""https://t.me/example"" target=""_blank""><img src=""" & icon & """/></a>", frm.HTMLEdit.DocumentHTML)
             Assert.True(_MainModule.currentmessageDontSaved)
@@ -260,24 +244,26 @@ Public Class MessageTests
             ' The links, each once, in order.
             frm.HTMLEdit.InsertAtCursor("<a href=""https://t.me/example"">again</a><a name=""top""></a>")
             Dim links As String() = Nothing
-            OnDialog(Sub(d)
-                         links = CType(d, FrmCheckLinks).LWLinks.Items.Cast(Of Telerik.WinControls.UI.ListViewDataItem)().Select(Function(i) CStr(i.DataBoundItem)).ToArray()
-                         d.Close()
-                     End Sub)
-            EditorButton(frm, "Link Checker").PerformClick()
+            Using d = New Dialogs().Answer(Of FrmCheckLinks)(Sub(c)
+                                                                 links = c.LWLinks.Items.Cast(Of Telerik.WinControls.UI.ListViewDataItem)().Select(Function(i) CStr(i.DataBoundItem)).ToArray()
+                                                                 c.Close()
+                                                             End Sub)
+                EditorButton(frm, "Link Checker").PerformClick()
+                d.Pump()
+            End Using
             Assert.Equal({"%UnsubscribeURL%", "https://t.me/example"}, links)
 
             ' Random text: the length and the kinds of characters the dialog sets.
             frm.HTMLEdit.DocumentHTML = ""
-            OnDialog(Sub(d)
-                         Dim r = CType(d, CharacterOptionsForm)
-                         r.FromValue.Value = 6
-                         r.ToValue.Value = 6
-                         r.chkSmall.Checked = False
-                         r.chkBig.Checked = False
-                         r.btnOK.PerformClick()
-                     End Sub)
-            tags.Single(Function(i) CStr(i.Tag) = "Random").PerformClick()
+            Using d = New Dialogs().Answer(Of CharacterOptionsForm)(Sub(r)
+                                                                        r.FromValue.Value = 6
+                                                                        r.ToValue.Value = 6
+                                                                        r.chkSmall.Checked = False
+                                                                        r.chkBig.Checked = False
+                                                                        r.btnOK.PerformClick()
+                                                                    End Sub)
+                tags.Single(Function(i) CStr(i.Tag) = "Random").PerformClick()
+            End Using
             Assert.Matches("^[0-9]{6}$", frm.HTMLEdit.DocumentHTML)
 
             ' The subject's tags go at its end.
@@ -327,19 +313,16 @@ Public Class MessageTests
             frm.txtPlainText.Text = gtube
             frm.HTMLEdit.DocumentHTML = "<p>" & gtube & "</p>"
             Dim score As String = Nothing, band As Drawing.Color, details As String = Nothing
-            OnDialog(Sub(d)
-                         Dim s = CType(d, FrmSpamCheck)
-                         Dim until = Now.AddSeconds(60)
-                         While s.TabsSpam.SelectedPage IsNot s.RadPageViewPage2 AndAlso Now < until
-                             Application.DoEvents()
-                             Threading.Thread.Sleep(50)
-                         End While
-                         score = s.lblScore.Text
-                         band = s.lblScore.BackColor
-                         details = s.txtSpamCheck.Text
-                         s.Close()
-                     End Sub)
-            frm.btnSpamAssassinCheck.PerformClick()
+            Using d = New Dialogs(70).Answer(Of FrmSpamCheck)(Sub(s)
+                                                                  Dialogs.WaitUntil(Function() s.TabsSpam.SelectedPage Is s.RadPageViewPage2, 60)
+                                                                  score = s.lblScore.Text
+                                                                  band = s.lblScore.BackColor
+                                                                  details = s.txtSpamCheck.Text
+                                                                  s.Close()
+                                                              End Sub)
+                frm.btnSpamAssassinCheck.PerformClick()
+                d.Pump()
+            End Using
             Assert.True(Val(score) > 6.2, score)
             Assert.Equal(Drawing.Color.FromArgb(255, 0, 0), band)
             Assert.Contains("GTUBE", details)
