@@ -238,7 +238,7 @@ Partial Public Class FrmMain
     End Function
 
     ''' <summary>
-    ''' The tool is in trial mode unless this PC has at least one Standard or StandardV7
+    ''' The tool is in trial mode unless this PC has at least one sender (single computer or single server)
     ''' license. It is checked again on every call.
     ''' </summary>
     Friend Function IsDemo() As Boolean

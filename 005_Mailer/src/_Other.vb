@@ -735,7 +735,7 @@ Module _Other
             If Not silentMode Then AddLog_frmProcessBounces(Translations.GetText("Emails") & " " & BounceAddresses.Count)
 
             Dim ListsToRemove As New List(Of Integer)
-            ' SelectedListOnly acts on CurrentEmailListID alone. AllLists takes every list except
+            ' CurrentListOnly acts on CurrentEmailListID alone. AllLists takes every list except
             ' those with Type -1.
             Select Case DD.ListMode
                 Case SettingsClass.BounceProfileClass.ListModeEnum.CurrentListOnly
