@@ -56,6 +56,17 @@ Public Class BounceTests
         f.txtPassword.Text = password
     End Sub
 
+    ''' <summary>The first run's bounce profile pointed at the server, as the timer reads it from the settings.</summary>
+    Private Shared Function SavedProfileAt(server As ImapServer, password As String) As SettingsClass.BounceProfileClass
+        Dim p = _Settings.Settings1.BounceProfiles(0)
+        p.Server = "127.0.0.1"
+        p.Port = server.Port
+        p.SSL = False
+        p.Login = "bounces"
+        p.Password = password
+        Return p
+    End Function
+
     ''' <summary>Opens frmProcessBounces on its own, on a first run's settings and the sample list.</summary>
     Private Shared Function OpenForm(server As ImapServer, password As String) As frmProcessBounces
         DataLayerTests.FreshStart()
@@ -162,12 +173,7 @@ Public Class BounceTests
         Using server As New ImapServer()
             DataLayerTests.ClearSettings()
             _MainModule.Start({})
-            Dim p = _Settings.Settings1.BounceProfiles(0)
-            p.Server = "127.0.0.1"
-            p.Port = server.Port
-            p.SSL = False
-            p.Login = "bounces"
-            p.Password = "secret"
+            Dim p = SavedProfileAt(server, "secret")
             _Settings.Settings1.SyncBouncesDelay = 1
             Using main As New FrmMain
                 main.Show()
@@ -204,12 +210,7 @@ Public Class BounceTests
         Using server As New ImapServer()
             DataLayerTests.FreshStart()
             CurrentEmailListID = CInt(_Settings.Settings1.LastEmailListID)
-            Dim p = _Settings.Settings1.BounceProfiles(0)
-            p.Server = "127.0.0.1"
-            p.Port = server.Port
-            p.SSL = False
-            p.Login = "bounces"
-            p.Password = "wrong"
+            Dim p = SavedProfileAt(server, "wrong")
             Dim logFile = common.GetAppDataPath() & "\log-sender.txt"
             Dim before = If(File.Exists(logFile), File.ReadAllText(logFile).Length, 0)
             _Other.DoProcessBounces(p, True)

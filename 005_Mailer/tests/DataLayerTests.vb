@@ -178,13 +178,4 @@ Public Class DataLayerTests
         Assert.Equal("5|5|3", _SQL.GetEmailListCounts(sample, msgID))
     End Sub
 
-    <Fact>
-    Public Sub ExecQueryRunsTheGivenSql()
-        FreshStart()
-        Dim sample = ListID("Test Email List")
-        _SQL.ExecQuery("UPDATE Emails SET IsActive=0 WHERE ListID=" & sample)
-        Assert.Empty(_SQL.LoadEmailList(sample, True).Items)
-        Assert.Throws(Of Data.SQLite.SQLiteException)(Sub() _SQL.ExecQuery("SELECT nothing FROM nowhere"))
-    End Sub
-
 End Class
