@@ -115,8 +115,8 @@ Friend Class Dialogs
     End Property
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Errors.Count > 0 Then Throw New AggregateException(Errors)
         Tmr.Stop()
         Tmr.Dispose()
+        If Errors.Count > 0 Then Throw New AggregateException(Errors)
     End Sub
 End Class
