@@ -78,30 +78,18 @@ Public Class BounceTests
     End Function
 
     ''' <summary>
-    ''' Clicks a main-window button; once the bounce window it opens is idle, runs work in it and closes it.
+    ''' Clicks a main-window button; the bounce window it opens (the program's frmProcessBouncesInstance)
+    ''' gets work done in it and is closed.
     ''' </summary>
     Private Shared Sub InBounceWindow(click As Action, work As Action(Of frmProcessBounces))
-        Dim opened As frmProcessBounces = Nothing
-        Dim failure As Exception = Nothing
-        Dim onIdle As EventHandler =
-            Sub()
-                If frmProcessBouncesInstance Is Nothing OrElse opened IsNot Nothing Then Exit Sub
-                opened = frmProcessBouncesInstance
-                Try
-                    work(opened)
-                Catch ex As Exception
-                    failure = ex
-                End Try
-                opened.Close()
-            End Sub
-        AddHandler Windows.Forms.Application.Idle, onIdle
-        Try
+        Using d = New Dialogs(90).Answer(Of frmProcessBounces)(Sub(f)
+                                                                   Assert.Same(frmProcessBouncesInstance, f)
+                                                                   work(f)
+                                                                   f.Close()
+                                                               End Sub)
             click()
-        Finally
-            RemoveHandler Windows.Forms.Application.Idle, onIdle
-        End Try
-        Assert.NotNull(opened)
-        If failure IsNot Nothing Then Throw failure
+            Assert.True(d.Done)
+        End Using
     End Sub
 
     Private Shared Sub WaitForEnd(f As frmProcessBounces)
