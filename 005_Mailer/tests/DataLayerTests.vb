@@ -33,12 +33,15 @@ Public Class DataLayerTests
         Next
         If Directory.Exists(dir & "\messages") Then Directory.Delete(dir & "\messages", True)
         Directory.CreateDirectory(dir)
-        ' The first run reads the sample message from Templates beside the program; under the test
-        ' host the program's folder is the host's, so the shipped files are put there.
-        Dim templates = Path.Combine(Windows.Forms.Application.StartupPath, "Templates")
-        Directory.CreateDirectory(templates)
-        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Templates"))
-            File.Copy(f, Path.Combine(templates, Path.GetFileName(f)), True)
+        ' The program reads the sample message (Templates), the social icons (Social) and the spam
+        ' checker (sa) beside itself; under the test host the program's folder is the host's, so the
+        ' shipped files are put there.
+        For Each d In {"Templates", "Social", "sa"}
+            Dim target = Path.Combine(Windows.Forms.Application.StartupPath, d)
+            Directory.CreateDirectory(target)
+            For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, d))
+                File.Copy(f, Path.Combine(target, Path.GetFileName(f)), True)
+            Next
         Next
     End Sub
 

@@ -9,19 +9,9 @@ Imports _Mailer_
 ''' </summary>
 Public Class MessageTests
 
-    ''' <summary>
-    ''' The program's start with the shipped Social icons and sa launcher where the program looks
-    ''' for them (beside the test host), then the main window.
-    ''' </summary>
+    ''' <summary>The program's start on a fresh settings folder, then the main window.</summary>
     Private Shared Function StartMain() As FrmMain
         DataLayerTests.ClearSettings()
-        For Each d In {"Social", "sa"}
-            Dim target = Path.Combine(Application.StartupPath, d)
-            Directory.CreateDirectory(target)
-            For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, d))
-                File.Copy(f, Path.Combine(target, Path.GetFileName(f)), True)
-            Next
-        Next
         _MainModule.Start({"user@example.com:secret"})
         _MainModule.CurrentMessageID = ""
         _MainModule.currentmessageDontSaved = False
