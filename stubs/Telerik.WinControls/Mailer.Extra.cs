@@ -1,4 +1,4 @@
-// Stand-in for Telerik UI for WinForms: members that the Mailer's designers set and the other programs don't.
+// Stand-in for Telerik UI for WinForms: members that the Mailer's designers and code set and the other programs don't.
 using System;
 using System.Drawing;
 using System.Windows.Forms;
