@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports Xunit
 Imports _Mailer_
 
@@ -18,10 +16,7 @@ Public Class BounceTests
         Public ReadOnly Port As Integer
 
         Public Sub New()
-            Dim l As New TcpListener(IPAddress.Loopback, 0)
-            l.Start()
-            Port = CType(l.LocalEndpoint, IPEndPoint).Port
-            l.Stop()
+            Port = DataLayerTests.FreePort()
             Dim script = Path.Combine(DataLayerTests.TestFolder, "imap", "start-dovecot.sh")
             Using p = Process.Start(New ProcessStartInfo("bash", """" & script & """ """ & Dir & """ " & Port) With {.UseShellExecute = False, .RedirectStandardError = True})
                 Dim err = p.StandardError.ReadToEnd()
@@ -61,6 +56,17 @@ Public Class BounceTests
         f.txtPassword.Text = password
     End Sub
 
+    ''' <summary>The first run's bounce profile pointed at the server, as the timer reads it from the settings.</summary>
+    Private Shared Function SavedProfileAt(server As ImapServer, password As String) As SettingsClass.BounceProfileClass
+        Dim p = _Settings.Settings1.BounceProfiles(0)
+        p.Server = "127.0.0.1"
+        p.Port = server.Port
+        p.SSL = False
+        p.Login = "bounces"
+        p.Password = password
+        Return p
+    End Function
+
     ''' <summary>Opens frmProcessBounces on its own, on a first run's settings and the sample list.</summary>
     Private Shared Function OpenForm(server As ImapServer, password As String) As frmProcessBounces
         DataLayerTests.FreshStart()
@@ -72,30 +78,18 @@ Public Class BounceTests
     End Function
 
     ''' <summary>
-    ''' Clicks a main-window button; once the bounce window it opens is idle, runs work in it and closes it.
+    ''' Clicks a main-window button; the bounce window it opens (the program's frmProcessBouncesInstance)
+    ''' gets work done in it and is closed.
     ''' </summary>
     Private Shared Sub InBounceWindow(click As Action, work As Action(Of frmProcessBounces))
-        Dim opened As frmProcessBounces = Nothing
-        Dim failure As Exception = Nothing
-        Dim onIdle As EventHandler =
-            Sub()
-                If frmProcessBouncesInstance Is Nothing OrElse opened IsNot Nothing Then Exit Sub
-                opened = frmProcessBouncesInstance
-                Try
-                    work(opened)
-                Catch ex As Exception
-                    failure = ex
-                End Try
-                opened.Close()
-            End Sub
-        AddHandler Windows.Forms.Application.Idle, onIdle
-        Try
+        Using d = New Dialogs(90).Answer(Of frmProcessBounces)(Sub(f)
+                                                                   Assert.Same(frmProcessBouncesInstance, f)
+                                                                   work(f)
+                                                                   f.Close()
+                                                               End Sub)
             click()
-        Finally
-            RemoveHandler Windows.Forms.Application.Idle, onIdle
-        End Try
-        Assert.NotNull(opened)
-        If failure IsNot Nothing Then Throw failure
+            Assert.True(d.Done)
+        End Using
     End Sub
 
     Private Shared Sub WaitForEnd(f As frmProcessBounces)
@@ -167,21 +161,11 @@ Public Class BounceTests
         Using server As New ImapServer()
             DataLayerTests.ClearSettings()
             _MainModule.Start({})
-            Dim p = _Settings.Settings1.BounceProfiles(0)
-            p.Server = "127.0.0.1"
-            p.Port = server.Port
-            p.SSL = False
-            p.Login = "bounces"
-            p.Password = "secret"
+            Dim p = SavedProfileAt(server, "secret")
             _Settings.Settings1.SyncBouncesDelay = 1
             Using main As New FrmMain
                 main.Show()
-                Dim until = Now.AddSeconds(30)
-                Do
-                    Windows.Forms.Application.DoEvents()
-                    Threading.Thread.Sleep(200)
-                Loop Until Not Subscribed("test1@testzalveno.com") OrElse Now > until
-                Assert.False(Subscribed("test1@testzalveno.com"))
+                Dialogs.WaitUntil(Function() Not Subscribed("test1@testzalveno.com"))
                 Assert.True(Subscribed("test2@testzalveno.com"))
                 Assert.False(Subscribed("test4@testzalveno.com"))
                 main.Close()
@@ -214,12 +198,7 @@ Public Class BounceTests
         Using server As New ImapServer()
             DataLayerTests.FreshStart()
             CurrentEmailListID = CInt(_Settings.Settings1.LastEmailListID)
-            Dim p = _Settings.Settings1.BounceProfiles(0)
-            p.Server = "127.0.0.1"
-            p.Port = server.Port
-            p.SSL = False
-            p.Login = "bounces"
-            p.Password = "wrong"
+            Dim p = SavedProfileAt(server, "wrong")
             Dim logFile = common.GetAppDataPath() & "\log-sender.txt"
             Dim before = If(File.Exists(logFile), File.ReadAllText(logFile).Length, 0)
             _Other.DoProcessBounces(p, True)

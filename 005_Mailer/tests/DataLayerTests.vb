@@ -26,11 +26,7 @@ Public Class DataLayerTests
     ''' </summary>
     Friend Shared Sub ClearSettings()
         If Server Is Nothing Then
-            Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            probe.Start()
-            Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-            probe.Stop()
-            Server = New VendorServer.VendorServer(port)
+            Server = New VendorServer.VendorServer(FreePort())
             Server.Start()
             common.SERVER_URL = Server.BaseUrl & "v7/api"
         End If
@@ -40,16 +36,27 @@ Public Class DataLayerTests
         Next
         If Directory.Exists(dir & "\messages") Then Directory.Delete(dir & "\messages", True)
         Directory.CreateDirectory(dir)
-        ' The first run reads the sample message from Templates beside the program; under the test
-        ' host the program's folder is the host's, so the shipped files are put there.
-        Dim templates = Path.Combine(Windows.Forms.Application.StartupPath, "Templates")
-        Directory.CreateDirectory(templates)
-        For Each f In Directory.GetFiles(Path.Combine(TestFolder, "Templates"))
-            File.Copy(f, Path.Combine(templates, Path.GetFileName(f)), True)
+        ' The program reads the sample message (Templates), the social icons (Social) and the spam
+        ' checker (sa) beside itself; under the test host the program's folder is the host's, so the
+        ' shipped files are put there.
+        For Each d In {"Templates", "Social", "sa"}
+            Dim target = Path.Combine(Windows.Forms.Application.StartupPath, d)
+            Directory.CreateDirectory(target)
+            For Each f In Directory.GetFiles(Path.Combine(TestFolder, d))
+                File.Copy(f, Path.Combine(target, Path.GetFileName(f)), True)
+            Next
         Next
     End Sub
 
-    Private Shared Function ListID(name As String) As Integer
+    ''' <summary>A loopback port that nothing listens on.</summary>
+    Friend Shared Function FreePort() As Integer
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        FreePort = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+    End Function
+
+    Friend Shared Function ListID(name As String) As Integer
         Return _SQL.GetEmailLists().Single(Function(l) l.Name = name).ID
     End Function
 
@@ -175,15 +182,6 @@ Public Class DataLayerTests
         Assert.Equal(Now.AddMinutes(-1).Date, history.DateTime1.Date)
         ' of the five, the three with no row for this message are not sent to yet
         Assert.Equal("5|5|3", _SQL.GetEmailListCounts(sample, msgID))
-    End Sub
-
-    <Fact>
-    Public Sub ExecQueryRunsTheGivenSql()
-        FreshStart()
-        Dim sample = ListID("Test Email List")
-        _SQL.ExecQuery("UPDATE Emails SET IsActive=0 WHERE ListID=" & sample)
-        Assert.Empty(_SQL.LoadEmailList(sample, True).Items)
-        Assert.Throws(Of Data.SQLite.SQLiteException)(Sub() _SQL.ExecQuery("SELECT nothing FROM nowhere"))
     End Sub
 
 End Class

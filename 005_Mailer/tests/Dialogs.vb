@@ -10,19 +10,18 @@ Friend Class Dialogs
     Private ReadOnly Answers As New Queue(Of Action(Of Form))
     Private ReadOnly Seen As New HashSet(Of Form)
     Private WithEvents Tmr As New Timer With {.Interval = 50}
-    Private ReadOnly Deadline As Date = Now.AddSeconds(20)
+    Private ReadOnly Deadline As Date
     Friend ReadOnly Messages As New List(Of String)
     ''' <summary>What an answer threw (its window is then closed).</summary>
     Friend ReadOnly Errors As New List(Of Exception)
 
     Private ReadOnly Initial As New HashSet(Of Form)
 
-    Friend Sub New()
+    ''' <summary>Windows still open Seconds after this are closed.</summary>
+    Friend Sub New(Optional Seconds As Integer = 20)
+        Deadline = Now.AddSeconds(Seconds)
         For Each f As Form In Application.OpenForms
             Initial.Add(f)
-        Next
-        For Each f As Form In Application.OpenForms
-            Seen.Add(f)
         Next
         Tmr.Start()
     End Sub
@@ -48,13 +47,14 @@ Friend Class Dialogs
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Runs the message loop until the condition holds (bounded).</summary>
-    Friend Shared Sub WaitFor(cond As Func(Of Boolean))
-        Dim stopAt = Now.AddSeconds(10)
-        Do Until cond() OrElse Now > stopAt
+    ''' <summary>Runs the message loop until Done holds, at most Seconds.</summary>
+    Friend Shared Sub WaitUntil(Done As Func(Of Boolean), Optional Seconds As Integer = 30)
+        Dim stopAt = Now.AddSeconds(Seconds)
+        Do Until Done() OrElse Now > stopAt
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
+        Xunit.Assert.True(Done(), "timed out")
     End Sub
 
     Private Sub Tmr_Tick(sender As Object, e As EventArgs) Handles Tmr.Tick
@@ -115,8 +115,8 @@ Friend Class Dialogs
     End Property
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Errors.Count > 0 Then Throw New AggregateException(Errors)
         Tmr.Stop()
         Tmr.Dispose()
+        If Errors.Count > 0 Then Throw New AggregateException(Errors)
     End Sub
 End Class
