@@ -171,6 +171,154 @@ Public Class SendingTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub SmtpProfileNewPresetSaveRenameRemove()
+        Dim f = OpenMailer(0)
+        Try
+            f.MainTab.SelectedPage = f.pageSettings
+            Dim shownName As String = Nothing
+            Using d As New Dialogs
+                d.Answer(Of FrmNewSMTPServer)(Sub(n)
+                                                   n.txtName.Text = "Office"
+                                                   n.btnOK.PerformClick()
+                                               End Sub)
+                f.btnNewSMTPServer2.PerformClick()
+                Assert.Equal("Office", f.cmbSMTPServers2.SelectedItem.Text)
+                Assert.Equal("465", f.txtSMTPPort.Text)
+
+                d.Message()
+                f.btnChooseSMTP.Items.Cast(Of ToolStripItem).Single(Function(i) CStr(i.Tag) = "gmail").PerformClick()
+                Assert.Single(d.Messages)
+                Assert.Equal("smtp.gmail.com", f.txtSMTPServer.Text)
+                Assert.Equal("587", f.txtSMTPPort.Text)
+                Assert.True(f.chkTLS.Checked)
+                f.btnSMTPSave2.PerformClick()
+                Assert.Contains("smtp.gmail.com", File.ReadAllText(common.GetAppDataPath() & "\settings-sender.xml"))
+
+                d.Answer(Of FrmNewSMTPServer)(Sub(n)
+                                                   shownName = n.txtName.Text
+                                                   n.txtName.Text = "Office 2"
+                                                   n.btnOK.PerformClick()
+                                               End Sub)
+                f.btnRenameSMTPServer2.PerformClick()
+                Assert.Equal("Office", shownName)
+                Assert.Equal("smtp.gmail.com", _Settings.Settings1.SMTPSettings.Single(Function(p) p.Name = "Office 2").Server)
+
+                f.cmbSMTPServers2.SelectedItem = f.cmbSMTPServers2.Items.Cast(Of Telerik.WinControls.UI.RadListDataItem).Single(Function(i) i.Text = "Office 2")
+                d.Message("Yes")
+                f.btnSMTPRemove2.PerformClick()
+            End Using
+            Assert.Equal("127.0.0.1", _Settings.Settings1.SMTPSettings.Single().Server)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TestServerButtonLogsInOrShowsTheRefusal()
+        Dim f = OpenMailer(0)
+        Try
+            f.MainTab.SelectedPage = f.pageSettings
+            Assert.Equal("127.0.0.1", f.txtSMTPServer.Text)
+            Using d = New Dialogs().Message().Message()
+                f.btnSendTestEmail.PerformClick()
+                Server.RefuseLogin = True
+                f.btnSendTestEmail.PerformClick()
+                Assert.EndsWith(": OK", d.Messages(0))
+                Assert.Contains("Authentication credentials invalid", d.Messages(1))
+            End Using
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HeaderAddAndRemove()
+        Dim f = OpenMailer(0)
+        Try
+            f.MainTab.SelectedPage = f.pageSettings
+            Dim headers = _Settings.Settings1.SMTPSettings.Single().Headers
+            f.btnAddHeader.PerformClick()
+            Assert.Equal(2, headers.Count)
+            Assert.Equal(2, f.LWHeaders.Rows.Count)
+            f.LWHeaders.ClearSelection()
+            f.LWHeaders.Rows.Single(Function(r) CType(r.DataBoundItem, SettingsClass.HeaderClass).HeaderName = "X-Campaign").IsSelected = True
+            f.btnRemoveHeader.PerformClick()
+            Assert.Equal("", headers.Single().HeaderName)
+            Assert.Equal(1, f.LWHeaders.Rows.Count)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TestEmailGoesToTheAddressGiven()
+        Dim f = OpenMailer(0)
+        Try
+            Using d As New Dialogs
+                d.Answer(Of Form)(Sub(x) FillInputBox(x, "not-an-address")).Message()
+                d.Answer(Of Form)(Sub(x) FillInputBox(x, "me@example.com")).Message()
+                f.btnSendTestEmail2.PerformClick()
+                f.btnSendTestEmail2.PerformClick()
+                d.Pump()
+                Assert.Contains("not-an-address", d.Messages(0))
+                Assert.Contains("me@example.com", d.Messages(1))
+            End Using
+            Dim m = Server.Received().Single()
+            Assert.Equal("me@example.com", m.To.Mailboxes.Single().Address)
+            Assert.Equal(_Settings.Settings1.Messages.Single().Subject, m.Subject)
+            Assert.Equal("me@example.com", _Settings.Settings1.TestEmailTo)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MailTesterCheckSendsThroughTheChosenProfile()
+        Dim f = OpenMailer(0)
+        Try
+            Using d As New Dialogs
+                d.Answer(Of FrmChooseSMTP)(Sub(c) c.btnOK.PerformClick()).Message()
+                f.btnMailTesterCheck.PerformClick()
+                d.Pump()
+                Dim address = Server.Received().Single().To.Mailboxes.Single().Address
+                Assert.Matches("^zalveno-userexamplec-\d+@srv1\.mail-tester\.com$", address)
+                Assert.Contains(address, d.Messages.Single())
+            End Using
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReportsListRefreshAndRemove()
+        Dim f = OpenMailer(1)
+        Try
+            f.btnStartSending.PerformClick()
+            Dialogs.WaitUntil(AddressOf Finished)
+            Dim id = Report().ID
+            f.MainTab.SelectedPage = f.pageReports
+            Assert.Same(Report(), f.LWReports.Rows.Single().DataBoundItem)
+            _SQL.UpdateUnsubscribeEmailForReport(id, "n1@example.com")
+            f.btnReportsRefresh.PerformClick()
+            Assert.Equal(1, Report().UnsubscribedNum)
+            f.LWReports.Rows.Single().IsSelected = True
+            f.btnRemoveReport.PerformClick()
+            Assert.Empty(_Settings.Settings1.Reports)
+            Assert.Empty(f.LWReports.Rows)
+            Assert.Empty(LoadReportEmails(id))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Types Text into the input box (Interaction.InputBox) and presses its OK button.</summary>
+    Private Shared Sub FillInputBox(Box As Form, Text As String)
+        Dim all = Dialogs.AllControls(Box).ToList()
+        all.OfType(Of TextBox).First().Text = Text
+        all.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+    End Sub
+
     ''' <summary>Types a file name into Mono's save dialog and presses its Save button.</summary>
     Private Shared Sub FillSaveDialog(Dialog As Form, FileName As String)
         Dim all = Dialogs.AllControls(Dialog).ToList()
