@@ -46,6 +46,26 @@ Public Class ScriptTests
     End Sub
 
     <Fact>
+    Public Sub AddScript_IsTestedAtOnce_ThenRemoved()
+        Settings1.Scripts = New List(Of SettingsClass.ScriptClass)
+        Using F As New FrmSettings
+            F.Show()
+            F.Tabs.SelectedPage = F.TabScript
+            Application.DoEvents()
+            Answer(Sub() F.btnAddScript.PerformClick(), Sub(Form)
+                                                            Dim D = DirectCast(Form, CodeEntryForm)
+                                                            D.txtURL.Text = Servers.ScriptUrl
+                                                            D.btnOK.PerformClick()
+                                                        End Sub)
+            Assert.Equal(SettingsClass.ScriptStatus.OK, Settings1.Scripts.Single().Status)
+            F.LWScripts.Rows(0).IsSelected = True
+            F.btnRemoveScript.PerformClick()
+            Assert.Empty(Settings1.Scripts)
+            Assert.Empty(F.LWScripts.Rows)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ScriptMode_GivesTheStatusesOfTheDirectMode()
         Dim Scripts As New List(Of SettingsClass.ScriptClass) From {New SettingsClass.ScriptClass With {.ID = "1", .URL = Servers.ScriptUrl, .Status = SettingsClass.ScriptStatus.OK}}
         Dim F = VerifyTests.NewMain(Servers, Sub(S) S.Scripts = Scripts, "ok.user@good.test", "nobody@good.test", "someone@nomx.test")
