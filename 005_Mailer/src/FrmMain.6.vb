@@ -164,6 +164,11 @@ Partial Public Class FrmMain
         EditSchedule()
     End Sub
 
+    ''' <summary>The message column's colours follow the selection (LWScheduler_CellFormatting), so a click draws the rows again.</summary>
+    Private Sub LWScheduler_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LWScheduler.Click
+        LWScheduler.Invalidate()
+    End Sub
+
     Private Sub btnRemoveSchedule_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRemoveSchedule.Click
         If LWScheduler.SelectedRows.Count > 0 Then
             ' The loop walks the grid's selected rows, not the settings list, so removing from the
