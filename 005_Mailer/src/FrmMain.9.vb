@@ -527,7 +527,10 @@ Partial Public Class FrmMain
                 Next
             End If
             If SaveAfter Then SaveSettings()
-            If count > 0 Then LoadShowList(CurrentEmailListID)
+            If count > 0 Then
+                LoadShowList(CurrentEmailListID)
+                RefreshReports()
+            End If
         Catch ex As Exception
             Log.Write(ex)
         End Try

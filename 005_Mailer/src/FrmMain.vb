@@ -175,10 +175,10 @@ Partial Public Class FrmMain
     Friend WithEvents menuClearHistory As Telerik.WinControls.UI.RadMenuItem
 
     ''' <summary>
-    ''' Friend, so any code in the assembly can read or set this flag. A Boolean field starts as
-    ''' False until something assigns it.
+    ''' Friend, so any code in the assembly can read or set this flag. True while the window is
+    ''' built and loaded (FrmMain_Load clears it), so that no handler saves half-filled settings.
     ''' </summary>
-    Friend LoadingForm As Boolean
+    Friend LoadingForm As Boolean = True
 
     ''' <summary>
     ''' Dim at class level makes this field Private to FrmMain. It starts at 0. If it stores a

@@ -32,14 +32,21 @@ Public Class MiscTests
             ' the link of a message to test2, as the program fills it in
             Dim link = GetType(FrmMain).GetMethod("UnsubscribeLinkHtml", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
             Dim test2 = _SQL.LoadEmailList(sample, False).Items.Single(Function(c) c.Email = "test2@testzalveno.com")
-            Dim html = CStr(GetType(FrmMain).GetMethod("FillTags", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {link, test2, ""}))
+            ' a mailing's report that test2 had
+            Dim report As New SettingsClass.ReportClass With {.ID = "sync-report", .Subject = "s", .EmailListID = CStr(sample), .StartDateTime = Now}
+            _Settings.Settings1.Reports.Add(report)
+            _SQL.AddMailingInfoToEmail(report.ID, test2.ID, "m", "s", SettingsClass.ReportClass.SendingStatusEnum.Processed, Now, "")
+            Dim html = CStr(GetType(FrmMain).GetMethod("FillTags", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {link, test2, report.ID}))
             Using web As New Net.WebClient
                 ' test2 leaves the sample list through that link, test3 every list
                 web.DownloadString(Text.RegularExpressions.Regex.Match(html, "href=""([^""]+)""").Groups(1).Value)
                 web.DownloadString(_Settings.Settings1.UnsubscribeURL & "?email=test3@testzalveno.com&list=&report=")
             End Using
 
+            ' synced from the Reports page, whose grid shows the report's new count at once
+            f.MainTab.SelectedPage = f.pageReports
             Assert.EndsWith(" 3", ClickClosingMessage(AddressOf f.btnSyncUnsubscribes.PerformClick))
+            Assert.Equal(1, CType(f.LWReports.Rows.Single().DataBoundItem, SettingsClass.ReportClass).UnsubscribedNum)
             Dim subscribed = Function(id As Integer) _SQL.LoadEmailList(id, True).Items.Select(Function(c) c.Email).ToArray()
             Assert.Equal({"test1@testzalveno.com", "test4@testzalveno.com", "test5@testzalveno.com"}, subscribed(sample))
             Assert.Empty(subscribed(other))
@@ -55,28 +62,37 @@ Public Class MiscTests
     End Sub
 
     <Fact>
-    Public Sub ProgramSettingsAndLanguageAreSaved()
+    Public Sub ProgramSettingsAndLanguageAreKeptAcrossARestart()
         Using f = StartMain()
             f.MainTab.SelectedPage = f.pageProgramSettings
             Assert.Contains("DemoLicense", f.lblLic.Text)
             f.chkMinimizeToTray.Checked = True
-            f.chkOnlyNewSubscribers.Checked = False
-            f.txtSyncUnsubscribeRequests.Value = 15
-            f.txtSyncBounces.Value = 0
+            f.chkOnlyNewSubscribers.Checked = True
+            f.txtSyncUnsubscribeRequests.Value = 7
+            f.txtSyncBounces.Value = 9
             ClickClosingMessage(AddressOf f.btnChangeLanguage.Items(3).PerformClick)
-            Try
-                _Settings.LoadSettings()
-                Assert.True(_Settings.Settings1.MinimizeToTray)
-                Assert.False(_Settings.Settings1.OnlyNewSubscribers)
-                Assert.Equal(15, _Settings.Settings1.SyncUnsubscribeDelay)
-                Assert.Equal(0, _Settings.Settings1.SyncBouncesDelay)
-                Assert.Equal(4, common.Translations.LoadedLanguageIdx)
-                Assert.Contains("<LastIdx>4<", IO.File.ReadAllText(common.GetAppDataPath() & "\settings-lang.xml"))
-            Finally
-                common.Translations.SaveTransSettings(1)
-                common.Translations.LoadLanguage(1)
-            End Try
+            f.Close()
         End Using
+        Try
+            ' the program's end and a new start, as Sub Main runs them
+            _Settings.SaveSettings()
+            _MainModule.Start({})
+            Using f As New FrmMain
+                f.Show()
+                Windows.Forms.Application.DoEvents()
+                Assert.True(f.chkMinimizeToTray.Checked AndAlso f.chkOnlyNewSubscribers.Checked)
+                Assert.Equal({7D, 9D}, {f.txtSyncUnsubscribeRequests.Value, f.txtSyncBounces.Value})
+                Dim saved = IO.File.ReadAllText(common.GetAppDataPath() & "\settings-sender.xml")
+                For Each value In {"<MinimizeToTray>true<", "<OnlyNewSubscribers>true<", "<SyncUnsubscribeDelay>7<", "<SyncBouncesDelay>9<"}
+                    Assert.Contains(value, saved)
+                Next
+            End Using
+            Assert.Equal(4, common.Translations.LoadedLanguageIdx)
+            Assert.Contains("<LastIdx>4<", IO.File.ReadAllText(common.GetAppDataPath() & "\settings-lang.xml"))
+        Finally
+            common.Translations.SaveTransSettings(1)
+            common.Translations.LoadLanguage(1)
+        End Try
     End Sub
 
     <Fact>
