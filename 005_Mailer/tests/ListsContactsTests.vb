@@ -188,10 +188,17 @@ Public Class ListsContactsTests
                 Assert.Equal(4, _SQL.GetCountEmailsFromList(other))
             End Using
 
+            ' each search goes on after the current row to the next match, wrapping round after the last
+            Dim found As New List(Of String)
             Dim s As New Dialogs
             s.Answer(Of FrmSearch)(Sub(x)
-                                       x.txtSearch.Text = "TEST5"
-                                       x.btnOK.PerformClick()
+                                       For Each needle In {"TEST5", "testzalveno", "testzalveno", "testzalveno"}
+                                           x.txtSearch.Text = needle
+                                           x.btnOK.PerformClick()
+                                           Dim current = f.LWList.CurrentRow
+                                           Assert.True(current.IsSelected AndAlso f.LWList.SelectedRows.Single() Is current)
+                                           found.Add(CType(current.DataBoundItem, EmailListClass.EmailListItem).Email)
+                                       Next
                                        x.txtSearch.Text = "nowhere"
                                        x.btnOK.PerformClick()
                                        x.Close()
@@ -200,7 +207,7 @@ Public Class ListsContactsTests
                 f.btnSearch3.PerformClick()
                 s.Pump()
                 Assert.Single(s.Messages)
-                Assert.Equal("test5@testzalveno.com", CType(f.LWList.SelectedRows.Single().DataBoundItem, EmailListClass.EmailListItem).Email)
+                Assert.Equal({"test5@testzalveno.com", "test1@testzalveno.com", "test2@testzalveno.com", "test5@testzalveno.com"}, found)
             End Using
         End Using
     End Sub

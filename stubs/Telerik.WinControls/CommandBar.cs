@@ -154,7 +154,12 @@ namespace Telerik.WinControls.UI
             get
             {
                 if (hostedControl == null) return this;
-                return host ?? (host = new ToolStripControlHost(hostedControl) { Overflow = ToolStripItemOverflow.Never });
+                if (host != null) return host;
+                host = new ToolStripControlHost(hostedControl) { Overflow = ToolStripItemOverflow.Never };
+                // Mono's host disposes its control even when finalized (on the finalizer thread); a host
+                // that no bar disposes, such as one dropped by HostedControl, must leave the control alone.
+                GC.SuppressFinalize(host);
+                return host;
             }
         }
     }

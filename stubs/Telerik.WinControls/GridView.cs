@@ -168,8 +168,12 @@ namespace Telerik.WinControls.UI
             {
                 int i = Index;
                 if (!value || i < 0 || i >= Grid.BaseRows.Count) return;
-                var column = Grid.BaseColumns.GetFirstColumn(DataGridViewElementStates.Visible);
-                if (column != null) Grid.CurrentCell = Grid.BaseRows[i].Cells[column.Index];
+                // Mono's GetFirstColumn(Visible) finds no column, and its CurrentCell does not scroll.
+                var column = Grid.BaseColumns.Cast<DataGridViewColumn>().FirstOrDefault(c => c.Visible);
+                if (column == null) return;
+                Grid.CurrentCell = Grid.BaseRows[i].Cells[column.Index];
+                int first = Grid.FirstDisplayedScrollingRowIndex;
+                if (i < first || i >= first + Grid.DisplayedRowCount(false)) Grid.FirstDisplayedScrollingRowIndex = i;
             }
         }
 
