@@ -134,7 +134,7 @@ namespace c_common
                 {
                     // With a one-character delimiter, the buffer is empty at each match, so empty
                     // pieces between delimiters are never yielded.
-                    if (buffer.Count > 0)
+                    if (buffer.Count > 0 || (reader.EndOfStream && delim_buffer.ToString() != delimiter))
                     {
                         if (!reader.EndOfStream)
                         {

@@ -25,6 +25,7 @@ public class StreamExtensionsTests
     {
         var reader = new StreamReader(Bytes("ab||cd||ef", Encoding.UTF8));
         Assert.Equal(new[] { "ab", "cd", "ef" }, reader.ReadUntil("||").ToArray());
+        Assert.Equal(new[] { "ab", "c" }, new StreamReader(Bytes("ab,c", Encoding.UTF8)).ReadUntil(",").ToArray());
     }
 
     [Fact]
