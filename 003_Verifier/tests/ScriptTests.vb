@@ -2,7 +2,7 @@ Imports System.Threading
 Imports Xunit
 
 ''' <summary>
-''' Script mode (issue 7): the script saved by the settings window's "get script", served by
+''' Script mode: the script saved by the settings window's "get script", served by
 ''' php -S on 127.0.0.1, tested from the script tab and used by FrmMain's "full via scripts".
 ''' </summary>
 <Collection("MailServers")>

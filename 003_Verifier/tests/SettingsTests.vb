@@ -2,7 +2,7 @@ Imports System.Threading
 Imports Xunit
 
 ''' <summary>
-''' The settings window (issue 9): saving and cancelling, and its proxy list against microsocks
+''' The settings window: saving and cancelling, and its proxy list against microsocks
 ''' (a SOCKS5 proxy on 127.0.0.1) and a port where nothing listens.
 ''' </summary>
 <Collection("MailServers")>
