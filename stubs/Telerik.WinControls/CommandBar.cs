@@ -98,11 +98,13 @@ namespace Telerik.WinControls.UI
         public RadElement OverflowButton { get; } = new RadElement();
     }
 
-    public partial class RadCommandBarBaseItem : RadItem
+    public class RadCommandBarBaseItem : RadItem
     {
         public string DisplayName { get; set; }
         public bool VisibleInOverflowMenu { get; set; }
         public bool UseDefaultDisabledPaint { get; set; }
+        /// <summary>Where the item lays out its content in the bar (the ToolStrip's own Alignment is left or right).</summary>
+        public new ContentAlignment Alignment { get; set; }
     }
 
     public partial class CommandBarButton : RadCommandBarBaseItem

@@ -213,12 +213,18 @@ namespace Telerik.WinControls.UI
         public RootRadElement RootElement { get; } = new RootRadElement();
     }
 
-    public partial class RadDateTimePicker : DateTimePicker, ISupportInitialize
+    public class RadDateTimePicker : DateTimePicker, ISupportInitialize
     {
         public string ThemeName { get; set; }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public void BeginInit() { }
         public void EndInit() { }
+        /// <summary>A value before the picker's first date (a time of day alone, as the Mailer's scheduler sets it) keeps its time on that date.</summary>
+        public new DateTime Value
+        {
+            get { return base.Value; }
+            set { base.Value = value < MinDate ? MinDate.Date + value.TimeOfDay : value; }
+        }
     }
 
     public partial class RadPictureBox : PictureBox
