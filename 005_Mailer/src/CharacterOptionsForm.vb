@@ -13,7 +13,7 @@ Public Class CharacterOptionsForm
     ''' A random text made as the dialog sets it: a length between its two values, from the
     ''' character kinds that are ticked.
     ''' </summary>
-    Public ReadOnly Property Perem As String
+    Public ReadOnly Property RandomText As String
         Get
             Return common.GenerateText(Math.Min(FromValue.Value, ToValue.Value), Math.Max(FromValue.Value, ToValue.Value), chkSmall.Checked, chkBig.Checked, chkNumbers.Checked, If(chkOthers.Checked, txtOthers.Text, ""))
         End Get

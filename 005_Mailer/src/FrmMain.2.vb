@@ -16,7 +16,7 @@ Partial Public Class FrmMain
                 If MyForm.ShowDialog(Me) = DialogResult.OK Then
                     ' The result is always appended to the end of the subject, whatever the caret
                     ' position.
-                    txtSubject.Text = txtSubject.Text & MyForm.Perem
+                    txtSubject.Text = txtSubject.Text & MyForm.RandomText
                 End If
             End Using
 
@@ -35,7 +35,7 @@ Partial Public Class FrmMain
             Using MyForm = New CharacterOptionsForm
                 If MyForm.ShowDialog(Me) = DialogResult.OK Then
                     ' In the body, unlike the subject, text goes in at the editor's cursor.
-                    Me.HTMLEdit.InsertAtCursor(MyForm.Perem)
+                    Me.HTMLEdit.InsertAtCursor(MyForm.RandomText)
                 End If
             End Using
 

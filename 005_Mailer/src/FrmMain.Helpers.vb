@@ -488,8 +488,7 @@ Partial Public Class FrmMain
                 Dim local = If(src.StartsWith("file:", StringComparison.OrdinalIgnoreCase), New Uri(src).LocalPath, src)
                 If Not src.Contains("://") OrElse src.StartsWith("file:", StringComparison.OrdinalIgnoreCase) Then
                     If File.Exists(local) Then
-                        Dim mimeType = MimeTypes.GetMimeType(local)
-                        img.SetAttributeValue("src", "data:" & mimeType & ";base64," & Convert.ToBase64String(File.ReadAllBytes(local)))
+                        img.SetAttributeValue("src", "data:" & MimeTypes.GetMimeType(local) & ";base64," & Convert.ToBase64String(File.ReadAllBytes(local)))
                     End If
                 End If
             Catch

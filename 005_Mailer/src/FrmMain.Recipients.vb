@@ -144,7 +144,7 @@ Partial Public Class FrmMain
         If items.Count = 0 Then Exit Sub
         Using f As New FrmCopyMoveContacts With {.IsCopy = IsCopy}
             If f.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
-            Dim dest = CInt(Val(f.cmbDestinationList.SelectedItem.Tag))
+            Dim dest = CInt(f.cmbDestinationList.SelectedItem.Tag)
             If IsCopy Then
                 Using conn As New System.Data.SQLite.SQLiteConnection(Settings1.dbString)
                     conn.Open()

@@ -72,7 +72,8 @@ Public Class SettingsClass
     <DataMember()> _
     Public Property Unsubscribed As List(Of common.UnsubscribeRequestClass)
     ''' <summary>
-    ''' A fresh instance starts with empty lists, which the first run fills. A file written without
+    ''' A fresh instance starts with empty Messages, Scheduler, SMTPSettings, Reports and BounceProfiles
+    ''' (Categories and BounceEmailsCache start as Nothing), which the first run fills. A file written without
     ''' the member leaves the list as Nothing, so callers must check before adding or iterating.
     ''' </summary>
     <DataMember()> _

@@ -161,7 +161,7 @@ Public Class BounceTests
         Using server As New ImapServer()
             DataLayerTests.ClearSettings()
             _MainModule.Start({})
-            Dim p = SavedProfileAt(server, "secret")
+            SavedProfileAt(server, "secret")
             _Settings.Settings1.SyncBouncesDelay = 1
             Using main As New FrmMain
                 main.Show()

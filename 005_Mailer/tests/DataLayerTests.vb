@@ -68,7 +68,7 @@ Public Class DataLayerTests
         Assert.True(File.Exists(s.dbPath))
 
         Dim lists = _SQL.GetEmailLists()
-        Assert.Equal(-1, lists.Single(Function(l) l.Name.StartsWith("[")).Type)
+        Assert.Equal(CInt(EmailListDBTypes.BlackList), lists.Single(Function(l) l.Name.StartsWith("[")).Type)
         Dim sample = ListID("Test Email List")
         Assert.Equal(CStr(sample), s.LastEmailListID)
         Dim contacts = _SQL.LoadEmailList(sample, False).Items

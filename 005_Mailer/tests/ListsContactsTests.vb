@@ -55,7 +55,7 @@ Public Class ListsContactsTests
             Dim total As String = Nothing
             d.Answer(Of frmStats)(Sub(s)
                                       Dialogs.WaitUntil(Function() s.LW1.Rows.Count > 0)
-                                      total = CType(s.LW1.Rows(0).DataBoundItem, Object).Value
+                                      total = s.LW1.Rows(0).DataBoundItem.Value
                                       s.Close()
                                   End Sub)
             Using d

@@ -50,7 +50,7 @@ Public Class MessageTests
             frm.HTMLEdit.DocumentHTML = "<p>Hi %Name%</p>"
             frm.txtPlainText.Text = "Hi %Name%"
             frm.chkImportant.Checked = True
-            frm.cmbCharset.SelectedIndex = 2
+            frm.cmbCharset.SelectedIndex = EncodingEnum.windows_1252
             frm.btnSaveEmail2.PerformClick()
             Assert.False(_MainModule.currentmessageDontSaved)
             Assert.Equal("Offer", frm.cmbMessageList.SelectedItem.Text)
@@ -69,7 +69,7 @@ Public Class MessageTests
             Assert.Equal("Hi %Name%", frm.txtPlainText.Text)
             Assert.True(frm.chkImportant.Checked)
             Assert.True(frm.chkDisablePlainText.Checked)
-            Assert.Equal(2, frm.cmbCharset.SelectedIndex)
+            Assert.Equal(CInt(EncodingEnum.windows_1252), frm.cmbCharset.SelectedIndex)
 
             ' No leaves the saved message as it was.
             frm.txtSubject.Text = "Not kept"
