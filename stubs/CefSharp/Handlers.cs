@@ -1,4 +1,4 @@
-// Stand-in for CefSharp's handler base classes and the value types that the Extractor's fields name.
+// Stand-in for CefSharp's handler base classes and the other types that the Extractor's fields name.
 // With no browser engine nothing calls the handlers; classes deriving from them compile and construct.
 namespace CefSharp
 {

@@ -16,10 +16,10 @@ namespace Chilkat
             AutoReplyOutOfOffice = 6, Transient = 7, Subscribe = 8, Unsubscribe = 9, VirusEmail = 10,
             Suspected = 11, Challenge = 12, AddressChange = 13, SuccessDSN = 14, Abuse = 15;
 
-        private const RegexOptions I = RegexOptions.IgnoreCase;
-        private static readonly Regex AddressRx = new Regex(@"[A-Z0-9._%+'=-]+@[A-Z0-9.-]+\.[A-Z]{2,}", I);
-        private static readonly Regex DaemonRx = new Regex(@"^(mailer-daemon|mail-daemon|postmaster|mail\.?delivery|bounces?)@", I);
-        private static readonly Regex BounceSubjectRx = new Regex(@"undeliver|delivery (status|failure|has failed|notification)|returned mail|failure notice|mail delivery (failed|failure|system)|could not be delivered|non-?delivery|delivery problem", I);
+        private const RegexOptions IgnoreCase = RegexOptions.IgnoreCase;
+        private static readonly Regex AddressRx = new Regex(@"[A-Z0-9._%+'=-]+@[A-Z0-9.-]+\.[A-Z]{2,}", IgnoreCase);
+        private static readonly Regex DaemonRx = new Regex(@"^(mailer-daemon|mail-daemon|postmaster|mail\.?delivery|bounces?)@", IgnoreCase);
+        private static readonly Regex BounceSubjectRx = new Regex(@"undeliver|delivery (status|failure|has failed|notification)|returned mail|failure notice|mail delivery (failed|failure|system)|could not be delivered|non-?delivery|delivery problem", IgnoreCase);
         private static readonly Regex StatusRx = new Regex(@"\b([245])\.(\d{1,3})\.(\d{1,3})\b");
         private static readonly Regex ReplyCodeRx = new Regex(@"(?:^|\s)([45])\d\d[ -]", RegexOptions.Multiline);
 
@@ -52,19 +52,19 @@ namespace Chilkat
             var autoSubmitted = message.Headers["Auto-Submitted"] ?? "";
             if ((autoSubmitted != "" && !autoSubmitted.Trim().Equals("no", StringComparison.OrdinalIgnoreCase))
                 || message.Headers.Contains("X-Autoreply") || message.Headers.Contains("X-Autorespond")
-                || Regex.IsMatch(subject, @"out of (the )?office|auto(matic)?[- ]?(reply|response)|vacation|away from", I))
+                || Regex.IsMatch(subject, @"out of (the )?office|auto(matic)?[- ]?(reply|response)|vacation|away from", IgnoreCase))
                 return Found(AutoReplyOutOfOffice, sender, subject);
 
-            if (Regex.IsMatch(subject, @"challenge|sender verification|please (confirm|verify) (your|that you)|verify (that you|your message)", I))
+            if (Regex.IsMatch(subject, @"challenge|sender verification|please (confirm|verify) (your|that you)|verify (that you|your message)", IgnoreCase))
                 return Found(Challenge, sender, subject);
 
-            if (Regex.IsMatch(subject + "\n" + body, @"(my|our) (new )?(e-?mail )?address (has )?changed|new (e-?mail )?address is|no longer (using|uses) this (e-?mail )?address", I))
+            if (Regex.IsMatch(subject + "\n" + body, @"(my|our) (new )?(e-?mail )?address (has )?changed|new (e-?mail )?address is|no longer (using|uses) this (e-?mail )?address", IgnoreCase))
                 return Found(AddressChange, sender, FirstLines(body));
 
-            if (Regex.IsMatch(subject, @"\bunsubscribe\b|^\s*remove( me)?\s*$", I))
+            if (Regex.IsMatch(subject, @"\bunsubscribe\b|^\s*remove( me)?\s*$", IgnoreCase))
                 return Found(Unsubscribe, sender, subject);
 
-            if (Regex.IsMatch(subject, @"^\s*subscribe\b", I))
+            if (Regex.IsMatch(subject, @"^\s*subscribe\b", IgnoreCase))
                 return Found(Subscribe, sender, subject);
 
             return false;
@@ -108,14 +108,14 @@ namespace Chilkat
                 report.Content.DecodeTo(stream);
                 text = System.Text.Encoding.UTF8.GetString(stream.ToArray());
             }
-            var rcpt = Regex.Match(text, @"^Original-Rcpt-To:\s*(.+)$", RegexOptions.Multiline | I);
+            var rcpt = Regex.Match(text, @"^Original-Rcpt-To:\s*(.+)$", RegexOptions.Multiline | IgnoreCase);
             var address = rcpt.Success ? AddressRx.Match(rcpt.Groups[1].Value).Value : "";
             if (address == "")
             {
                 var returned = message.BodyParts.OfType<MessagePart>().Select(p => p.Message).FirstOrDefault();
                 if (returned != null) address = returned.To.Mailboxes.Select(m => m.Address).FirstOrDefault() ?? "";
             }
-            var type = Regex.Match(text, @"^Feedback-Type:\s*(.+)$", RegexOptions.Multiline | I);
+            var type = Regex.Match(text, @"^Feedback-Type:\s*(.+)$", RegexOptions.Multiline | IgnoreCase);
             return Found(Abuse, address, type.Success ? "Feedback-Type: " + type.Groups[1].Value.Trim() : "abuse report");
         }
 
@@ -127,11 +127,11 @@ namespace Chilkat
             var text = subject + "\n" + body;
             var data = FirstLines(body);
             int type;
-            if (Regex.IsMatch(text, @"virus|infected|malware", I)) type = VirusEmail;
-            else if (Regex.IsMatch(text, @"delayed|will (continue to )?retry|still trying|not (yet )?been delivered yet", I)) type = Transient;
-            else if (Regex.IsMatch(text, @"mailbox (is )?full|over ?quota|quota exceeded|insufficient (storage|space)", I)) type = Soft;
-            else if (Regex.IsMatch(text, @"blocked|black ?list|block ?list|spam|rejected for policy|policy reasons", I)) type = MailBlock;
-            else if (Regex.IsMatch(text, @"user unknown|unknown user|no such (user|mailbox|recipient)|does not exist|doesn't exist|invalid (recipient|mailbox|address)|recipient (address )?rejected|mailbox unavailable|address rejected|not found|account (has been )?disabled", I)) type = Hard;
+            if (Regex.IsMatch(text, @"virus|infected|malware", IgnoreCase)) type = VirusEmail;
+            else if (Regex.IsMatch(text, @"delayed|will (continue to )?retry|still trying|not (yet )?been delivered yet", IgnoreCase)) type = Transient;
+            else if (Regex.IsMatch(text, @"mailbox (is )?full|over ?quota|quota exceeded|insufficient (storage|space)", IgnoreCase)) type = Soft;
+            else if (Regex.IsMatch(text, @"blocked|black ?list|block ?list|spam|rejected for policy|policy reasons", IgnoreCase)) type = MailBlock;
+            else if (Regex.IsMatch(text, @"user unknown|unknown user|no such (user|mailbox|recipient)|does not exist|doesn't exist|invalid (recipient|mailbox|address)|recipient (address )?rejected|mailbox unavailable|address rejected|not found|account (has been )?disabled", IgnoreCase)) type = Hard;
             else
             {
                 var status = StatusRx.Match(text);
@@ -151,7 +151,7 @@ namespace Chilkat
             if (!m.Success) return null;
             if (m.Groups[1].Value == "2") return SuccessDSN;
             if (m.Groups[1].Value == "4" || (m.Groups[2].Value == "2" && m.Groups[3].Value == "2")) return Soft;
-            if (m.Groups[2].Value == "7") return Regex.IsMatch(data ?? "", "virus|infected", I) ? VirusEmail : MailBlock;
+            if (m.Groups[2].Value == "7") return Regex.IsMatch(data ?? "", "virus|infected", IgnoreCase) ? VirusEmail : MailBlock;
             return Hard;
         }
 
@@ -165,8 +165,7 @@ namespace Chilkat
 
         private static string FirstLines(string body)
         {
-            var lines = (body ?? "").Split('\n').Select(l => l.Trim()).Where(l => l != "").Take(5);
-            return string.Join(" ", lines);
+            return string.Join(" ", (body ?? "").Split('\n').Select(l => l.Trim()).Where(l => l != "").Take(5));
         }
 
         private static string StripTags(string html)

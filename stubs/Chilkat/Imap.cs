@@ -111,14 +111,12 @@ namespace Chilkat
                 var f = SelectedFolder();
                 var name = (flagName ?? "").TrimStart('\\');
                 MessageFlags flag;
-                var keywords = new HashSet<string>();
                 if (!Enum.TryParse(name, true, out flag) || flag == MessageFlags.None || flag == MessageFlags.UserDefined)
                 {
                     flag = MessageFlags.None;
-                    keywords.Add(name);
                 }
                 var request = new StoreFlagsRequest(value != 0 ? StoreAction.Add : StoreAction.Remove, flag) { Silent = true };
-                request.Keywords.UnionWith(keywords);
+                if (flag == MessageFlags.None) request.Keywords.Add(name);
                 f.Store(email.Uid, request);
                 return true;
             });

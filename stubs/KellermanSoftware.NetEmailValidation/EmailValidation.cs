@@ -3,7 +3,7 @@
 // It does real checks: address syntax; MX lookup through DnsClient; an SMTP conversation
 // (HELO, MAIL FROM, RCPT TO, and a probe of a made-up mailbox for catch-all) with the MX host,
 // directly or through a proxy (SOCKS4/4A, SOCKS5, HTTP CONNECT).
-// The DNS server comes from the environment variable VERIFIER_DNS_SERVER ("host[:port]"),
+// The DNS server comes from the environment variable VERIFIER_DNS_SERVER ("ip[:port]", an IPv4 address),
 // else the system's resolvers; the SMTP port and timeout from the caller's settings.
 using System;
 using System.Collections.Generic;
@@ -157,7 +157,7 @@ namespace KellermanSoftware.NetEmailValidation
             }
             else
             {
-                int port = 53;
+                int port = NameServer.DefaultPort;
                 int colon = server.LastIndexOf(':');
                 if (colon > 0)
                 {
@@ -176,8 +176,7 @@ namespace KellermanSoftware.NetEmailValidation
 
         static List<string> LookupMX(LookupClient lookup, string domain)
         {
-            var answer = lookup.Query(domain, QueryType.MX);
-            return answer.Answers.MxRecords()
+            return lookup.Query(domain, QueryType.MX).Answers.MxRecords()
                 .OrderBy(m => m.Preference)
                 .Select(m => m.Exchange.Value.TrimEnd('.'))
                 .Where(h => h != "")
@@ -187,8 +186,7 @@ namespace KellermanSoftware.NetEmailValidation
         static IPAddress Resolve(LookupClient lookup, string host)
         {
             if (IPAddress.TryParse(host, out var ip)) return ip;
-            var answer = lookup.Query(host, QueryType.A);
-            return answer.Answers.ARecords().Select(a => a.Address).FirstOrDefault();
+            return lookup.Query(host, QueryType.A).Answers.ARecords().Select(a => a.Address).FirstOrDefault();
         }
 
         void CheckMailboxAt(LookupClient lookup, List<string> mxHosts, string email, Result r, StringBuilder log)

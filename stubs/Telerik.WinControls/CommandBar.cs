@@ -41,7 +41,7 @@ namespace Telerik.WinControls.UI
         public void BeginInit() { }
         public void EndInit() { }
 
-        // The bar is as high as its items, whatever height the designer gives it (often 0).
+        // The bar is at least as high as its items, whatever lower height the designer gives it (often 0).
         protected override void SetBoundsCore(int x, int y, int width, int height, BoundsSpecified specified)
         {
             base.SetBoundsCore(x, y, width, Math.Max(height, GetPreferredSize(Size.Empty).Height), specified);

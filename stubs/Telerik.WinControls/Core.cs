@@ -12,9 +12,9 @@ namespace Telerik.WinControls
     public enum RadAutoSizeMode { Auto, FitToAvailableSize, WrapAroundChildren }
     public enum RadFormBehavior { Default, ChromeApplication }
 
-    /// <summary>A visual part of a control: holds the settings the designers make, and its child parts.</summary>
     public partial class RadElementCollection : System.Collections.ObjectModel.Collection<RadElement> { }
 
+    /// <summary>A visual part of a control: holds the settings the designers make, and its child parts.</summary>
     public partial class RadElement
     {
         private readonly RadElementCollection children = new RadElementCollection();

@@ -35,7 +35,7 @@ namespace Telerik.WinControls.UI
         public virtual bool Checked { get; set; }
         public object DataBoundItem { get; internal set; }
         public object Tag { get; set; }
-        public System.Drawing.Image Image { get; set; }
+        public Image Image { get; set; }
         internal RadDropDownList Owner { get; set; }
 
         /// <summary>The position of the item in its list, or -1.</summary>
@@ -191,7 +191,7 @@ namespace Telerik.WinControls.UI
         }
     }
 
-    /// <summary>The inner part of a RadDropDownList; it raises PopupOpening and reaches the list's settings.</summary>
+    /// <summary>The inner part of a RadDropDownList: the sender of its PopupOpening, and a way to the list's settings.</summary>
     public partial class RadDropDownListElement : RadElement
     {
         private readonly RadDropDownList owner;

@@ -75,8 +75,8 @@ namespace Telerik.WinControls.UI
 
         public ContentAlignment TextAlignment
         {
-            get { return (ContentAlignment)(int)Host.DefaultCellStyle.Alignment; }
-            set { Host.DefaultCellStyle.Alignment = (DataGridViewContentAlignment)(int)value; }
+            get { return (ContentAlignment)Host.DefaultCellStyle.Alignment; }
+            set { Host.DefaultCellStyle.Alignment = (DataGridViewContentAlignment)value; }
         }
     }
 
@@ -329,7 +329,7 @@ namespace Telerik.WinControls.UI
         public new GridViewColumnCollection Columns { get; private set; }
         public new GridViewRowCollection Rows { get; private set; }
 
-        // Settings that only shape the look or switch off features this grid does not have.
+        // Settings that only shape the look or switch off features this grid does not have; EnableAlternatingRowColor alone is acted on (OnCellFormatting).
         public bool ShowNoDataText { get; set; }
         public bool ShowGroupPanel { get; set; }
         public bool ShowFilteringRow { get; set; }

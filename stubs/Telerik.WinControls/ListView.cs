@@ -98,7 +98,7 @@ namespace Telerik.WinControls.UI
             {
                 dataSource = value;
                 Items.Clear();
-                var list = value as System.Collections.IEnumerable;
+                var list = value as IEnumerable;
                 if (list == null || value is string) return;
                 foreach (var entry in list)
                 {
