@@ -250,7 +250,7 @@ Partial Public Class FrmMain
     ''' Reads the CSV rows after the header and adds the value of the chosen column of each, found by
     ''' its name in the header, else by its index. Rows that have no such column are skipped.
     ''' </summary>
-    Private Sub GetCSVData(ByVal reader As FileIO.TextFieldParser, ByVal name As String, ByVal id As Integer, ByVal ClearData As Boolean, ByVal SkipFirstRow As Boolean, ByVal total As Integer)
+    Private Sub GetCSVData(ByVal reader As FileIO.TextFieldParser, ByVal ColumnName As String, ByVal ColumnIndex As Integer, ByVal ClearData As Boolean, ByVal SkipFirstRow As Boolean, ByVal total As Integer)
 
         If ClearData Then ClearVerifierData()
 
@@ -264,12 +264,12 @@ Partial Public Class FrmMain
             LineNum += 1
 
             If LineNum = 1 AndAlso SkipFirstRow Then
-                If fields IsNot Nothing AndAlso Array.IndexOf(fields, name) >= 0 Then id = Array.IndexOf(fields, name)
+                If fields IsNot Nothing AndAlso Array.IndexOf(fields, ColumnName) >= 0 Then ColumnIndex = Array.IndexOf(fields, ColumnName)
                 Continue Do
             End If
 
-            If fields IsNot Nothing AndAlso id < fields.Length AndAlso Trim(fields(id)) <> "" Then
-                AddImportedEmail(Trim(fields(id)))
+            If fields IsNot Nothing AndAlso ColumnIndex < fields.Length AndAlso Trim(fields(ColumnIndex)) <> "" Then
+                AddImportedEmail(Trim(fields(ColumnIndex)))
             End If
 
             If LineNum Mod 1000 = 0 AndAlso total > 0 Then
@@ -282,14 +282,14 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' The Excel path of the import: the chosen column of the first worksheet, read like the CSV
-    ''' one. obj holds the file name, the column's name and index, the clear flag and the
+    ''' The Excel path of the import: the chosen column (by its index) of the first worksheet.
+    ''' obj holds the file name, the column's name and index, the clear flag and the
     ''' skip-first-row flag.
     ''' </summary>
     Private Sub StartImportExcel(obj As Object)
 
         Dim FileName As String = obj(0)
-        Dim id As Integer = CInt(Val(obj(2)))
+        Dim ColumnIndex As Integer = CInt(Val(obj(2)))
         Dim ClearData As Boolean = obj(3)
         Dim SkipFirstRow As Boolean = obj(4)
 
@@ -300,7 +300,7 @@ Partial Public Class FrmMain
             Using Wb As New ClosedXML.Excel.XLWorkbook(FileName)
                 Dim Rows = Wb.Worksheet(1).RowsUsed().ToList()
                 For r = If(SkipFirstRow, 1, 0) To Rows.Count - 1
-                    Dim sEmail As String = Trim(Rows(r).Cell(id + 1).GetString())
+                    Dim sEmail As String = Trim(Rows(r).Cell(ColumnIndex + 1).GetString())
                     If sEmail <> "" Then AddImportedEmail(sEmail)
                 Next
             End Using
@@ -342,14 +342,14 @@ Partial Public Class FrmMain
 
             If f.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
 
-            Dim arrLinks = New List(Of String)()
-            GetEmailsFromPlainText(arrLinks, f.txt1.Text, StopButtonPressed)
+            Dim Emails = New List(Of String)()
+            GetEmailsFromPlainText(Emails, f.txt1.Text, StopButtonPressed)
 
-            If arrLinks.Count = 0 Then Exit Sub
+            If Emails.Count = 0 Then Exit Sub
 
             ResetFilter()
-            For Each strLink In arrLinks
-                AddImportedEmail(strLink)
+            For Each Email In Emails
+                AddImportedEmail(Email)
             Next
 
             RefreshVerifierData()

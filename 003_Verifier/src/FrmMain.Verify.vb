@@ -5,7 +5,8 @@ Imports KellermanSoftware.NetEmailValidation
 Partial Public Class FrmMain
 
     ''' <summary>
-    ''' Set by Stop; the import scan and the verifier end when it is True.
+    ''' Set by Stop: an address scan (import, paste) ends when it is True, and EndVerify then reports
+    ''' "Stopped". The verifier itself is ended through _tokenSource.
     ''' </summary>
     Friend StopButtonPressed As Boolean
 

@@ -40,7 +40,7 @@ Partial Public Class FrmSettings
     Private SaveSettings1 As Boolean = False
     Private StopCheck As Boolean = False
 
-    ' Whether to show or hide the scripts tab
+    ' Whether the window opens on the scripts tab
     Public Property ShowScriptsTab As Boolean = False
 
     ''' <summary>

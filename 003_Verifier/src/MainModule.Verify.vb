@@ -115,8 +115,7 @@ Partial Module MainModule
                         If Login <> "" Then Req &= "Proxy-Authorization: Basic " & Convert.ToBase64String(Encoding.ASCII.GetBytes(Login & ":" & Password)) & vbCrLf
                         Dim Bytes = Encoding.ASCII.GetBytes(Req & vbCrLf)
                         S.Write(Bytes, 0, Bytes.Length)
-                        Dim Status As String = ReadLine(S)
-                        If Not Status.Contains(" 200") Then Return False
+                        If Not ReadLine(S).Contains(" 200") Then Return False
                         Do While ReadLine(S) <> ""
                         Loop
                 End Select

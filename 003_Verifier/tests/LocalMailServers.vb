@@ -7,8 +7,8 @@ Imports Xunit
 ''' DNS and SMTP on this machine for the verification tests: Debian's dnsmasq answers for the
 ''' test domains (good.test and catchall.test have an MX pointing at 127.0.0.1, any other .test
 ''' name does not exist), and a small SMTP listener on 127.0.0.1 accepts the recipients whose
-''' mailbox starts with "ok" (every recipient at catchall.test) and rejects the others with 550.
-''' A mailbox starting with "slow" is answered after SlowMs. Nothing outside this machine is asked.
+''' mailbox starts with "ok" or "slow" (every recipient at catchall.test) and rejects the others
+''' with 550. A "slow" mailbox is answered after SlowMs. Nothing outside this machine is asked.
 ''' </summary>
 Public Class LocalMailServers
     Implements IDisposable

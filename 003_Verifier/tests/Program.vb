@@ -42,11 +42,11 @@ Friend Module Program
                                                ' Run outside the tick, so that a box the step opens
                                                ' is answered by the next tick.
                                                Dim Form = f
-                                               Dim Stp = Steps(i)
+                                               Dim NextStep = Steps(i)
                                                i += 1
                                                Form.BeginInvoke(New Action(Sub()
                                                                                Try
-                                                                                   Stp(Form)
+                                                                                   NextStep(Form)
                                                                                Catch ex As Exception
                                                                                    Failed = ex
                                                                                    Form.Close()

@@ -4,7 +4,7 @@
 // X being Base64 of a JSON request, and reads a Base64 JSON reply.
 //   Check request  {"ID","Lang"}                          -> {"Error","Version","Status","FCrDNS"}
 //   Verify request {"ID","Email","MailFrom","EmptyMail"}  -> {"Error","Attempts":{"Attempt0":{"Line0":{"query","response","code"},...},...}}
-// The MX hosts are asked in order of preference; each is one attempt.
+// The MX hosts are tried in order of preference until one accepts the connection; each host tried is one attempt.
 // Optional environment: VERIFIER_DNS_SERVER (host[:port], a DNS server to ask instead of the
 // system's), VERIFIER_SMTP_PORT (default 25), VERIFIER_TIMEOUT (seconds, default 30).
 
@@ -22,7 +22,7 @@ function reply($data)
     exit;
 }
 
-// A DNS query sent to $dns_server (host[:port]); returns the answers of type $type:
+// A DNS query sent to $server (host[:port]); returns the answers of type $type:
 // MX as array(preference, host), A as the address.
 function dns_query($server, $name, $type, $timeout)
 {
