@@ -19,7 +19,7 @@ Public Class ExtractorSettingsClass
 
     Public Class MailBoxClass
 
-        ''' <summary>POP3 is read with Chilkat's MailMan, IMAP with Imap.</summary>
+        ''' <summary>The mailbox's protocol, POP3 or IMAP.</summary>
         Public Enum MailBoxProtocolClass
             POP3 = 0
             IMAP = 1

@@ -21,14 +21,14 @@ Public Class ExtractorTests
 
     <Fact>
     Public Sub StartMakesLogAndSettingsThenMain()
-        Dim main = New StartProbe().Start()
+        Dim mainForm = New StartProbe().Start()
         Try
-            Assert.IsType(Of Main)(main)
+            Assert.IsType(Of Main)(mainForm)
             Assert.NotNull(ExtractorModule.Settings)
             Assert.NotNull(AppState._mainLog)
-            main.Show()
+            mainForm.Show()
         Finally
-            main.Close()
+            mainForm.Close()
         End Try
     End Sub
 

@@ -4,7 +4,7 @@ using Xunit;
 
 public class SpinnerTests
 {
-    private class Last : IRandomizer
+    private class AlwaysLast : IRandomizer
     {
         public int Generate(int max) { return max - 1; }
     }
@@ -12,7 +12,7 @@ public class SpinnerTests
     [Fact]
     public void SpinPicksOptionFromEachGroupAndCountsPermutations()
     {
-        Spinner.Randomizer = new Last();
+        Spinner.Randomizer = new AlwaysLast();
         Spinner.GetPermutationsNum(null);
         Assert.Equal("Hi there, c!", Spinner.Spin("{Hello|Hi} {world|there}, {a|{b|c}}!"));
         Assert.Equal(16, Spinner.permutations);

@@ -31,9 +31,9 @@ public class SubexeTests : IDisposable
         };
         using (var p = Process.Start(psi))
         {
-            var text = p.StandardOutput.ReadToEndAsync();
+            var stdout = p.StandardOutput.ReadToEndAsync();
             Assert.True(p.WaitForExit(60000), "subexe did not finish");
-            return text.Result;
+            return stdout.Result;
         }
     }
 

@@ -5,7 +5,7 @@ Imports System.IO
 ''' </summary>
 Public Class MainLog
     Private ReadOnly FileName As String
-    Private ReadOnly Lock1 As New Object
+    Private ReadOnly WriteLock As New Object
 
     Public Sub New(Optional LogName As String = "log.txt")
         FileName = GetAppDataPath() & "\" & LogName
@@ -13,7 +13,7 @@ Public Class MainLog
 
     Public Sub Write(Text As String)
         Try
-            SyncLock Lock1
+            SyncLock WriteLock
                 Directory.CreateDirectory(GetAppDataPath())
                 File.AppendAllText(FileName, Now.ToString("yyyy-MM-dd HH:mm:ss") & " " & Text & vbCrLf)
             End SyncLock

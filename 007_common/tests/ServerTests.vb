@@ -35,34 +35,34 @@ End Class
 Public Class ServerTests
     Implements IClassFixture(Of VendorServerFixture)
 
-    Private ReadOnly F As VendorServerFixture
+    Private ReadOnly Vendor As VendorServerFixture
     Private ReadOnly Log As New MainLog("server-tests.txt")
 
-    Public Sub New(f As VendorServerFixture)
-        Me.F = f
+    Public Sub New(vendor As VendorServerFixture)
+        Me.Vendor = vendor
     End Sub
 
     <Fact>
     Public Sub SendStatsReachesServer()
         SendStats("bob", "pw", Log, StatsTypeEnum.EmailsVerifiedAndExported, 5)
         Dim deadline = Now.AddSeconds(20)
-        While Not F.Recorded().Contains("/v7/api/Account/SendStats UserName=bob StatsType=4 Value1=5") AndAlso Now < deadline
+        While Not Vendor.Recorded().Contains("/v7/api/Account/SendStats UserName=bob StatsType=4 Value1=5") AndAlso Now < deadline
             Thread.Sleep(100)
         End While
-        Assert.Contains("/v7/api/Account/SendStats UserName=bob StatsType=4 Value1=5", F.Recorded())
+        Assert.Contains("/v7/api/Account/SendStats UserName=bob StatsType=4 Value1=5", Vendor.Recorded())
     End Sub
 
     <Fact>
     Public Sub MailerSettingsAreRead()
         Dim h As New Dictionary(Of String, String) From {{"UserName", "ann"}, {"Password", "pw"}}
         Dim s As MailerSettingsClass = UniversalServerRequest(Log, "Account/GetMailerSettings", h, "MailerSettingsClass")
-        Assert.Equal(F.Server.BaseUrl & "unsubscribe/" & s.APIKey, s.UnsubscribeURL)
+        Assert.Equal(Vendor.Server.BaseUrl & "unsubscribe/" & s.APIKey, s.UnsubscribeURL)
     End Sub
 
     <Fact>
     Public Sub LicenceRequestIsRefused()
         Dim h As New Dictionary(Of String, String) From {{"UserName", "bob"}, {"Password", "pw"}}
         Assert.Null(UniversalServerRequest(Log, "Account/GetLicenses", h, "List (Of LicenseClass)"))
-        Assert.Contains("/v7/api/Account/GetLicenses UserName=bob", F.Recorded())
+        Assert.Contains("/v7/api/Account/GetLicenses UserName=bob", Vendor.Recorded())
     End Sub
 End Class
