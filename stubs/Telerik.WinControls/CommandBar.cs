@@ -41,7 +41,7 @@ namespace Telerik.WinControls.UI
         public void BeginInit() { }
         public void EndInit() { }
 
-        // The bar is as high as its items, whatever height the designer gives it (often 0).
+        // The bar is at least as high as its items, whatever lower height the designer gives it (often 0).
         protected override void SetBoundsCore(int x, int y, int width, int height, BoundsSpecified specified)
         {
             base.SetBoundsCore(x, y, width, Math.Max(height, GetPreferredSize(Size.Empty).Height), specified);
@@ -98,11 +98,13 @@ namespace Telerik.WinControls.UI
         public RadElement OverflowButton { get; } = new RadElement();
     }
 
-    public partial class RadCommandBarBaseItem : RadItem
+    public class RadCommandBarBaseItem : RadItem
     {
         public string DisplayName { get; set; }
         public bool VisibleInOverflowMenu { get; set; }
         public bool UseDefaultDisabledPaint { get; set; }
+        /// <summary>Where the item lays out its content in the bar (the ToolStrip's own Alignment is left or right).</summary>
+        public new ContentAlignment Alignment { get; set; }
     }
 
     public partial class CommandBarButton : RadCommandBarBaseItem
