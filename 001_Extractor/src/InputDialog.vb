@@ -20,9 +20,9 @@ Public Class InputDialog
     ''' </summary>
     ''' <param name="strIn">address string</param>
     Function IsValidEmail(ByVal strIn As String) As Boolean
-        ' IgnoreCase lets the uppercase classes match lowercase letters. There is no end anchor,
-        ' so text after a matching address still passes.
-        Return (System.Text.RegularExpressions.Regex.IsMatch(strIn, "^\b[A-Z0-9._%+-]+@[A-Z0-9.-]+\.[A-Z]{2,4}\b", System.Text.RegularExpressions.RegexOptions.IgnoreCase))
+        ' IgnoreCase lets the uppercase classes match lowercase letters. The end anchor
+        ' rejects any text after the address.
+        Return (System.Text.RegularExpressions.Regex.IsMatch(strIn, "^\b[A-Z0-9._%+-]+@[A-Z0-9.-]+\.[A-Z]{2,}\z", System.Text.RegularExpressions.RegexOptions.IgnoreCase))
     End Function
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
