@@ -18,6 +18,10 @@ Public Class FrmSaveFile
     ''' </summary>
     Private LoadingForm As Boolean = True
     Private _FileMode As Integer
+    ''' <summary>
+    ''' Raised on the UI thread for each count started; only the latest count updates the label.
+    ''' </summary>
+    Private RefreshGeneration As Integer = 0
 
     ''' <summary>
     ''' Runs every 300 ms from the designer's enabled timer. It enables or disables controls for the
@@ -98,10 +102,16 @@ Public Class FrmSaveFile
             ' The statuses are read from the checkboxes on the UI thread before Task.Run starts.
             ' Only the list is passed to the worker, and BeginInvoke moves the label update back
             ' to the UI thread.
+            RefreshGeneration += 1
+            Dim Generation As Integer = RefreshGeneration
             System.Threading.Tasks.Task.Run(
                 Sub()
                     Dim Count As Integer = GetEmailsToSaveCount(ShowStatuses)
-                    Me.BeginInvoke(Sub() lblEmailsCount.Text = Translations.GetText("EmailsToExport") & " " & Count)
+                    Me.BeginInvoke(Sub()
+                                       If Generation = RefreshGeneration Then
+                                           lblEmailsCount.Text = Translations.GetText("EmailsToExport") & " " & Count
+                                       End If
+                                   End Sub)
                 End Sub
                     )
         End If
