@@ -176,7 +176,7 @@ Public Class StatusExportForm
 
     ''' <summary>
     ''' These are the same five checkbox values, written a second time under the SalesDialer
-    ''' section.
+    ''' section, followed by each status list item's checked state keyed by its Id.
     ''' </summary>
     Sub SaveStatusConfig()
         SaveSetting("SalesDialer", "Configuration", "Valid", Me.chkValid.Checked)
@@ -184,6 +184,9 @@ Public Class StatusExportForm
         SaveSetting("SalesDialer", "Configuration", "Temporary", Me.chkTemp.Checked)
         SaveSetting("SalesDialer", "Configuration", "NotSure", Me.chkNotSure.Checked)
         SaveSetting("SalesDialer", "Configuration", "Invalid", Me.chkInvalid.Checked)
+        For Each item As RadListDataItem In listChecked.Items
+            SaveSetting("SalesDialer", "Configuration", item.Value.ToString, item.Checked)
+        Next
     End Sub
 
 
