@@ -162,7 +162,7 @@ Module _Other
                         End Try
                     Next
                     If CurrRow.EndsWith(Delim) Then
-                        CurrRow = CurrRow.TrimEnd(CChar(Delim))
+                        CurrRow = CurrRow.Substring(0, CurrRow.Length - Delim.Length)
                     End If
                     If CurrRow <> "" Then
                         wr.WriteLine(CurrRow)
