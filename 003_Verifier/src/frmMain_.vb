@@ -63,10 +63,10 @@ Partial Public Class FrmMain
 
         For Each k In list
 
-            ValidatorData.Items.RemoveAll(Function(m As ValidatorDataClass.ValidatorDataClassItem) m.Email.Contains("@" & k))
+            ValidatorData.Items.RemoveAll(Function(m As ValidatorDataClass.ValidatorDataClassItem) m.Email.ToLower.EndsWith("@" & k))
 
             If ValidatorData_Previous IsNot Nothing Then
-                ValidatorData_Previous.Items.RemoveAll(Function(m As ValidatorDataClass.ValidatorDataClassItem) m.Email.Contains("@" & k))
+                ValidatorData_Previous.Items.RemoveAll(Function(m As ValidatorDataClass.ValidatorDataClassItem) m.Email.ToLower.EndsWith("@" & k))
             End If
 
         Next
@@ -91,10 +91,10 @@ Partial Public Class FrmMain
 
         For Each k In list
 
-            ValidatorData.Items.RemoveAll(Function(m As ValidatorDataClass.ValidatorDataClassItem) m.Email.Contains(k & "@"))
+            ValidatorData.Items.RemoveAll(Function(m As ValidatorDataClass.ValidatorDataClassItem) m.Email.ToLower.StartsWith(k & "@"))
 
             If ValidatorData_Previous IsNot Nothing Then
-                ValidatorData_Previous.Items.RemoveAll(Function(m As ValidatorDataClass.ValidatorDataClassItem) m.Email.Contains(k & "@"))
+                ValidatorData_Previous.Items.RemoveAll(Function(m As ValidatorDataClass.ValidatorDataClassItem) m.Email.ToLower.StartsWith(k & "@"))
             End If
 
         Next
@@ -158,6 +158,12 @@ Partial Public Class FrmMain
             Log.Write(ex)
             Task.Run(Sub()
                      End Sub)
+            Me.BeginInvoke(Sub()
+                               frmWaitInstance.Close()
+                               frmWaitInstance.Dispose()
+                               MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                           End Sub)
+            Exit Sub
         End Try
 
         ' The wait form belongs to the UI thread, so it is closed through BeginInvoke.
@@ -322,6 +328,7 @@ Partial Public Class FrmMain
 
         Catch ex As Exception
             Me.BeginInvoke(Sub()
+                               MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                            End Sub)
         End Try
 
@@ -394,6 +401,7 @@ Partial Public Class FrmMain
 
         Catch ex As Exception
             Me.BeginInvoke(Sub()
+                               MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                            End Sub)
         End Try
 
@@ -506,8 +514,10 @@ Partial Public Class FrmMain
                             Next
 
                             Try
-                                If IO.File.Exists(SaveFileDialog2.txtFile.Text) Then
-                                    IO.File.Delete(SaveFileDialog2.txtFile.Text)
+                                Dim DeletePath As String = SaveFileDialog2.txtFile.Text
+                                If Path.GetExtension(DeletePath) = "" Then DeletePath = DeletePath & If(SaveFileDialog2.FileMode = 1, ".csv", ".xlsx")
+                                If IO.File.Exists(DeletePath) Then
+                                    IO.File.Delete(DeletePath)
                                 End If
                             Catch ex As Exception
                             End Try
