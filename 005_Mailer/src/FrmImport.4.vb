@@ -132,11 +132,14 @@ NextItem:
                     Log.Write(ex)
                 End Try
             Next
-            ' The connection is closed only when the file loaded with items and field names.
+            ' The connection is closed here, or in the Else branch when nothing was loaded.
             Conn.Close()
             Conn = Nothing
 
             UpdateStats(CounterLine, NumLines, CounterAdded, CounterRemoved, CounterSubscribed, CounterSkipped)
+        Else
+            Conn.Close()
+            Conn = Nothing
         End If
     End Sub
 
