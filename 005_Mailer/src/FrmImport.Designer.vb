@@ -394,7 +394,7 @@ Partial Class FrmImport
         TableLayoutPanel3.ColumnStyles.Add(New ColumnStyle())
         TableLayoutPanel3.Controls.Add(radioFrom_LEP_LVP, 0, 5)
         TableLayoutPanel3.Controls.Add(radioFromXLS, 0, 2)
-        TableLayoutPanel3.Controls.Add(radioFromTXT, 0, 3)
+        TableLayoutPanel3.Controls.Add(radioFromTXT, 0, 4)
         TableLayoutPanel3.Controls.Add(radioFromClipboard, 0, 3)
         TableLayoutPanel3.Controls.Add(radioFromFile, 0, 0)
         TableLayoutPanel3.Controls.Add(radioFromURL, 0, 1)
