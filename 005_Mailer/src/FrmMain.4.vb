@@ -472,7 +472,7 @@ Partial Public Class FrmMain
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
         ' Clearing first makes the grid rebind even though the same list instance is assigned
