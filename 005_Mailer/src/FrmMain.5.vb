@@ -70,6 +70,8 @@ Partial Public Class FrmMain
                         BeginInvoke(Sub()
                                         MsgBox("No new recipients", MsgBoxStyle.Information)
                                     End Sub)
+                        ProcessSending = False
+                        Exit Sub
                     End If
                 End If
             End If
@@ -118,6 +120,7 @@ Partial Public Class FrmMain
             Dim cts As New System.Threading.CancellationTokenSource
 
             Dim tasks As New List(Of Task)
+            Dim rndclass As New Random
 
             For Each Item As EmailListClass.EmailListItem In Lst.Items
 
@@ -127,7 +130,6 @@ Partial Public Class FrmMain
                     Dim randomSettingNum As Integer
                     ' With several profiles, each recipient gets a profile picked at random.
                     If SMTPSettings.Count > 1 Then
-                        Dim rndclass As New Random
                         randomSettingNum = rndclass.Next(SMTPSettings.Count)
                     Else
                         randomSettingNum = 0
@@ -315,7 +317,9 @@ Partial Public Class FrmMain
                     If rep IsNot Nothing Then
                         _SQL.RemoveReportFromDB(rep.ID)
 
-                        Settings1.Reports.Remove(rep)
+                        SyncLock Settings1.Reports
+                            Settings1.Reports.Remove(rep)
+                        End SyncLock
                     End If
                 End If
             Next
