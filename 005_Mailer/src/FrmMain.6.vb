@@ -138,7 +138,7 @@ Partial Public Class FrmMain
                                 For Each item As String In sch.ReportIDs
                                     Dim Rp As SettingsClass.ReportClass = _Settings.Settings1.Reports.Find(Function(m) m.ID = item)
                                     If Rp IsNot Nothing Then
-                                        txt &= "Start time: " & Rp.StartDateTime & ". End time: " & Rp.EndDateTime & ". Sent: " & Rp.SentNumString
+                                        txt &= "Start time: " & Rp.StartDateTime & ". End time: " & Rp.EndDateTime & ". Sent: " & Rp.SentNumString & vbNewLine
                                     End If
                                 Next
                                 f.txtReports.Text = txt
@@ -153,7 +153,8 @@ Partial Public Class FrmMain
                             End If
                         End Using
                     Catch ex As Exception
-
+                        _MainModule.Log.Write(ex)
+                        MsgBox(ex.Message, MsgBoxStyle.Critical)
                     End Try
             End Select
         End If
