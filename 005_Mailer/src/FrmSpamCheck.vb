@@ -106,9 +106,8 @@ Public Class FrmSpamCheck
                 If Not saLines Is Nothing AndAlso saLines.Count > 1 Then
                     For Each l As String In saLines
                         If Trim(l) <> "" Then
-                            ' Matches "0.0" anywhere in the line, so a line with "10.0" is dropped
-                            ' as well.
-                            If Not l.Contains("0.0") Then
+                            ' Drops rule lines whose points column is 0.0 or -0.0.
+                            If Not Trim(l).TrimStart("-"c).StartsWith("0.0 ") Then
                                 ' Lines starting with ten spaces are left out of the details.
                                 If Not l.StartsWith("          ") Then
                                     Details &= l & vbNewLine
@@ -122,6 +121,7 @@ Public Class FrmSpamCheck
 
                 ShowSAResults(SpamScore, Details)
             Catch ex As Exception
+                ShowSAResults(0, ex.Message)
                 MsgBox(ex.Message)
             End Try
         End If
