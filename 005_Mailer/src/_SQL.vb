@@ -399,7 +399,7 @@ Module _SQL
     ''' <summary>
     ''' Marks one contact as unsubscribed within one mailing report. Empty ReportID or Email returns
     ''' at once without logging. The address is matched with LIKE across all lists. If several
-    ''' contacts match, only the last one read is flagged.
+    ''' contacts match, the report rows of all of them are flagged.
     ''' </summary>
     Friend Sub UpdateUnsubscribeEmailForReport(ByVal ReportID As String, ByVal Email As String)
         Try
@@ -430,9 +430,9 @@ Module _SQL
                 If EmailID <> -1 Then
                     Using cmd As New SQLiteCommand
                         cmd.Connection = conn
-                        cmd.CommandText = "UPDATE Reports SET Unsubscribed=1 WHERE ReportID=@reportid AND EmailID=@emailid"
+                        cmd.CommandText = "UPDATE Reports SET Unsubscribed=1 WHERE ReportID=@reportid AND EmailID IN (SELECT ID FROM Emails WHERE Email LIKE @email)"
                         cmd.Parameters.AddWithValue("@reportid", ReportID)
-                        cmd.Parameters.AddWithValue("@emailid", EmailID)
+                        cmd.Parameters.AddWithValue("@email", Email)
                         cmd.ExecuteNonQuery()
                     End Using
                 End If
@@ -723,12 +723,10 @@ Module _SQL
             If CalculateNotSentToMessageGuid <> "" Then
                 Using cmd As New SQLiteCommand
                     cmd.Connection = conn
-                    ' The join yields one row per report row, so a contact with several report
-                    ' rows for other messages is counted once per such row. A contact that also
-                    ' has a row for this message is still counted through its other rows.
+                    ' Each contact is counted once, and only when it has no report row for this
+                    ' message.
                     cmd.CommandText = "SELECT COUNT(E.ID) FROM Emails AS E
-                                        LEFT JOIN REPORTS AS R ON R.EmailID = E.ID
-                                        WHERE E.ListID=@listid AND E.IsSubscribed=1 AND E.IsActive=1 AND (R.MessageGuid IS NULL OR R.MessageGuid<>@messageguid);"
+                                        WHERE E.ListID=@listid AND E.IsSubscribed=1 AND E.IsActive=1 AND NOT EXISTS (SELECT 1 FROM REPORTS AS R WHERE R.EmailID = E.ID AND R.MessageGuid=@messageguid);"
                     cmd.Parameters.AddWithValue("@listid", ListID)
                     cmd.Parameters.AddWithValue("@messageguid", CalculateNotSentToMessageGuid)
 
@@ -781,9 +779,8 @@ Module _SQL
 
                         cmd.Transaction = trans
 
-                        ' This branch joins Reports, so a contact appears once for every report
-                        ' row whose MessageGuid differs from the one given, or once with NULLs if
-                        ' it has no report rows.
+                        ' This branch checks Reports, so a contact appears once, and only when it
+                        ' has no report row for the given MessageGuid.
                         If SkipSentToMessageGuid <> "" Then
                             cmd.CommandText = "SELECT E.ID,
                                            E.Email,
@@ -809,8 +806,7 @@ Module _SQL
                                            E.UserField3,
                                            E.UserField4,
                                            E.UserField5 FROM Emails AS E
-                                           LEFT JOIN Reports AS R ON R.EmailID=E.ID
-                                             WHERE E.ListID=@listid AND (R.MessageGuid IS NULL OR R.MessageGuid<>@messageguid)"
+                                             WHERE E.ListID=@listid AND NOT EXISTS (SELECT 1 FROM Reports AS R WHERE R.EmailID=E.ID AND R.MessageGuid=@messageguid)"
                             ' A starts with AND because it is appended after an existing WHERE
                             ' clause.
                             If OnlyActiveAndSubscribed Then cmd.CommandText &= A
@@ -1178,7 +1174,7 @@ UserField1=@UserField1, UserField2=@UserField2, UserField3=@UserField3, UserFiel
 
     ''' <summary>
     ''' Returns one entry per report row flagged Unsubscribed=1. A contact flagged twice appears
-    ''' twice. Exceptions are discarded without logging, and the rows read so far are returned.
+    ''' twice. Exceptions are logged, and the rows read so far are returned.
     ''' </summary>
     Friend Function GetUnsubscribedReport(ByVal ReportID As String) As List(Of UnsubscribeEmailClass)
         Dim L As New List(Of UnsubscribeEmailClass)
@@ -1212,7 +1208,7 @@ UserField1=@UserField1, UserField2=@UserField2, UserField3=@UserField3, UserFiel
             End Using
 
         Catch ex As Exception
-
+            Log.Write(ex)
         End Try
 
         Return L
@@ -1220,7 +1216,7 @@ UserField1=@UserField1, UserField2=@UserField2, UserField3=@UserField3, UserFiel
 
     ''' <summary>
     ''' Rows flagged BounceFailed=1 only. Rows holding NULL or -1 are skipped. Exceptions are
-    ''' discarded, and the entries read so far are returned.
+    ''' logged, and the entries read so far are returned.
     ''' </summary>
     Friend Function GetBounceFailedReport(ByVal ReportID As String) As List(Of UnsubscribeEmailClass)
         Dim L As New List(Of UnsubscribeEmailClass)
@@ -1241,7 +1237,7 @@ UserField1=@UserField1, UserField2=@UserField2, UserField3=@UserField3, UserFiel
                         While rs.Read
                             Dim EmailID As Integer = -1
                             If Not rs.IsDBNull(0) Then EmailID = rs.GetInt32(0)
-                            Dim ErrorText As String
+                            Dim ErrorText As String = Nothing
                             If Not rs.IsDBNull(1) Then ErrorText = rs.GetString(1)
                             If EmailID <> -1 Then
                                 If Not rs.IsDBNull(1) Then ErrorText = rs.GetString(1)
@@ -1256,13 +1252,13 @@ UserField1=@UserField1, UserField2=@UserField2, UserField3=@UserField3, UserFiel
             End Using
 
         Catch ex As Exception
-
+            Log.Write(ex)
         End Try
         Return L
     End Function
 
     ''' <summary>
-    ''' Rows flagged BounceInfo=1 only, with their stored ErrorText. Exceptions are discarded, and
+    ''' Rows flagged BounceInfo=1 only, with their stored ErrorText. Exceptions are logged, and
     ''' the entries read so far are returned.
     ''' </summary>
     Friend Function GetBounceInfoReport(ByVal ReportID As String) As List(Of UnsubscribeEmailClass)
@@ -1284,7 +1280,7 @@ UserField1=@UserField1, UserField2=@UserField2, UserField3=@UserField3, UserFiel
                         While rs.Read
                             Dim EmailID As Integer = -1
                             If Not rs.IsDBNull(0) Then EmailID = rs.GetInt32(0)
-                            Dim ErrorText As String
+                            Dim ErrorText As String = Nothing
                             If Not rs.IsDBNull(1) Then ErrorText = rs.GetString(1)
                             If EmailID <> -1 Then
                                 L.Add(New UnsubscribeEmailClass With {.EmailID = EmailID, .ErrorText = ErrorText})
@@ -1299,7 +1295,7 @@ UserField1=@UserField1, UserField2=@UserField2, UserField3=@UserField3, UserFiel
             End Using
 
         Catch ex As Exception
-
+            Log.Write(ex)
         End Try
 
         Return L
