@@ -391,6 +391,7 @@ Module _Settings
             Settings1.UnsubscribeURL = ret.UnsubscribeURL
             Settings1.APIKey = ret.APIKey
         Catch ex As Exception
+            Log.Write(ex)
         End Try
 
 
