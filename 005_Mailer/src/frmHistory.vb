@@ -71,6 +71,7 @@ Public Class frmHistory
 
     Private Sub LW1_CellFormatting(sender As Object, e As Telerik.WinControls.UI.CellFormattingEventArgs) Handles LW1.CellFormatting
         If e.CellElement.IsElementVisible Then
+            e.CellElement.ResetValue(Telerik.WinControls.VisualElement.ForeColorProperty, Telerik.WinControls.ValueResetFlags.Local)
             ' Index 2 is the Status column only while it is the third Add in PrepareLW1.
             ' Reordering the columns moves the colouring.
             If e.CellElement.ColumnIndex = 2 Then

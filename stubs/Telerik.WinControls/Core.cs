@@ -11,6 +11,10 @@ namespace Telerik.WinControls
     public enum RadDropDownStyle { DropDown = 0, DropDownList = 2 }
     public enum RadAutoSizeMode { Auto, FitToAvailableSize, WrapAroundChildren }
     public enum RadFormBehavior { Default, ChromeApplication }
+    public enum ValueResetFlags { Local = 1 }
+
+    /// <summary>Names a setting of an element, for ResetValue.</summary>
+    public sealed class RadProperty { }
 
     public partial class RadElementCollection : System.Collections.ObjectModel.Collection<RadElement> { }
 
@@ -52,6 +56,17 @@ namespace Telerik.WinControls
         {
             return children[index];
         }
+
+        /// <summary>Takes back a value set on this element; only the fore colour is kept apart here.</summary>
+        public void ResetValue(RadProperty property, ValueResetFlags flags)
+        {
+            if (property == VisualElement.ForeColorProperty) ForeColor = Color.Empty;
+        }
+    }
+
+    public partial class VisualElement : RadElement
+    {
+        public static readonly RadProperty ForeColorProperty = new RadProperty();
     }
 
     /// <summary>An item of a menu, status strip or command bar: a tool strip menu item.</summary>

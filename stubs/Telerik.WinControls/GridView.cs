@@ -248,7 +248,7 @@ namespace Telerik.WinControls.UI
         public GridViewDataColumn ColumnInfo { get; internal set; }
     }
 
-    public partial class LightVisualElement : RadElement
+    public partial class LightVisualElement : VisualElement
     {
         public Image Image { get; set; }
         public ContentAlignment ImageAlignment { get; set; } = ContentAlignment.MiddleLeft;
