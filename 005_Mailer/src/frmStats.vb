@@ -31,7 +31,18 @@ Public Class frmStats
         ' The queries run off the UI thread, so the form stays responsive while the "Calculating"
         ' page is shown.
         Task.Run(Sub()
-                     DoCalc()
+                     Try
+                         DoCalc()
+                     Catch ex As Exception
+                         ' A failed query is shown on the waiting page. If the form has already
+                         ' closed there is nothing left to update.
+                         If Not Me.IsDisposed AndAlso Me.IsHandleCreated Then
+                             Try
+                                 Me.BeginInvoke(Sub() RadLabel1.Text = ex.Message)
+                             Catch
+                             End Try
+                         End If
+                     End Try
                  End Sub)
     End Sub
 #End Region
