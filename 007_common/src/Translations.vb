@@ -195,7 +195,7 @@ Public Module Translations
                             If Texts.ContainsKey(dt(0).ToLower) Then
                                 Log.Write("GetText_TextLoad: This Key already exists: " & dt(0))
                             Else
-                                Texts.Add(dt(0).ToLower, dt(LanguageIdx))
+                                If LanguageIdx < dt.Length Then Texts.Add(dt(0).ToLower, dt(LanguageIdx))
                             End If
                         End If
                     End If
