@@ -81,6 +81,14 @@ Public Class EditTests
         SelectRows(0)
         Main.menuRemoveSelected.PerformClick()
         Assert.Empty(ValidatorData.Items)
+
+        ' Domain and alias match whole parts, whatever their case.
+        Paste(Main, "b@Six.com c@six.com.au Ann@x.com joann@y.com")
+        SelectRows(0)
+        Main.menuRemoveWithDomain.PerformClick()
+        SelectRows(1)
+        Main.menuRemoveWithAlias.PerformClick()
+        Assert.Equal({"c@six.com.au", "joann@y.com"}, Shown())
     End Sub
 
     ''' <summary>A removal from the filtered rows also leaves the whole list.</summary>
@@ -150,9 +158,17 @@ Public Class EditTests
 
     <Fact>
     Public Sub ExportCsvWithLicence()
-        Dim Recorded = Export(Function(s) s.radioCSV, IO.Path.Combine(Dir, "out"))
+        IO.File.WriteAllText(IO.Path.Combine(Dir, "out"), "another file")
+        Dim Recorded = Export(Function(s)
+                                  ' the Log column, empty, comes last
+                                  For Each Column As Telerik.WinControls.UI.ListViewDataItem In s.listChecked.Items
+                                      Column.CheckState = If(Column.Tag = "Status", ToggleState.Off, ToggleState.On)
+                                  Next
+                                  Return s.radioCSV
+                              End Function, IO.Path.Combine(Dir, "out"))
         Dim Lines = IO.File.ReadAllLines(IO.Path.Combine(Dir, "out.csv"))
-        Assert.Equal({"Email;Status", "a@one.com;0", "b@one.com;0", "info@two.com;0", "info@three.com;0", "c@four.com;1"}, Lines)
+        Assert.Equal({"Email;Log", "a@one.com;", "b@one.com;", "info@two.com;", "info@three.com;", "c@four.com;"}, Lines)
+        Assert.True(IO.File.Exists(IO.Path.Combine(Dir, "out")))
         Assert.Contains("Account/SendStats", Recorded)
         Assert.Contains("Value1=5", Recorded)
     End Sub
