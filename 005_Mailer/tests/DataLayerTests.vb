@@ -166,6 +166,8 @@ Public Class DataLayerTests
         Assert.True(row2 > row1 AndAlso row1 > 0)
 
         _SQL.UpdateReportItem(_SQL.GetReportItemIDFromEmail(failed.Email), 1, 0, "bounced")
+        ' the same address in another list, read after the recipient
+        _SQL.AddEmailsToList(_SQL.AddEmailList("Copy", EmailListDBTypes.Normal), ok)
         _SQL.UpdateUnsubscribeEmailForReport(reportID, ok.Email)
 
         Dim rows = _Other.LoadReportEmails(reportID)
@@ -180,8 +182,13 @@ Public Class DataLayerTests
         Assert.Equal(msgID, history.MessageGuid)
         Assert.Equal(SettingsClass.ReportClass.SendingStatusEnum.Processed, history.Status)
         Assert.Equal(Now.AddMinutes(-1).Date, history.DateTime1.Date)
-        ' of the five, the three with no row for this message are not sent to yet
+        ' of the five, the three with no row for this message are not sent to yet, each once
+        ' whatever rows it has for other messages
+        For i = 1 To 2
+            _SQL.AddMailingInfoToEmail(Guid.NewGuid.ToString, contacts(2).ID, "other", "Other", SettingsClass.ReportClass.SendingStatusEnum.Processed, Now, "")
+        Next
         Assert.Equal("5|5|3", _SQL.GetEmailListCounts(sample, msgID))
+        Assert.Equal(contacts.Skip(2).Select(Function(c) c.ID), _SQL.LoadEmailList(sample, False, msgID).Items.Select(Function(c) c.ID))
     End Sub
 
 End Class
