@@ -132,14 +132,14 @@ Module _Other
             End If
             wr.WriteLine(CurrRow)
             Dim InternalCount As Integer = 0
-            Dim ReportFox As Integer = 0
+            Dim ItemsRead As Integer = 0
             For Each dv As ValidatorDataClassItem In ValidatorData.Items
                 InternalCount = InternalCount + 1
-                ReportFox = ReportFox + 1
+                ItemsRead = ItemsRead + 1
                 ' Prints a progress count about every 1001 items.
                 If InternalCount > 1000 Then
                     InternalCount = 0
-                    Console.WriteLine(ReportFox)
+                    Console.WriteLine(ItemsRead)
                 End If
 
                 CurrRow = ""
