@@ -132,15 +132,12 @@ NextItem:
                     Log.Write(ex)
                 End Try
             Next
-            ' The connection is closed here, or in the Else branch when nothing was loaded.
-            Conn.Close()
-            Conn = Nothing
 
             UpdateStats(CounterLine, NumLines, CounterAdded, CounterRemoved, CounterSubscribed, CounterSkipped)
-        Else
-            Conn.Close()
-            Conn = Nothing
         End If
+        ' The connection is closed whether or not the file loaded.
+        Conn.Close()
+        Conn = Nothing
     End Sub
 
     Private Sub DoImportCSV(sFile As String, NumLines As Integer, Delim As String, FieldsToImport As Dictionary(Of Integer, Integer), SkipFirstLine As Boolean, OperationMode As Integer, SubscribeIfExists As Boolean)
