@@ -19,7 +19,7 @@ Public Class FrmSaveFile
     Private LoadingForm As Boolean = True
     Private _FileMode As Integer
     ''' <summary>
-    ''' Raised on the UI thread for each count started; only the latest count updates the label.
+    ''' Counted up on the UI thread for each count started; only the latest count updates the label.
     ''' </summary>
     Private RefreshGeneration As Integer = 0
 

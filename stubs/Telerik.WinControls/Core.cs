@@ -57,7 +57,7 @@ namespace Telerik.WinControls
             return children[index];
         }
 
-        /// <summary>Takes back a value set on this element; only the fore colour is kept apart here.</summary>
+        /// <summary>Takes back a value set on this element; only the fore colour can be taken back here.</summary>
         public void ResetValue(RadProperty property, ValueResetFlags flags)
         {
             if (property == VisualElement.ForeColorProperty) ForeColor = Color.Empty;
