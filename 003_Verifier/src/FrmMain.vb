@@ -165,8 +165,9 @@ Partial Public Class FrmMain
                                     itm.Status = VerifierEnum.NotChecked
                                     itm.Log = ""
                                     ' Contacts with an empty value are skipped, so no item is ever
-                                    ' added with an empty Email.
-                                    If row.Value <> "" Then
+                                    ' added with an empty Email. With skip-duplicates on, an address
+                                    ' already taken from this project, in any case, is skipped too.
+                                    If row.Value <> "" AndAlso (Not skipDuplicities OrElse HashSep.Add(row.Value.ToLower())) Then
 
 
                                         itm.Email = row.Value

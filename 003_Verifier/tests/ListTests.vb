@@ -100,6 +100,7 @@ Public Class ListTests
     Public Sub ImportExtractorProjectTakesItsEmails()
         Dim Project As New ProjectClass()
         Project.Contacts.Add(New ProjectClass.ContactClass With {.Type = ProjectClass.ContactClass.ContactType.Email, .Value = "joe@x.com", .Name = "Joe", .URL = "http://x.com"})
+        Project.Contacts.Add(New ProjectClass.ContactClass With {.Type = ProjectClass.ContactClass.ContactType.Email, .Value = "JOE@x.com"})
         Project.Contacts.Add(New ProjectClass.ContactClass With {.Type = ProjectClass.ContactClass.ContactType.Email, .Value = ""})
         Dim FileName As String = IO.Path.Combine(Dir, "a.lep")
         UniversalGetXMLFromObject_AndSave(Project, Nothing, FileName)
