@@ -87,7 +87,7 @@ Public Class FrmSpamCheck
                 Start = InStr(outputSA, taget_line, CompareMethod.Text)
                 If Start <> 0 Then
                     Start = InStr(Start + Len(taget_line), outputSA, "(", CompareMethod.Text)
-                    Finish = InStr(outputSA, "points,", CompareMethod.Text)
+                    Finish = InStr(Start + 1, outputSA, "points,", CompareMethod.Text)
 
                     If Finish <> 0 Then
                         ' Score sits between the "(" after the header and "points,": "Content

@@ -300,7 +300,8 @@ Public Class MessageTests
         Dim frm = StartMain()
         Try
             Const gtube = "XJS*C4JDBQADN1.NSBN3*2IDNEN*GTUBE-STANDARD-ANTI-UBE-TEST-EMAIL*C.34X"
-            frm.txtPlainText.Text = gtube
+            ' The content preview, before the report's header, holds "points," too.
+            frm.txtPlainText.Text = "Ten points, then " & gtube
             frm.HTMLEdit.DocumentHTML = "<p>" & gtube & "</p>"
             Dim score As String = Nothing, band As Drawing.Color, details As String = Nothing
             Using d = New Dialogs(70).Answer(Of FrmSpamCheck)(Sub(s)
