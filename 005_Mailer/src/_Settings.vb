@@ -87,7 +87,7 @@ Module _Settings
 
             CAT = New List(Of SettingsClass.CategoryClass.TemplateClass)
             CAT.Add(New SettingsClass.CategoryClass.TemplateClass With {.Name = "Shopping", .ID = 7 * 1000 + 006 * 1})
-            CAT.Add(New SettingsClass.CategoryClass.TemplateClass With {.Name = "Elise", .ID = 7 * 1000 + 006 * 1})
+            CAT.Add(New SettingsClass.CategoryClass.TemplateClass With {.Name = "Elise", .ID = 7 * 1000 + 007 * 1})
             Cats.Add(New SettingsClass.CategoryClass With {
                      .Name = Translations.GetText("Lifestyle"),
                      .ID = 7,

@@ -85,6 +85,9 @@ Public Class DataLayerTests
         Assert.Contains("%Name%", msg.Body_Plain)
         Assert.Equal(s.LastSMTPListID, s.SMTPSettings.Single().ID)
         Assert.Single(s.BounceProfiles)
+        ' Each template has its own ID, the folder that FrmTemplates opens.
+        Dim templates = s.Categories.Where(Function(c) c.Templates IsNot Nothing).SelectMany(Function(c) c.Templates).Select(Function(t) t.ID)
+        Assert.Equal(templates.Count(), templates.Distinct().Count())
     End Sub
 
     <Fact>
