@@ -691,23 +691,29 @@ Module _Other
                                     If Settings1.BounceEmailsCache.Find(Function(n) n.Email = bounce.BounceAddress.ToLower()) Is Nothing Then
                                         If Not Imap.SetMailFlag(email, "Deleted", 1) Then
                                             If Not silentMode Then AddLog_frmProcessBounces("[!] " & Imap.LastErrorText)
-                                            Return
+                                            Exit For
                                         End If
                                     End If
 
                                 Case SettingsClass.BounceProfileClass.EmailRemoveModeEnum.RemoveAllBounceEmails
                                     If Not Imap.SetMailFlag(email, "Deleted", 1) Then
                                         If Not silentMode Then AddLog_frmProcessBounces("[!] " & Imap.LastErrorText)
-                                        Return
+                                        Exit For
                                     End If
 
                                 Case SettingsClass.BounceProfileClass.EmailRemoveModeEnum.DontRemove
 
                             End Select
                             ' Added only after the flag step. A later bounce for the same address
-                            ' in this run then fails the check above and is skipped entirely.
+                            ' in this run then fails the check above and is only flagged, by remove-all, below.
                             Settings1.BounceEmailsCache.Add(New SettingsClass.BounceEmailsCacheClass() With {.Email = bounce.BounceAddress.ToLower()})
 
+                        ElseIf DD.EmailRemoveMode = SettingsClass.BounceProfileClass.EmailRemoveModeEnum.RemoveAllBounceEmails Then
+                            ' An address in the cache is not acted on again, but remove-all still flags its message.
+                            If Not Imap.SetMailFlag(email, "Deleted", 1) Then
+                                If Not silentMode Then AddLog_frmProcessBounces("[!] " & Imap.LastErrorText)
+                                Exit For
+                            End If
                         End If
 
                     End If

@@ -194,6 +194,36 @@ Public Class BounceTests
     End Sub
 
     <Fact>
+    Public Sub RemoveAllFlagsTheBounceOfAnAddressAlreadyInTheCache()
+        Using server As New ImapServer()
+            DataLayerTests.FreshStart()
+            CurrentEmailListID = CInt(_Settings.Settings1.LastEmailListID)
+            Dim p = SavedProfileAt(server, "secret")
+            p.EmailRemoveMode = SettingsClass.BounceProfileClass.EmailRemoveModeEnum.RemoveAllBounceEmails
+            _Settings.Settings1.BounceEmailsCache.Add(New SettingsClass.BounceEmailsCacheClass With {.Email = "test2@testzalveno.com"})
+            _Other.DoProcessBounces(p, True)
+            Assert.Equal({"ST", "ST", "ST", "ST"}, server.Flags())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RefusedDeleteFlagEndsTheReadingButAppliesWhatWasGathered()
+        Using server As New ImapServer()
+            Dim f = OpenForm(server, "secret")
+            Try
+                ' The server goes as the first message (test4's unsubscribe request) is taken up,
+                ' so its \Deleted flag fails. The run is on the form's thread, which logs at once.
+                AddHandler f.txtLog.TextChanged, Sub() If f.txtLog.Text.StartsWith(common.Translations.GetText("ProcessingEmail") & " 1/") Then server.Signal("KILL")
+                _Other.DoProcessBounces(SavedProfileAt(server, "secret"))
+                Assert.Contains("[!] SetMailFlag", f.txtLog.Text)
+                Assert.False(Subscribed("test4@testzalveno.com"))
+            Finally
+                f.Close()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TimerRunWithAWrongPasswordLogsTheErrorText()
         Using server As New ImapServer()
             DataLayerTests.FreshStart()
