@@ -21,9 +21,10 @@ Module _MainModule
     Friend ZebraColor1 As Color = Color.FromArgb(242, 245, 250)
 
     ''' <summary>
-    ''' The start: log, language, the "login:password" argument that another part passes when it
-    ''' hands the user over, the settings (a first run makes them and the database), the account's
-    ''' settings from the vendor's server, then the main window.
+    ''' The start: log, language, the login that another part passes when it hands the user over
+    ''' (with the password in ZALVENO_PASSWORD, or as one "login:password" argument), the settings
+    ''' (a first run makes them and the database), the account's settings from the vendor's server,
+    ''' then the main window.
     ''' </summary>
     Friend Sub Main(args As String())
         Start(args)
@@ -47,6 +48,10 @@ Module _MainModule
             Dim i As Integer = args(0).IndexOf(":"c)
             Settings1.Login = args(0).Substring(0, i)
             Settings1.Password = args(0).Substring(i + 1)
+            SaveSettings()
+        ElseIf args.Length > 0 Then
+            Settings1.Login = args(0)
+            Settings1.Password = Environment.GetEnvironmentVariable("ZALVENO_PASSWORD")
             SaveSettings()
         End If
         LoadCloudSettings()

@@ -9,6 +9,10 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StartShowsSampleListAndMessageAndEachPageOpens()
         DataLayerTests.ClearSettings()
+        ' Handed over by another part: the login alone, the password in the environment.
+        Environment.SetEnvironmentVariable("ZALVENO_PASSWORD", "secret")
+        _MainModule.Start({"user@example.com"})
+        Assert.Equal("secret", _Settings.Settings1.Password)
         _MainModule.Start({"user@example.com:secret"})
         Assert.Equal("user@example.com", _Settings.Settings1.Login)
         Assert.Contains("/unsubscribe/", _Settings.Settings1.UnsubscribeURL)

@@ -977,7 +977,10 @@ Public Module Module1
                 Dim ExtractorLaunchPath = ""
                 If AppName.ToLower.Contains("verifier") Then ExtractorLaunchPath = GetVerifierLaunchPath(Application_StartupPath, DebugMode:=False)
                 If AppName.ToLower.Contains("sender") Then ExtractorLaunchPath = GetSenderLauncherPath(Application_StartupPath, DebugMode:=False)
-                Dim ExtractorProc = Process.Start(ExtractorLaunchPath, Settings1_Login & ":" & Settings1_Password)
+                ' The password goes in the new process's environment, which other users can't read, not on its command line.
+                Dim StartInfo As New ProcessStartInfo(ExtractorLaunchPath, Settings1_Login) With {.UseShellExecute = False}
+                StartInfo.EnvironmentVariables("ZALVENO_PASSWORD") = Settings1_Password
+                Dim ExtractorProc = Process.Start(StartInfo)
 
                 Dim msWaited1 As Integer = 0
                 Dim maxMsToWaitDirect = 1000 * 10
