@@ -310,7 +310,7 @@ Public Module Module1
         tStart = InStr(haystack, needle, CompareMethod.Binary)
         If tStart > 0 Then
             tEnd = InStr(tStart + Len(needle), haystack, needle_two, CompareMethod.Binary)
-            If needle_two = "" Then tEnd = Len(haystack)
+            If needle_two = "" Then tEnd = Len(haystack) + 1
             If tEnd > 0 Then
                 Try
                     Return haystack.Substring(tStart + Len(needle) - 1, tEnd - tStart - Len(needle))
@@ -341,7 +341,7 @@ Public Module Module1
         tStart = InStr(haystack, needle, CompareMethod.Text)
         If tStart > 0 Then
             tEnd = InStr(tStart + Len(needle), haystack, needle_two, CompareMethod.Text)
-            If needle_two = "" Then tEnd = Len(haystack)
+            If needle_two = "" Then tEnd = Len(haystack) + 1
             If tEnd > 0 Then
                 Try
                     Return haystack.Substring(tStart + Len(needle) - 1, tEnd - tStart - Len(needle))

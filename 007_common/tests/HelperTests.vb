@@ -39,6 +39,9 @@ Public Class HelperTests
         Assert.Equal("", GetDomainOnlyFromURL("not a url"))
         Assert.Equal("x", GetBetween2("<b>x</b>", "<b>", "</b>"))
         Assert.Equal("", GetBetween2("<b>x</b>", "<i>", "</i>"))
+        ' An empty second delimiter takes the rest of the text.
+        Assert.Equal("x</b>", GetBetween2("<b>x</b>", "<b>", ""))
+        Assert.Equal("x</b>", GetBetweenCompareText("<B>x</b>", "<b>", ""))
         Assert.Equal("/a?b=1", GetStartsFrom("http://h/a?b=1", "//h"))
         Assert.Equal("", GetStartsFrom("abc", "z"))
     End Sub
