@@ -66,6 +66,8 @@ Public Class SchedulerTests
     <Fact>
     Public Sub AddEditAndRemoveAScheduledMailing()
         Dim f = SendingTests.OpenMailer(3)
+        ' The timer has its own test; here it would send the new schedule after the test ends.
+        f.tmrScheduler.Stop()
         Try
             Dim s = _Settings.Settings1
             Using d As New Dialogs
